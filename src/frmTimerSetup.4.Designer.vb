@@ -1,0 +1,4 @@
+Partial Class frmTimerSetup
+    Inherits System.Windows.Forms.Form
+
+End Class
