@@ -296,4 +296,12 @@ Partial Public Class Form3
         weatherGraph.Refresh()
 
     End Sub
+
+    ''' <summary>
+    ''' The tooltip of a chart point: the curve's label, the point's date and its own value.
+    ''' </summary>
+    Private Function weatherGraph_PointValueEvent(ByVal sender As ZedGraphControl, ByVal pane As GraphPane, ByVal curve As CurveItem, ByVal iPt As Integer) As String
+        Dim pt As PointPair = curve.Points(iPt)
+        Return curve.Label.Text & ": " & XDate.ToString(pt.X, "MM/dd/yyyy") & ", " & pt.Y.ToString("0.00")
+    End Function
 End Class

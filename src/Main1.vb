@@ -203,8 +203,10 @@ Public Class Main1
             SplitContainer1.Panel2.Controls.Clear()
             SplitContainer1.Panel2.Controls.Add(frmAbout.Panel1)
 
-            Me.WindowState = FormWindowState.Minimized
+            ' ShowInTaskbar comes first: under Mono, changing it on a window already minimised
+            ' during Load recreates the handle and never returns.
             Me.ShowInTaskbar = False
+            Me.WindowState = FormWindowState.Minimized
             TaskBarIcon.Visible = True
 
         End If

@@ -350,7 +350,7 @@ Partial Public Class frmSystemSetup
         End Try
     End Sub
 
-    Private Sub frmSystemSetup_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmSystemSetup_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         DateTimePicker1.Format = DateTimePickerFormat.Custom
         ' Uses a 24-hour "HH:mm" format so the displayed value has the same form that Timer1_Tick
         ' compares against.
@@ -358,7 +358,7 @@ Partial Public Class frmSystemSetup
     End Sub
 
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Dim nowTime As String
         Dim Starttime As String
         nowTime = Format(Now, "HH:mm")

@@ -3,7 +3,7 @@ Imports System.IO
 Partial Public Class frmSystemSetup
     Inherits System.Windows.Forms.Form
 
-    Private Sub btnWeatherAccess_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnWeatherAccess_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWeatherAccess.Click
         Dim strDirectory As String = Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location)
         Dim dateToday As Date
         Dim dateYesterday As Date
@@ -1287,5 +1287,105 @@ Partial Public Class frmSystemSetup
             reader2.Close()
 
         End With
+    End Sub
+
+    ''' <summary>
+    ''' Shows SystemSetup.xml on the page. When the file is missing it is first written from the
+    ''' page's current values, as UpDateTimerSetupForm does for TimerSetup.xml.
+    ''' </summary>
+    Public Sub UpDateSetUpForm()
+        Dim strDirectory As String = Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location)
+        If Not File.Exists(strDirectory + "\SystemSetup.xml") Then
+            WriteSetUpFile()
+        End If
+        Dim reader As System.Xml.XmlReader
+        reader = System.Xml.XmlReader.Create(strDirectory + "\SystemSetup.xml", New System.Xml.XmlReaderSettings())
+        Dim ds As New System.Data.DataSet
+        ds.ReadXml(reader)
+        reader.Close()
+        With ds.Tables(0).Rows(0)
+            txtUnitCode.Text = .Item(4)
+            txtPort.Text = .Item(5)
+            rdoEven.Checked = .Item(6)
+            rdoOdd.Checked = .Item(7)
+            chkSkip31.Checked = .Item(8)
+            rdoInterval.Checked = .Item(9)
+            numWaterEvery.Value = .Item(10)
+            numStartIn.Value = .Item(11)
+            rdoWeekly.Checked = .Item(12)
+            chkSunday.Checked = .Item(13)
+            chkMonday.Checked = .Item(14)
+            chkTuesday.Checked = .Item(15)
+            chkWednesday.Checked = .Item(16)
+            chkThursday.Checked = .Item(17)
+            chkFriday.Checked = .Item(18)
+            chkSaturday.Checked = .Item(19)
+            numStartHour.Value = .Item(20)
+            numStartMinute.Value = .Item(21)
+            numDelayMinutes.Value = .Item(22)
+            numDelaySeconds.Value = .Item(23)
+            TextBox1.Text = .Item(24)
+            DateTimePicker1.Value = Date.Today.Add(TimeSpan.Parse(.Item(25)))
+            Numeric_BucketCapacity.Value = .Item(26)
+            Numeric_EffectiveRate.Value = .Item(27)
+            Numeric_Threshold.Value = .Item(28)
+            chkRainGauge.Checked = .Item(29)
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Writes SystemSetup.xml from the page, one element per item in the order the readers use.
+    ''' Check boxes are stored from CheckState ("1"/"0") and radio buttons as "True"/"False".
+    ''' </summary>
+    Private Sub WriteSetUpFile()
+        Dim strDirectory As String = Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location)
+        Dim xDoc As New System.Xml.XmlTextWriter(strDirectory + "\SystemSetup.xml", Nothing)
+        With xDoc
+            .Formatting = System.Xml.Formatting.Indented
+            .Indentation = 2
+            .WriteStartDocument()
+            .WriteStartElement("SystemSetup")
+            .WriteStartElement("Settings")
+            .WriteElementString("Spare1", "")
+            .WriteElementString("Spare2", "")
+            .WriteElementString("Spare3", "")
+            .WriteElementString("Spare4", "")
+            .WriteElementString("UnitCode", txtUnitCode.Text)
+            .WriteElementString("Port", txtPort.Text)
+            .WriteElementString("EvenDays", rdoEven.Checked)
+            .WriteElementString("OddDays", rdoOdd.Checked)
+            .WriteElementString("Skip31st", chkSkip31.CheckState)
+            .WriteElementString("Interval", rdoInterval.Checked)
+            .WriteElementString("WaterEvery", numWaterEvery.Value)
+            .WriteElementString("StartIn", numStartIn.Value)
+            .WriteElementString("Weekly", rdoWeekly.Checked)
+            .WriteElementString("Sunday", chkSunday.CheckState)
+            .WriteElementString("Monday", chkMonday.CheckState)
+            .WriteElementString("Tuesday", chkTuesday.CheckState)
+            .WriteElementString("Wednesday", chkWednesday.CheckState)
+            .WriteElementString("Thursday", chkThursday.CheckState)
+            .WriteElementString("Friday", chkFriday.CheckState)
+            .WriteElementString("Saturday", chkSaturday.CheckState)
+            .WriteElementString("StartHour", numStartHour.Value)
+            .WriteElementString("StartMinute", numStartMinute.Value)
+            .WriteElementString("DelayMinutes", numDelayMinutes.Value)
+            .WriteElementString("DelaySeconds", numDelaySeconds.Value)
+            .WriteElementString("WeatherProgram", TextBox1.Text)
+            .WriteElementString("RunTime", Format(DateTimePicker1.Value, "HH:mm"))
+            .WriteElementString("BucketCapacity", Numeric_BucketCapacity.Value)
+            .WriteElementString("EffectiveRate", Numeric_EffectiveRate.Value)
+            .WriteElementString("Threshold", Numeric_Threshold.Value)
+            .WriteElementString("RainGauge", chkRainGauge.CheckState)
+            .WriteEndElement()
+            .WriteEndElement()
+            .WriteEndDocument()
+            .Flush()
+            .Close()
+        End With
+    End Sub
+
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        WriteSetUpFile()
+        MsgBox("System Setup Saved!")
     End Sub
 End Class
