@@ -276,8 +276,8 @@ Partial Public Class frmSystemSetup
             serial1.Parity = Parity.None
             serial1.StopBits = StopBits.One
 
-            ' Buffer indices run from 0 to 45. Index 45 is never assigned, so it stays 0.
-            Dim manualControlData(45) As Byte
+            ' Each frame is 45 bytes, indices 0 to 44: header, LEN 40 and 40 payload bytes.
+            Dim manualControlData(44) As Byte
             Dim i As Int16 = 0
             '"1 Bytes       2 Bytes         6 Bytes        1 Byte          1 Byte          1 Byte         1 Byte          1 Byte          1 Byte   
             '|Init Controls|Unit Code No.|Controller Date|Controller Time|Controllers ID|No. Effective Controls|Control Flow Age|No. open zones|Override Preset|
@@ -303,7 +303,7 @@ Partial Public Class frmSystemSetup
 
             ' Three initialize frames are sent in a fixed order, 14h, 15h and then 16h. The port
             ' is closed and there is a 2-second pause after each one.
-            serial1.Write(manualControlData, 0, 46)
+            serial1.Write(manualControlData, 0, 45)
             serial1.Close()
             Thread.Sleep(2000)
             serial1.Open()

@@ -116,6 +116,7 @@ Partial Public Class frmTimerInterface
         Dim xmlSetup As XmlReader = XmlReader.Create(startDirectory & "\" & "SystemSetup.xml", New XmlReaderSettings())
         dsSetup = New DataSet()
         dsSetup.ReadXml(xmlSetup)
+        xmlSetup.Close()
 
         ' Get settings out of dataset
         UnitNoLocal = dsSetup.Tables(0).Rows(0).Item(4)

@@ -26,6 +26,7 @@ Partial Public Class frmTimerInterface
         ' We want to read in the ID so we know what board/pump we are interested in from system setup file
         sysSetup_reader = System.Xml.XmlReader.Create(strProgramPath & "\SystemSetup.xml", New XmlReaderSettings())
         sysSetup.ReadXml(sysSetup_reader)
+        sysSetup_reader.Close()
         ' Column 4 of the first setup row holds the board ID and column 5 holds the port name.
         strIDDecimal = sysSetup.Tables(0).Rows(0).Item(4)
         sp.PortName = Convert.ToString(sysSetup.Tables(0).Rows(0).Item(5))
@@ -134,6 +135,7 @@ Partial Public Class frmTimerInterface
         ' We want to read in the ID so we know what board/pump we are interested in from system setup file
         sysSetup_reader = System.Xml.XmlReader.Create(strProgramPath & "\SystemSetup.xml", New XmlReaderSettings())
         sysSetup.ReadXml(sysSetup_reader)
+        sysSetup_reader.Close()
         strIDDecimal = sysSetup.Tables(0).Rows(0).Item(4)
         sp.PortName = Convert.ToString(sysSetup.Tables(0).Rows(0).Item(5))
         ' get date from application screen and format 
