@@ -104,7 +104,8 @@ Partial Public Class frmTimerInterface
 
     ''' <summary>
     ''' Pump start and master valve are exclusive per station, as on the Timer Setup page: each
-    ''' station's group box holds just its two boxes, and ticking one clears the other.
+    ''' station's group box holds just its two boxes, and ticking one clears the other. The box
+    ''' is then coloured as the days are.
     ''' </summary>
     Private Sub pumpStart1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
             pumpStart1.CheckedChanged, pumpStart2.CheckedChanged, pumpStart3.CheckedChanged, pumpStart4.CheckedChanged, _
@@ -117,18 +118,15 @@ Partial Public Class frmTimerInterface
                 If TypeOf other Is CheckBox And other IsNot box Then CType(other, CheckBox).Checked = False
             Next
         End If
+        chkBoxSun_CheckedChanged(sender, e)
     End Sub
 
     ''' <summary>
-    ''' Ticked days, pump starts and master valves are green.
+    ''' Ticked boxes are green.
     ''' </summary>
     Private Sub chkBoxSun_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
             chkBoxSun.CheckedChanged, chkBoxMon.CheckedChanged, chkBoxTue.CheckedChanged, chkBoxWed.CheckedChanged, _
-            chkBoxThu.CheckedChanged, chkBoxFri.CheckedChanged, chkBoxSat.CheckedChanged, _
-            pumpStart1.CheckedChanged, pumpStart2.CheckedChanged, pumpStart3.CheckedChanged, pumpStart4.CheckedChanged, _
-            pumpStart5.CheckedChanged, pumpStart6.CheckedChanged, pumpStart7.CheckedChanged, pumpStart8.CheckedChanged, _
-            masterValve1.CheckedChanged, masterValve2.CheckedChanged, masterValve3.CheckedChanged, masterValve4.CheckedChanged, _
-            masterValve5.CheckedChanged, masterValve6.CheckedChanged, masterValve7.CheckedChanged, masterValve8.CheckedChanged
+            chkBoxThu.CheckedChanged, chkBoxFri.CheckedChanged, chkBoxSat.CheckedChanged
         Dim box As CheckBox = sender
         If box.Checked Then
             box.ForeColor = Color.Green
