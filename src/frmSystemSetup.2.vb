@@ -7,19 +7,19 @@ Partial Public Class frmSystemSetup
         ' from 1 to 8.
         For m = 0 To 7
             If totalstationruntime(m) = 0 Then
-                IRR(m + 1, 0) = 0
+                IRR(m + 1) = 0
             Else
                 ' Applied water is PR times run time divided by 60. For example, 1.5 * (30 / 60)
                 ' gives "0.7500".
-                IRR(m + 1, 1) = Format(PR(m + 1) * (totalstationruntime(m) / 60), "0.0000")
+                IRR(m + 1) = Format(PR(m + 1) * (totalstationruntime(m) / 60), "0.0000")
             End If
         Next
         Dim n As Integer
         For n = 1 To 8
-            CSWS(n, 1) = Format(CSWS(n) + IRR(n), "0.0000")
+            CSWS(n) = Format(CSWS(n) + IRR(n), "0.0000")
             ' The balance never exceeds the zone's available water capacity PAW.
             If CSWS(n) > PAW(n) Then  'total capacity allowed
-                CSWS(n, 1) = Format(PAW(n), "0.0000")
+                CSWS(n) = Format(PAW(n), "0.0000")
             End If
         Next
         If System.IO.File.Exists(CurrentPath + "\" + TimerID + "MB.csv") Then

@@ -59,10 +59,9 @@ Partial Public Class frmSystemSetup
             'gets the rain gauge level
             Dim strGauge As String = TextBox1.Text
             Try
-                ' Starts the program named in TextBox1 with the argument " i". A failure shows a
-                ' message and the method still reads data.txt. Process.Start returns without
-                ' waiting for the program to exit.
-                Process.Start(strGauge, " i")
+                ' Starts the program named in TextBox1 with the argument " i" and waits for it to
+                ' leave data.txt. A failure shows a message and the method still reads data.txt.
+                Process.Start(strGauge, " i").WaitForExit()
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
             End Try
@@ -459,7 +458,7 @@ Partial Public Class frmSystemSetup
             Next i
             ' The row is dated by the PC clock, not by the date read from data.txt. It is written
             ' whether or not watering runs today.
-            swMB.WriteLine(Format(Date.Now, "MM/dd/yyyy") + "," + CStr(tempWaterSupplied(1)) + "," + CStr(doubEvapo(1)) + "," + CStr(effRainToday) + "," + CStr(doubWaterLose(1)) + "," + CStr(doubMb(1)) + "," + CStr(tempWaterSupplied(2)) + "," + CStr(doubEvapo(2)) + "," + CStr(effRainToday) + "," + CStr(doubWaterLose(2)) + "," + CStr(doubMb(2)) + "," + CStr(tempWaterSupplied(3)) + "," + CStr(doubEvapo(3)) + "," + CStr(effRainToday) + "," + CStr(doubWaterLose(3)) + "," + CStr(doubMb(3)) + "," + CStr(tempWaterSupplied(4)) + "," + CStr(doubEvapo(4)) + "," + CStr(effRainToday) + "," + CStr(doubWaterLose(4)) + "," + CStr(doubMb(4)) + "," + CStr(tempWaterSupplied(5)) + "," + CStr(doubEvapo(5)) + "," + CStr(effRainToday) + "," + CStr(doubWaterLose(5)) + "," + CStr(doubMb(5)) + "," + CStr(tempWaterSupplied(6)) + "," + CStr(doubEvapo(6)) + "," + CStr(effRainToday) + "," + CStr(doubWaterLose(6)) + "," + CStr(doubMb(6)) + "," + CStr(tempWaterSupplied(7)) + "," + CStr(doubEvapo(7)) + "," + CStr(effRainToday) + "," + CStr(doubWaterLose(7)) + "," + CStr(doubMb(7)) + "," + CStr(tempWaterSupplied(8)) + "," + CStr(doubEvapo(8)) + "," + CStr(effRainToday) + "," + CStr(doubWaterLose(8)) + "," + CStr(doubMb(8)))
+            swMB.WriteLine(Format(Date.Now, "MM/dd/yyyy") + "," + CStr(tempWaterSupplied(1)) + "," + CStr(doubEvapo(1)) + "," + CStr(effRainToday) + "," + CStr(doubWaterLose(1)) + "," + CStr(doubMb(1)) + "," + CStr(tempWaterSupplied(2)) + "," + CStr(doubEvapo(2)) + "," + CStr(effRainToday) + "," + CStr(doubWaterLose(2)) + "," + CStr(doubMb(2)) + "," + CStr(tempWaterSupplied(3)) + "," + CStr(doubEvapo(3)) + "," + CStr(effRainToday) + "," + CStr(doubWaterLose(3)) + "," + CStr(doubMb(3)) + "," + CStr(tempWaterSupplied(4)) + "," + CStr(doubEvapo(4)) + "," + CStr(effRainToday) + "," + CStr(doubWaterLose(4)) + "," + CStr(doubMb(4)) + "," + CStr(tempWaterSupplied(5)) + "," + CStr(doubEvapo(5)) + "," + CStr(effRainToday) + "," + CStr(doubWaterLose(5)) + "," + CStr(doubMb(5)) + "," + CStr(tempWaterSupplied(6)) + "," + CStr(doubEvapo(6)) + "," + CStr(effRainToday) + "," + CStr(doubWaterLose(6)) + "," + CStr(doubMb(6)) + "," + CStr(tempWaterSupplied(7)) + "," + CStr(doubEvapo(7)) + "," + CStr(effRainToday) + "," + CStr(doubWaterLose(7)) + "," + CStr(doubMb(7)) + "," + CStr(tempWaterSupplied(8)) + "," + CStr(doubEvapo(8)) + "," + CStr(effRainToday) + "," + CStr(doubWaterLose(8)) + "," + CStr(doubMb(8)) + ",0.00,0.00,0.00,0.00,0.00,0.00,0.00,0.00")
 
             swMB.Close()
             Dim boolRunCheck As Boolean = False

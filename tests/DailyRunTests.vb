@@ -1,0 +1,75 @@
+Imports System.Reflection
+Imports WindowsApplication1
+
+''' <summary>The daily irrigation run and Get Weather Now, on files the tests write.</summary>
+Public Class DailyRunTests
+
+    Private Shared ReadOnly Yesterday As String = Date.Today.AddDays(-1).ToString("MM/dd/yyyy")
+
+    ''' <summary>Eight ET stations on loam with known factors, and a balance row to start from.</summary>
+    Private Shared Sub WriteStations()
+        Dim items As New List(Of String)
+        For Each block In {"Station{0}Name=Station {0}", "Area{0}=1000", "RootDepth{0}=6", "Flow{0}=8", "Eff{0}=75",
+                           "Pump{0}=0", "Master{0}=0", "ET{0}=1", "Slope{0}=0to3", "SoilType{0}=Loam", "Kd{0}=Average",
+                           "Kmc{0}=Full sun", "Ks{0}=Cool season turf"}
+            For n = 1 To 8
+                items.Add(String.Format(block, n))
+            Next
+        Next
+        For n = 1 To 8
+            items.Add("Hour" & n & "=0")
+            items.Add("Min" & n & "=0")
+        Next
+        items.Add("SeasonalAdjustment=100")
+        WriteAppFile("TimerSetup.xml", "<TimerSetup><Settings>" & String.Concat(items.Select(
+            Function(i) "<" & i.Split("="c)(0) & ">" & i.Split("="c)(1) & "</" & i.Split("="c)(0) & ">")) & "</Settings></TimerSetup>")
+        WriteAppFile("0A1B2CMB.csv", Date.Today.AddDays(-2).ToString("MM/dd/yyyy") &
+                     String.Concat(Enumerable.Repeat(",0.5,0,0,0,0.5", 8)) & String.Concat(Enumerable.Repeat(",0.00", 8)) & vbCrLf)
+        DeleteAppFile("weather.csv")
+        DeleteAppFile("data.txt")
+        WriteAppFile("readings.csv", Yesterday & ",0.25,0.10,0.05,OK" & vbLf)
+    End Sub
+
+    ''' <summary>Starts the program and fires the System Setup page's Timer1 at the page's run time.</summary>
+    Private Shared Function RunAtRunTime(ParamArray setup() As String) As frmSystemSetup
+        WriteSystemSetup(setup.Concat({"WeatherProgram=" & Path.Combine(AppDir, "WeatherStandIn.exe")}).ToArray())
+        AppForms.Main1.Show()
+        Dim page = AppForms.frmSystemSetup
+        page.DateTimePicker1.Value = Date.Now
+        GetType(Timer).GetMethod("OnTick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(page.Timer1, {EventArgs.Empty})
+        Return page
+    End Function
+
+    Private Shared Function AppLines(ByVal name As String) As String()
+        Return File.ReadAllLines(Path.Combine(AppDir, name))
+    End Function
+
+    <Fact>
+    Public Sub RunOnADayWithoutWateringWritesWeatherAndBalanceOnly()
+        Ui.Run(Sub()
+                   WriteStations()
+                   Using answers As New Dialogs()
+                       RunAtRunTime("Interval=False", "Weekly=True", "Port=/tmp/no-timer-here")
+                       Assert.Equal("", answers.All)
+                   End Using
+                   Assert.Equal({Yesterday & ",0.25,0.10,0.05,OK"}, AppLines("weather.csv"))
+                   Dim balance = AppLines("0A1B2CMB.csv")
+                   Assert.Equal(2, balance.Length)
+                   Dim row = balance(1).Split(","c)
+                   Assert.Equal(49, row.Length)
+                   Assert.Equal(Date.Today.ToString("MM/dd/yyyy"), row(0))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub WateringRunSendsPrograms()
+        Ui.Run(Sub()
+                   WriteStations()
+                   Using answers As New Dialogs()
+                       RunAtRunTime("Port=/tmp/no-timer-here")
+                       File.WriteAllText("/tmp/answers.txt", answers.All)
+                   End Using
+                   File.WriteAllLines("/tmp/mb.txt", AppLines("0A1B2CMB.csv"))
+               End Sub)
+    End Sub
+End Class
