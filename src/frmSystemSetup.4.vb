@@ -125,6 +125,7 @@ Partial Public Class frmSystemSetup
         XMLreader = XmlReader.Create(path & "\SystemSetup.xml", New XmlReaderSettings())
         Dim dts As DataSet = New DataSet
         dts.ReadXml(XMLreader)
+        XMLreader.Close()
         Dim tempvar As String = dts.Tables(0).Rows(0).Item(4)
         Dim pname As Object
         pname = dts.Tables(0).Rows(0).Item(5)
@@ -251,6 +252,7 @@ Partial Public Class frmSystemSetup
         XMLreader = XmlReader.Create(path & "\SystemSetup.xml", New XmlReaderSettings())
         Dim dts As DataSet = New DataSet
         dts.ReadXml(XMLreader)
+        XMLreader.Close()
         Dim tempvar As String = dts.Tables(0).Rows(0).Item(4)
         Dim pname As Object
         pname = dts.Tables(0).Rows(0).Item(5)

@@ -44,32 +44,87 @@ Public Class DailyRunTests
         Return File.ReadAllLines(Path.Combine(AppDir, name))
     End Function
 
+    Private Shared Function WaitWindowsOpen() As Boolean
+        Return Application.OpenForms.Cast(Of Form).Any(Function(f) TypeOf f Is MessageForm OrElse TypeOf f Is MessageForm2)
+    End Function
+
     <Fact>
-    Public Sub RunOnADayWithoutWateringWritesWeatherAndBalanceOnly()
+    Public Sub RunAtTheRunTimeAppendsTheDayAndSendsProgramsOnceADay()
         Ui.Run(Sub()
                    WriteStations()
-                   Using answers As New Dialogs()
-                       RunAtRunTime("Interval=False", "Weekly=True", "Port=/tmp/no-timer-here")
+                   Using timer As New TimerStandIn(), answers As New Dialogs()
+                       RunAtRunTime("Port=" & timer.Port)
+                       timer.WaitFor("wrote program C")
+                       Assert.Equal({Yesterday & ",0.25,0.10,0.05,OK"}, AppLines("weather.csv"))
+                       Dim balance = AppLines("0A1B2CMB.csv")
+                       Assert.Equal(2, balance.Length)
+                       Assert.Equal(49, balance(1).Split(","c).Length)
+                       Assert.Equal(Date.Today.ToString("MM/dd/yyyy"), balance(1).Split(","c)(0))
+                       Assert.Single(timer.Frames(&H20))
+                       For Each program As Byte In {&H14, &H15, &H16}
+                           Assert.Equal(45, Assert.Single(timer.Frames(program)).Length)
+                       Next
+                       Assert.False(WaitWindowsOpen())
                        Assert.Equal("", answers.All)
+
+                       AppForms.frmSystemSetup.DateTimePicker1.Value = Date.Now
+                       GetType(Timer).GetMethod("OnTick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(AppForms.frmSystemSetup.Timer1, {EventArgs.Empty})
+                       Pump(500)
+                       Assert.Single(AppLines("weather.csv"))
+                       Assert.Equal(balance, AppLines("0A1B2CMB.csv"))
+                       Assert.Single(timer.Frames(&H14))
                    End Using
-                   Assert.Equal({Yesterday & ",0.25,0.10,0.05,OK"}, AppLines("weather.csv"))
-                   Dim balance = AppLines("0A1B2CMB.csv")
-                   Assert.Equal(2, balance.Length)
-                   Dim row = balance(1).Split(","c)
-                   Assert.Equal(49, row.Length)
-                   Assert.Equal(Date.Today.ToString("MM/dd/yyyy"), row(0))
                End Sub)
     End Sub
 
     <Fact>
-    Public Sub WateringRunSendsPrograms()
+    Public Sub InstalledRainGaugeReplacesTheDaysRainAndIsReset()
         Ui.Run(Sub()
                    WriteStations()
-                   Using answers As New Dialogs()
-                       RunAtRunTime("Port=/tmp/no-timer-here")
-                       File.WriteAllText("/tmp/answers.txt", answers.All)
+                   Using timer As New TimerStandIn("--tips", "300"), answers As New Dialogs()
+                       RunAtRunTime("Port=" & timer.Port, "RainGauge=1", "Interval=False", "Weekly=True")
+                       timer.WaitFor("reset rain gauge")
+                       Dim row = AppLines("weather.csv").Single().Split(","c)
+                       Assert.Equal(3D, CDec(row(2)))
+                       Assert.Equal(2.36D, CDec(row(3)))
+                       Assert.Equal(2.36D, CDec(AppLines("0A1B2CMB.csv")(1).Split(","c)(3)))
+                       Assert.Equal("", answers.All)
                    End Using
-                   File.WriteAllLines("/tmp/mb.txt", AppLines("0A1B2CMB.csv"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DayWithoutWateringWritesTheDayAndSendsNothing()
+        Ui.Run(Sub()
+                   WriteStations()
+                   Using timer As New TimerStandIn(), answers As New Dialogs()
+                       RunAtRunTime("Port=" & timer.Port, "Interval=False", "Weekly=True")
+                       Pump(500)
+                       Assert.Equal({Yesterday & ",0.25,0.10,0.05,OK"}, AppLines("weather.csv"))
+                       Assert.Equal(49, AppLines("0A1B2CMB.csv")(1).Split(","c).Length)
+                       Assert.DoesNotContain(" got ", timer.Log)
+                       Assert.False(WaitWindowsOpen())
+                       Assert.Equal("", answers.All)
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GetWeatherNowUpdatesTheDayAndSendsPrograms()
+        Ui.Run(Sub()
+                   WriteStations()
+                   Using timer As New TimerStandIn(), answers As New Dialogs()
+                       WriteSystemSetup("Port=" & timer.Port, "WeatherProgram=" & Path.Combine(AppDir, "WeatherStandIn.exe"))
+                       AppForms.Main1.Show()
+                       AppForms.frmSystemSetup.btnWeatherAccess.PerformClick()
+                       timer.WaitFor("wrote program C")
+                       Assert.Equal({Yesterday & ",0.25,0.10,0.05,OK"}, AppLines("weather.csv"))
+                       Dim row = AppLines("0A1B2CMB.csv")(1).Split(","c)
+                       Assert.Equal(49, row.Length)
+                       Assert.Equal(Date.Today.ToString("MM/dd/yyyy"), row(0))
+                       Assert.Equal(0.05D, CDec(row(3)))
+                       Assert.Equal("", answers.All)
+                   End Using
                End Sub)
     End Sub
 End Class
