@@ -52,7 +52,7 @@ Partial Class RainGauge
         Me.Label_EFRUnits.Name = "Label_EFRUnits"
         Me.Label_EFRUnits.Size = New System.Drawing.Size(39, 13)
         Me.Label_EFRUnits.TabIndex = 88
-        Me.Label_EFRUnits.Text = "Label4"
+        Me.Label_EFRUnits.Text = "inches"
         '
         'TextBox_EffectiveRain
         '
@@ -78,7 +78,7 @@ Partial Class RainGauge
         Me.Label_RFUnits.Name = "Label_RFUnits"
         Me.Label_RFUnits.Size = New System.Drawing.Size(39, 13)
         Me.Label_RFUnits.TabIndex = 85
-        Me.Label_RFUnits.Text = "Label4"
+        Me.Label_RFUnits.Text = "inches"
         '
         'TextBox_Rainfall
         '

@@ -13,7 +13,10 @@ Partial Public Class frmSystemSetup
     Dim rainfall1 As Decimal
     Dim effectiverain1 As Decimal
     ''' <summary>
-    ''' Results are kept only in rainfall1 and effectiverain1. Nothing is returned.
+    ''' Reads the tip count from the timer and shows it in RainGauge with the rainfall and effective
+    ''' rain worked out from this page's rain settings, in inches; the two are also kept in
+    ''' rainfall1 and effectiverain1. With no reply or on an error it says so and RainGauge is not
+    ''' shown.
     ''' </summary>
     Public Sub GetRainGaugeData()
         Dim path As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location)
@@ -23,6 +26,7 @@ Partial Public Class frmSystemSetup
         XMLreader = XmlReader.Create(path & "\SystemSetup.xml", New XmlReaderSettings())
         Dim dts As DataSet = New DataSet
         dts.ReadXml(XMLreader)
+        XMLreader.Close()
         ' Item 4 of the first row of SystemSetup.xml holds the unit code as hex text, and item 5
         ' holds the serial port name.
         Dim tempvar As String = dts.Tables(0).Rows(0).Item(4)
@@ -100,7 +104,10 @@ Partial Public Class frmSystemSetup
             'now do effective rainfall
             effectiveRain1 = (Rainfall1 - tippingAdjustment) * (rateEffective / 100)
             If effectiveRain1 < 0 Then effectiveRain1 = 0 'zero out any negative effective rain
-
+            RainGauge.TextBox_Tips.Text = numberOfTips
+            RainGauge.TextBox_Rainfall.Text = Format(rainfall1, "0.00")
+            RainGauge.TextBox_EffectiveRain.Text = Format(effectiverain1, "0.00")
+            RainGauge.Show()
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Serial Port Read Error")
