@@ -102,6 +102,27 @@ Public Class TimerSetupTests
     End Sub
 
     <Fact>
+    Public Sub ReadTimerStatusShowsTipsRainfallAndEffectiveRainForTheTipsTheTimerHolds()
+        Ui.Run(Sub()
+                   Using timer As New TimerStandIn("--tips", "300")
+                       WriteSystemSetup("Port=" & timer.Port, "BucketCapacity=0.01", "Threshold=0.05", "EffectiveRate=80")
+                       Using answers As New Dialogs()
+                           OpenPage().btnReadTimerStatus.PerformClick()
+                           Assert.Equal("", answers.All)
+                       End Using
+                       Dim results = AppForms.RainGauge
+                       Assert.True(results.Visible)
+                       Assert.Equal("300", results.TextBox_Tips.Text)
+                       Assert.Equal("3.00", results.TextBox_Rainfall.Text)
+                       Assert.Equal("2.36", results.TextBox_EffectiveRain.Text)
+                       Assert.Equal("inches", results.Label_RFUnits.Text)
+                       Assert.DoesNotContain(Application.OpenForms.Cast(Of Form)(), Function(f) TypeOf f Is frmReadRainGauge)
+                       Assert.Contains("read rain gauge: 300 tips", timer.Log)
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ReadTimerStatusReportsWhenNoTimerAnswersAndShowsNoResults()
         Ui.Run(Sub()
                    WriteSystemSetup("Port=/tmp/no-such-et-port")
