@@ -3,15 +3,8 @@ Imports WindowsApplication1
 ''' <summary>The Timer Setup page and the four buttons on it, through Main1 as the program starts it.</summary>
 Public Class TimerSetupTests
 
-    ''' <summary>
-    ''' Shows Main1 on the Timer Setup page and returns the page. The pointer is parked in the
-    ''' screen's corner first: a Main1 started minimised by an earlier test leaves an X window under
-    ''' the pointer after it is disposed, and Mono ends every open form and message box when that
-    ''' window's mouse events reach the disposed form.
-    ''' </summary>
+    ''' <summary>Shows Main1 on the Timer Setup page and returns the page.</summary>
     Private Shared Function OpenPage() As frmTimerSetup
-        Cursor.Position = New Drawing.Point(1279, 1023)
-        Pump(100)
         AppForms.Main1.Show()
         AppForms.Main1.btnTimerSetup.PerformClick()
         Return AppForms.frmTimerSetup
@@ -178,6 +171,25 @@ Public Class TimerSetupTests
                            Assert.Equal(page.txtStationName1.Text, XmlItem("TimerSetup.xml", 0))
                            Assert.Equal("100", XmlItem("TimerSetup.xml", 120))
                            Assert.Equal(5, page.cbKs1.Items.Count)
+                       End Sub)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LoadKsDataReloadsTheKsListsFromKsXml()
+        Ui.Run(Sub()
+                   WriteSystemSetup()
+                   KeepingFile("ks.xml",
+                       Sub()
+                           Dim page = OpenPage()
+                           Dim ds As New DataSet
+                           ds.ReadXml(Path.Combine(AppDir, "ks.xml"))
+                           ds.Tables(0).Rows.Add("Vegetables", 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5)
+                           ds.WriteXml(Path.Combine(AppDir, "ks.xml"))
+                           ' The button is hidden: its Click is raised as the button would raise it.
+                           GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
+                               Invoke(page.btnTestKsLoad, {EventArgs.Empty})
+                           Assert.Contains("Vegetables", page.cbKs8.Items.Cast(Of Object).Select(Function(o) CStr(o)))
                        End Sub)
                End Sub)
     End Sub
