@@ -4,7 +4,7 @@ Imports ZedGraph
 Public Class Form2
 
     Dim dataTbl As DataTable = New DataTable()
-    Dim filePath = Application.StartupPath & "\\" & "weather.csv"
+    Dim filePath = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location) & "\\" & "weather.csv"
 
     Dim dspEt As DataSourcePointList
     Dim dspRainfall As DataSourcePointList
@@ -47,12 +47,12 @@ Public Class Form2
 
         ' Only the four bound columns are shown, and the Code column stays hidden.
         grdData.AutoGenerateColumns = False
-        grdData.DataSource = dataTbl
 
         DateCol.DataPropertyName = "Date"
         ETCol.DataPropertyName = "ET"
         RainfallCol.DataPropertyName = "Rainfall"
         EffectiveRainfallCol.DataPropertyName = "EffRainfall"
+        grdData.DataSource = dataTbl
 
     End Sub
 
@@ -76,7 +76,7 @@ Public Class Form2
         weatherGraph.GraphPane.XAxis.Type = ZedGraph.AxisType.Date
         weatherGraph.GraphPane.XAxis.Title.Text = "Time (date)"
 
-        weatherGraph.GraphPane.BarSettings.Type = ZedGraph.BarType.Overlay
+        weatherGraph.GraphPane.BarSettings.Type = ZedGraph.BarType.SortedOverlay
 
 
         ' Add empty curves

@@ -66,13 +66,13 @@ Partial Public Class Form3
 
     Private Sub PrepareGrid()
         grdData.AutoGenerateColumns = False
-        grdData.DataSource = dataTbl
         DateCol.DataPropertyName = "Date"
         EffectiveRainfallCol.DataPropertyName = "EffRainfall"
         PWRCol.DataPropertyName = "PWR"
         IrrCol.DataPropertyName = "IRR"
         CSWSCol.DataPropertyName = "CSWS"
         WaterUsedCol.DataPropertyName = "Gals"
+        grdData.DataSource = dataTbl
     End Sub
 
     Private Sub PrepareGraph()
