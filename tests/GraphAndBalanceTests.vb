@@ -34,31 +34,11 @@ Public Class GraphAndBalanceTests
         Return Application.OpenForms.OfType(Of T)().Single()
     End Function
 
-    ''' <summary>
-    ''' Ui.Run, but drops the ObjectDisposedException of a mouse message that Mono still delivers to
-    ''' an earlier test's disposed window; unhandled, Mono calls Application.Exit and closes this
-    ''' test's forms. Any other exception from a message handler fails the test.
-    ''' </summary>
-    Private Shared Sub Run(ByVal body As Action)
-        Dim stale As Threading.ThreadExceptionEventHandler =
-            Sub(o, e)
-                If Not TypeOf e.Exception Is ObjectDisposedException Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(e.Exception).Throw()
-            End Sub
-        Ui.Run(Sub()
-                   AddHandler Application.ThreadException, stale
-                   Try
-                       body()
-                   Finally
-                       RemoveHandler Application.ThreadException, stale
-                   End Try
-               End Sub)
-    End Sub
-
     <Fact>
     Public Sub MoistureBalancePageShowsTheLastRowAndUpdateWritesAMovedTrackBar()
         Dim original = File.ReadAllText(Path.Combine(AppDir, "TimerSetup.xml"))
         Try
-            Run(Sub()
+            Ui.Run(Sub()
                     WriteAppFile("TEST6MB.csv", MbRow(#6/1/2024#, 0) & vbCrLf & MbRow(#6/2/2024#, 1) & vbCrLf)
                     Dim page = ShowBalancePage()
                     Assert.Equal("Lawn 3", page.LabelStn3.Text)
@@ -90,7 +70,7 @@ Public Class GraphAndBalanceTests
     Public Sub UpdateSeedsAMissingMoistureBalanceFileDatedYesterday()
         Dim original = File.ReadAllText(Path.Combine(AppDir, "TimerSetup.xml"))
         Try
-            Run(Sub()
+            Ui.Run(Sub()
                     DeleteAppFile("TEST6MB.csv")
                     Dim page = ShowBalancePage()
                     Assert.Equal("1.22", page.txtCSWS2.Text)
@@ -110,7 +90,7 @@ Public Class GraphAndBalanceTests
 
     <Fact>
     Public Sub WeatherGraphTotalsARangeAndDrawsBothRainBars()
-        Run(Sub()
+        Ui.Run(Sub()
                 WriteAppFile("weather.csv", "06/01/2024,0.20,0.00,0.00,0" & vbCrLf & "06/02/2024,0.21,0.50,0.36,0" & vbCrLf &
                              "06/03/2024,0.22,1.00,0.76,0" & vbCrLf & "06/04/2024,0.23,0.10,0.04,0" & vbCrLf & "06/05/2024,0.24,2.00,1.56,0" & vbCrLf)
                 Dim graph = OpenGraph(Of Form2)(True)
@@ -137,7 +117,7 @@ Public Class GraphAndBalanceTests
 
     <Fact>
     Public Sub WeatherGraphSaysWhenTheStartIsAfterTheEndOrTheFileIsMissing()
-        Run(Sub()
+        Ui.Run(Sub()
                 DeleteAppFile("weather.csv")
                 Dim graph = OpenGraph(Of Form2)(True)
                 Using answers As New Dialogs()
@@ -153,7 +133,7 @@ Public Class GraphAndBalanceTests
 
     <Fact>
     Public Sub MoistureGraphTotalsAStationOverARangeWithOwnValueTooltips()
-        Run(Sub()
+        Ui.Run(Sub()
                 WriteAppFile("TEST6MB.csv", String.Join(vbCrLf, Enumerable.Range(0, 4).Select(Function(v) MbRow(#6/1/2024#.AddDays(v), v))))
                 Dim graph = OpenGraph(Of Form3)(False)
                 graph.numStation.Value = 2

@@ -18,6 +18,12 @@ Friend Module Ui
                                     job()
                                 Next
                             End Sub)
+        AddHandler Application.ThreadException,
+            Sub(sender, e)
+                ' Mono can deliver a mouse message to an earlier test's disposed window; unhandled, it
+                ' calls Application.Exit and closes this test's forms. Any other exception fails the test.
+                If Not TypeOf e.Exception Is ObjectDisposedException Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(e.Exception).Throw()
+            End Sub
         t.IsBackground = True
         t.SetApartmentState(ApartmentState.STA)
         t.Start()
