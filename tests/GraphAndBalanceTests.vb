@@ -36,9 +36,7 @@ Public Class GraphAndBalanceTests
 
     <Fact>
     Public Sub MoistureBalancePageShowsTheLastRowAndUpdateWritesAMovedTrackBar()
-        Dim original = File.ReadAllText(Path.Combine(AppDir, "TimerSetup.xml"))
-        Try
-            Ui.Run(Sub()
+        Ui.Run(Sub() KeepingFile("TimerSetup.xml", Sub()
                     WriteAppFile("TEST6MB.csv", MbRow(#6/1/2024#, 0) & vbCrLf & MbRow(#6/2/2024#, 1) & vbCrLf)
                     Dim page = ShowBalancePage()
                     Assert.Equal("Lawn 3", page.LabelStn3.Text)
@@ -60,17 +58,12 @@ Public Class GraphAndBalanceTests
                     Dim lines = File.ReadAllLines(Path.Combine(AppDir, "TEST6MB.csv"))
                     Assert.Equal(MbRow(#6/1/2024#, 0), lines(0))
                     Assert.Equal({"1.1", "1.8", "1.2"}, {10, 15, 20}.Select(Function(k) lines(1).Split(","c)(k)))
-                End Sub)
-        Finally
-            File.WriteAllText(Path.Combine(AppDir, "TimerSetup.xml"), original)
-        End Try
+                End Sub))
     End Sub
 
     <Fact>
     Public Sub UpdateSeedsAMissingMoistureBalanceFileDatedYesterday()
-        Dim original = File.ReadAllText(Path.Combine(AppDir, "TimerSetup.xml"))
-        Try
-            Ui.Run(Sub()
+        Ui.Run(Sub() KeepingFile("TimerSetup.xml", Sub()
                     DeleteAppFile("TEST6MB.csv")
                     Dim page = ShowBalancePage()
                     Assert.Equal("1.22", page.txtCSWS2.Text)
@@ -82,10 +75,7 @@ Public Class GraphAndBalanceTests
                     Assert.Equal(49, fields.Length)
                     Assert.Equal(Date.Today.AddDays(-1).ToString("MM/dd/yyyy", Us), fields(0))
                     Assert.Equal("1.22", fields(10))
-                End Sub)
-        Finally
-            File.WriteAllText(Path.Combine(AppDir, "TimerSetup.xml"), original)
-        End Try
+                End Sub))
     End Sub
 
     <Fact>

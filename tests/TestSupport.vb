@@ -97,6 +97,16 @@ Friend Module Ui
     Public Sub DeleteAppFile(ByVal name As String)
         File.Delete(Path.Combine(AppDir, name))
     End Sub
+
+    ''' <summary>Runs body and puts the program's file back as it was.</summary>
+    Public Sub KeepingFile(ByVal name As String, ByVal body As Action)
+        Dim kept = File.ReadAllBytes(Path.Combine(AppDir, name))
+        Try
+            body()
+        Finally
+            File.WriteAllBytes(Path.Combine(AppDir, name), kept)
+        End Try
+    End Sub
 End Module
 
 ''' <summary>

@@ -10,16 +10,6 @@ Public Class TimerSetupTests
         Return AppForms.frmTimerSetup
     End Function
 
-    ''' <summary>Runs body and puts the shared data file back as it was.</summary>
-    Private Shared Sub KeepingFile(ByVal name As String, ByVal body As Action)
-        Dim kept = File.ReadAllBytes(Path.Combine(AppDir, name))
-        Try
-            body()
-        Finally
-            File.WriteAllBytes(Path.Combine(AppDir, name), kept)
-        End Try
-    End Sub
-
     <Fact>
     Public Sub EditKsValuesOpensTheEditorAndANewSpeciesSavedThereIsInKsXml()
         Ui.Run(Sub()
