@@ -2,6 +2,8 @@ Imports System.IO
 Imports System.Reflection
 Public Class Main1
 
+    Private WithEvents AutoRunTimer As New Timer With {.Interval = 1}
+
     ''' <summary>
     ''' Appends one timestamped line to ET_Log.txt, next to the running assembly. If the file cannot
     ''' be opened, the exception reaches the caller.
@@ -203,14 +205,25 @@ Public Class Main1
             SplitContainer1.Panel2.Controls.Clear()
             SplitContainer1.Panel2.Controls.Add(frmAbout.Panel1)
 
-            ' ShowInTaskbar comes first: under Mono, changing it on a window already minimised
-            ' during Load recreates the handle and never returns.
-            Me.ShowInTaskbar = False
-            Me.WindowState = FormWindowState.Minimized
             TaskBarIcon.Visible = True
 
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' The AutoRun start minimises the window at the timer's first tick after it is shown: under
+    ''' Mono a window manager ignores a minimise made before the window is mapped. Shown comes once,
+    ''' where Load comes again each time ShowInTaskbar recreates the window.
+    ''' </summary>
+    Private Sub Main1_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        AutoRunTimer.Enabled = My.Settings.AutoRun
+    End Sub
+
+    Private Sub AutoRunTimer_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles AutoRunTimer.Tick
+        AutoRunTimer.Enabled = False
+        Me.WindowState = FormWindowState.Minimized
+        Me.ShowInTaskbar = False
     End Sub
 
     Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing

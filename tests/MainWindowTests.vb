@@ -27,21 +27,57 @@ Public Class MainWindowTests
                End Sub)
     End Sub
 
+    ''' <summary>The WM_STATE of each window titled ET Basic that the desktop's window manager keeps.</summary>
+    Private Shared Function DesktopStates() As String()
+        Return Xprop("-root _NET_CLIENT_LIST").Split("#"c).Last().Split(","c).
+            Select(Function(id) Xprop("-id " & id.Trim() & " WM_NAME WM_STATE")).
+            Where(Function(p) p.Contains("""ET Basic""")).
+            Select(Function(p) Text.RegularExpressions.Regex.Match(p, "window state: (\w+)").Groups(1).Value).ToArray()
+    End Function
+
+    Private Shared Function Xprop(ByVal args As String) As String
+        Using p = Process.Start(New ProcessStartInfo("xprop", args) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Return p.StandardOutput.ReadToEnd()
+        End Using
+    End Function
+
+    ''' <summary>On a desktop as a user has it: icewm, Debian's, manages the windows and holds the tray.</summary>
     <Fact>
-    Public Sub AutoRunStartsMinimisedOnTheAboutPage()
+    Public Sub AutoRunStartsMinimisedOnTheAboutPageAndTrayOpenBringsItBack()
         Ui.Run(Sub()
                    WriteSystemSetup()
                    WindowsApplication1.My.MySettings.Default.AutoRun = True
+                   Dim icewm = Process.Start(New ProcessStartInfo("icewm") With {.UseShellExecute = False})
+                   Dim main = AppForms.Main1
                    Try
-                       Dim main = AppForms.Main1
+                       Dim stopAt = DateTime.Now.AddSeconds(10)
+                       While Not Xprop("-root _NET_SUPPORTING_WM_CHECK").Contains("window id") AndAlso DateTime.Now < stopAt
+                           Pump(100)
+                       End While
                        main.Show()
-                       Pump(200)
+                       Pump(1500)
                        Assert.Same(AppForms.frmAbout.Panel1, PageShown(main))
                        Assert.False(main.ShowInTaskbar)
+                       Assert.True(main.TaskBarIcon.Visible)
                        Assert.Contains("ET Basic", AppForms.frmAbout.lblName.Text)
                        Assert.StartsWith("Version ", AppForms.frmAbout.lblVersion.Text)
+                       Assert.Equal({"Iconic"}, DesktopStates())
+
+                       ' A click on the tray menu's Open item raises the menu's ItemClicked, then the item's Click.
+                       GetType(ToolStrip).GetMethod("OnItemClicked", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
+                           Invoke(main.TaskBarMenu, {New ToolStripItemClickedEventArgs(main.mnuOpen)})
+                       main.mnuOpen.PerformClick()
+                       Pump(1500)
+                       Assert.Equal({"Normal"}, DesktopStates())
+                       Assert.True(main.ShowInTaskbar)
+                       Assert.Same(AppForms.frmSystemSetup.Panel1, PageShown(main))
                    Finally
                        WindowsApplication1.My.MySettings.Default.AutoRun = False
+                       ' Under Mono the tray icon is not among the form's components, so the form's Dispose leaves
+                       ' it in icewm's tray, where its finalizer would wait forever for the test thread.
+                       main.TaskBarIcon.Dispose()
+                       icewm.Kill()
+                       icewm.WaitForExit()
                    End Try
                End Sub)
     End Sub

@@ -83,9 +83,6 @@ Friend Module Ui
         For Each p In GetType(WindowsApplication1.My.MyProject.MyForms).GetProperties()
             If GetType(Form).IsAssignableFrom(p.PropertyType) Then p.SetValue(AppForms, Nothing)
         Next
-        ' A form minimised during Load (Main1's AutoRun start) leaves its X window behind under Mono;
-        ' parking the pointer in the corner keeps that window's mouse events from ending every form.
-        Cursor.Position = New Drawing.Point(1279, 1023)
         Application.DoEvents()
     End Sub
 
