@@ -260,6 +260,11 @@ Public Class Main1
             Me.ShowInTaskbar = False
             TaskBarIcon.Visible = True
 
+        Else
+            ' Under Mono the tray icon is not among the form's components, so it is disposed here,
+            ' where the form really closes; left in a desktop's tray, its finalizer stops the
+            ' program from ending.
+            TaskBarIcon.Dispose()
         End If
     End Sub
 
@@ -276,6 +281,7 @@ Public Class Main1
             Me.WindowState = FormWindowState.Normal
             Me.ShowInTaskbar = True
         ElseIf e.ClickedItem.Name = mnuClose.Name Then
+            TaskBarIcon.Dispose()
             Application.Exit()
         End If
     End Sub

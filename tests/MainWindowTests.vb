@@ -121,12 +121,16 @@ Public Class MainWindowTests
                    Assert.False(main.ShowInTaskbar)
                    Assert.True(main.TaskBarIcon.Visible)
                    Assert.Same(AppForms.frmAbout.Panel1, PageShown(main))
+                   ' A tray icon left undisposed keeps the program's process from ending on a desktop.
+                   Dim iconDisposed = False
+                   AddHandler main.TaskBarIcon.Disposed, Sub() iconDisposed = True
                    Using answers As New Dialogs("No")
                        main.Close()
                        Pump(200)
                        Assert.Contains("leave the application running", answers.All)
                    End Using
                    Assert.True(main.IsDisposed)
+                   Assert.True(iconDisposed)
                End Sub)
     End Sub
 
