@@ -41,6 +41,7 @@ Partial Public Class frmSystemSetup
         SystemSetupDataset = New DataSet
 
         SystemSetupDataset.ReadXml(reader)
+        reader.Close()
 
         ' The timer ID used here comes from the fifth column of the first row of the first table
         ' in SystemSetup.xml, and it replaces the value passed in. It must hold at least six hex
@@ -346,9 +347,6 @@ Partial Public Class frmSystemSetup
             MessageBox.Show(Ex.Message, "ERROR: Writing Program C to timer")
             If Not (TimerComm Is Nothing) AndAlso TimerComm.IsOpen Then TimerComm.Close()
         End Try
-
-        ' The XML reader stays open through all four writes and is closed only here.
-        reader.Close()
 
     End Sub
 

@@ -23,17 +23,17 @@ Partial Public Class frmSystemSetup
         Dim serial1 As New System.IO.Ports.SerialPort
         Dim unitcode(3) As Byte
         Dim XMLreader As XmlReader
-        XMLreader = XmlReader.Create(path & "\SystemSetup.xml", New XmlReaderSettings())
-        Dim dts As DataSet = New DataSet
-        dts.ReadXml(XMLreader)
-        XMLreader.Close()
-        ' Item 4 of the first row of SystemSetup.xml holds the unit code as hex text, and item 5
-        ' holds the serial port name.
-        Dim tempvar As String = dts.Tables(0).Rows(0).Item(4)
-        Dim pname As Object
-        pname = dts.Tables(0).Rows(0).Item(5)
-        serial1.PortName = Convert.ToString(pname)
         Try
+            XMLreader = XmlReader.Create(path & "\SystemSetup.xml", New XmlReaderSettings())
+            Dim dts As DataSet = New DataSet
+            dts.ReadXml(XMLreader)
+            XMLreader.Close()
+            ' Item 4 of the first row of SystemSetup.xml holds the unit code as hex text, and
+            ' item 5 holds the serial port name.
+            Dim tempvar As String = dts.Tables(0).Rows(0).Item(4)
+            Dim pname As Object
+            pname = dts.Tables(0).Rows(0).Item(5)
+            serial1.PortName = Convert.ToString(pname)
             ' The first six hex characters become the three unit-code bytes. A shorter or non-hex
             ' value throws, and the catch block handles it.
             unitcode(0) = Convert.ToInt32(tempvar.Substring(0, 2), 16)
@@ -110,6 +110,7 @@ Partial Public Class frmSystemSetup
             RainGauge.Show()
 
         Catch ex As Exception
+            Cursor = Cursors.Default
             MessageBox.Show(ex.Message, "Serial Port Read Error")
             ' The port may already be closed if the failure came after a Close call, so it is only
             ' closed while still open.
@@ -246,6 +247,9 @@ Partial Public Class frmSystemSetup
         Catch ex As Exception
             XMLreader.Close()
             MessageBox.Show(ex.Message, "Serial Port write Error")
+            If serial1.IsOpen Then
+                serial1.Close()
+            End If
         End Try
     End Sub
 
@@ -270,9 +274,9 @@ Partial Public Class frmSystemSetup
             unitcode(2) = Convert.ToInt32(tempvar.Substring(4, 2), 16)
 
         Catch ex As Exception
-            ' A bad unit code is only logged here. The frames below are still sent, with the unit
-            ' bytes left at 0.
+            ' A bad unit code is logged here, and no frame is sent.
             Main1.WriteLogFile(" ERROR: " & ex.Message)
+            Exit Sub
         End Try
 
 

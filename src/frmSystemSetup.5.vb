@@ -99,11 +99,14 @@ Partial Public Class frmSystemSetup
             InitializeWeatherDataCollection.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
             InitializeWeatherDataCollection.Start()
             ' Waiting here means the weather application has finished before data.txt is read.
-            ' If the start fails, the error is only logged and data.txt is read as it stands.
+            ' If the start fails, the error is logged and the run ends without reading data.txt.
             InitializeWeatherDataCollection.WaitForExit()
             InitializeWeatherDataCollection.Close()
         Catch ex As Exception
             Main1.WriteLogFile(" ERROR: " & ex.Message)
+            XmlReader2.Close()
+            MessageForm.Close()
+            Return
         End Try
         Main1.WriteLogFile("Got weather data from weather application")
 
@@ -628,10 +631,14 @@ Partial Public Class frmSystemSetup
 
         x = 0
         Do While x <= 7
-            ' Runs for all eight stations, enabled or not, so a zero cycdiff anywhere throws
-            ' DivideByZeroException. Example: mad 0.5 at 1.54 per hour gives about 19.5
-            ' minutes.
-            tapplyrt(x) = (mad(x + 1) / cycdiff(x + 1)) * 60
+            ' Runs for all eight stations, enabled or not; a zero cycdiff, as from a zero flow
+            ' on an unused station, gives 0. Example: mad 0.5 at 1.54 per hour gives about
+            ' 19.5 minutes.
+            If cycdiff(x + 1) = 0 Then
+                tapplyrt(x) = 0
+            Else
+                tapplyrt(x) = (mad(x + 1) / cycdiff(x + 1)) * 60
+            End If
             x = x + 1
         Loop
 

@@ -60,10 +60,13 @@ Partial Public Class frmSystemSetup
             Dim strGauge As String = TextBox1.Text
             Try
                 ' Starts the program named in TextBox1 with the argument " i" and waits for it to
-                ' leave data.txt. A failure shows a message and the method still reads data.txt.
+                ' leave data.txt. A failure shows a message and the method ends without reading
+                ' data.txt.
                 Process.Start(strGauge, " i").WaitForExit()
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
+                reader.Close()
+                Exit Sub
             End Try
 
             Dim rdrGauge As StreamReader
@@ -181,9 +184,9 @@ Partial Public Class frmSystemSetup
             value = sr2.ReadToEnd()
             Dim newline(0) As String
             newline(0) = System.Environment.NewLine
-            ' Every line, including the last, must have at least as many comma fields as the
-            ' first, because the column count comes from the first line.
-            Dim strRecord As String() = value.Split(newline, StringSplitOptions.None)
+            ' Every line must have at least as many comma fields as the first, because the column
+            ' count comes from the first line. Empty lines, as after a final newline, are dropped.
+            Dim strRecord As String() = value.Split(newline, StringSplitOptions.RemoveEmptyEntries)
             Dim intArraySize1 As Long
             intArraySize1 = UBound(strRecord, 1)
 
@@ -332,6 +335,9 @@ Partial Public Class frmSystemSetup
             'find the crop coefs
             Dim cntr As Integer
             Dim cntr2 As Integer
+            ' With no matching soil name, station 1 takes the first soil entry and a later
+            ' station the previous station's, as the daily run does.
+            intY = 0
             For cntr = 1 To 8
                 ' Soil entries are comma lists in columns 0 to 6 of SoilTypes.xml. Field 0 is the
                 ' name matched against items 72 to 79, field 1 feeds doubSunExp, field 2 the set
@@ -594,8 +600,12 @@ Partial Public Class frmSystemSetup
             Dim intGravity(8) As Decimal
             For intCheckOdd = 0 To 7
                 ' Soak time in minutes, checked below against the gap between cycles. Example: 0.5
-                ' / 9.625 × 60 ≈ 3.1.
-                intGravity(intCheckOdd) = (doubSunExp(intCheckOdd + 1) / doubWater(intCheckOdd + 1)) * 60
+                ' / 9.625 × 60 ≈ 3.1. A zero rate, as from a zero flow on an unused zone, gives 0.
+                If doubWater(intCheckOdd + 1) = 0 Then
+                    intGravity(intCheckOdd) = 0
+                Else
+                    intGravity(intCheckOdd) = (doubSunExp(intCheckOdd + 1) / doubWater(intCheckOdd + 1)) * 60
+                End If
             Next
 
             For intCheckOdd = 0 To 7

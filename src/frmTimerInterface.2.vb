@@ -113,15 +113,15 @@ Partial Public Class frmTimerInterface
         Dim index As Integer
         Dim UnitNoLocal As String
 
-        Dim xmlSetup As XmlReader = XmlReader.Create(startDirectory & "\" & "SystemSetup.xml", New XmlReaderSettings())
-        dsSetup = New DataSet()
-        dsSetup.ReadXml(xmlSetup)
-        xmlSetup.Close()
-
-        ' Get settings out of dataset
-        UnitNoLocal = dsSetup.Tables(0).Rows(0).Item(4)
-        spInterface.PortName = Convert.ToString(dsSetup.Tables(0).Rows(0).Item(5))
         Try
+            Dim xmlSetup As XmlReader = XmlReader.Create(startDirectory & "\" & "SystemSetup.xml", New XmlReaderSettings())
+            dsSetup = New DataSet()
+            dsSetup.ReadXml(xmlSetup)
+            xmlSetup.Close()
+
+            ' Get settings out of dataset
+            UnitNoLocal = dsSetup.Tables(0).Rows(0).Item(4)
+            spInterface.PortName = Convert.ToString(dsSetup.Tables(0).Rows(0).Item(5))
             ' The unit number must have at least six hex characters, read as three address bytes,
             ' e.g. "0A1B2C" gives &H0A, &H1B, &H2C. A shorter string throws and is reported by the
             ' Catch below.

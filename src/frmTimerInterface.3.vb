@@ -24,14 +24,14 @@ Partial Public Class frmTimerInterface
         Dim TimerDateTime As DateTime
 
         ' We want to read in the ID so we know what board/pump we are interested in from system setup file
-        sysSetup_reader = System.Xml.XmlReader.Create(strProgramPath & "\SystemSetup.xml", New XmlReaderSettings())
-        sysSetup.ReadXml(sysSetup_reader)
-        sysSetup_reader.Close()
-        ' Column 4 of the first setup row holds the board ID and column 5 holds the port name.
-        strIDDecimal = sysSetup.Tables(0).Rows(0).Item(4)
-        sp.PortName = Convert.ToString(sysSetup.Tables(0).Rows(0).Item(5))
-
         Try
+            sysSetup_reader = System.Xml.XmlReader.Create(strProgramPath & "\SystemSetup.xml", New XmlReaderSettings())
+            sysSetup.ReadXml(sysSetup_reader)
+            sysSetup_reader.Close()
+            ' Column 4 of the first setup row holds the board ID and column 5 holds the port name.
+            strIDDecimal = sysSetup.Tables(0).Rows(0).Item(4)
+            sp.PortName = Convert.ToString(sysSetup.Tables(0).Rows(0).Item(5))
+
             ' The ID is read as three hex pairs from its first six characters. A shorter or
             ' non-hex value throws and is reported by the Catch.
             myIDToSend(0) = Convert.ToInt32(strIDDecimal.Substring(0, 2), 16)
@@ -133,14 +133,14 @@ Partial Public Class frmTimerInterface
         'Month(6)
         'Year(7) 
         ' We want to read in the ID so we know what board/pump we are interested in from system setup file
-        sysSetup_reader = System.Xml.XmlReader.Create(strProgramPath & "\SystemSetup.xml", New XmlReaderSettings())
-        sysSetup.ReadXml(sysSetup_reader)
-        sysSetup_reader.Close()
-        strIDDecimal = sysSetup.Tables(0).Rows(0).Item(4)
-        sp.PortName = Convert.ToString(sysSetup.Tables(0).Rows(0).Item(5))
-        ' get date from application screen and format 
-
         Try
+            sysSetup_reader = System.Xml.XmlReader.Create(strProgramPath & "\SystemSetup.xml", New XmlReaderSettings())
+            sysSetup.ReadXml(sysSetup_reader)
+            sysSetup_reader.Close()
+            strIDDecimal = sysSetup.Tables(0).Rows(0).Item(4)
+            sp.PortName = Convert.ToString(sysSetup.Tables(0).Rows(0).Item(5))
+            ' get date from application screen and format 
+
             myIDToSend(0) = Convert.ToInt32(strIDDecimal.Substring(0, 2), 16)
             myIDToSend(1) = Convert.ToInt32(strIDDecimal.Substring(2, 2), 16)
             myIDToSend(2) = Convert.ToInt32(strIDDecimal.Substring(4, 2), 16)

@@ -77,12 +77,12 @@ Partial Public Class frmTimerInterface
         Dim spInterface As New SerialPort
         Dim UnitNoLocal As String
 
-        Dim xmlSetup As XmlReader = XmlReader.Create(startDirectory & "\" & "SystemSetup.xml", New XmlReaderSettings())
-        dsSetup.ReadXml(xmlSetup)
-        xmlSetup.Close()
-        UnitNoLocal = dsSetup.Tables(0).Rows(0).Item(4)
-        spInterface.PortName = Convert.ToString(dsSetup.Tables(0).Rows(0).Item(5))
         Try
+            Dim xmlSetup As XmlReader = XmlReader.Create(startDirectory & "\" & "SystemSetup.xml", New XmlReaderSettings())
+            dsSetup.ReadXml(xmlSetup)
+            xmlSetup.Close()
+            UnitNoLocal = dsSetup.Tables(0).Rows(0).Item(4)
+            spInterface.PortName = Convert.ToString(dsSetup.Tables(0).Rows(0).Item(5))
             Send(0) = Convert.ToInt32(UnitNoLocal.Substring(0, 2), 16)
             Send(1) = Convert.ToInt32(UnitNoLocal.Substring(2, 2), 16)
             Send(2) = Convert.ToInt32(UnitNoLocal.Substring(4, 2), 16)

@@ -26,6 +26,7 @@ Partial Public Class frmTimerSetup
         Dim soilDataSet As New DataSet()
         formDataSet.ReadXml(streaMdR)
         soilDataSet.ReadXml(streaMsOIlR)
+        streaMsOIlR.Close()
 
         ' A table with no rows throws here before any control is set.
         txtStationName1.Text = formDataSet.Tables(0).Rows(0).Item(0)
@@ -151,7 +152,9 @@ Partial Public Class frmTimerSetup
         If File.Exists(path & "\ks.csv") Then
             Dim kS_Text As StreamReader = File.OpenText(path & "\ks.csv")   'Open the file as a stream
             'Read the entire stream into an array for processing
-            Dim kS_Items As String() = kS_Text.ReadToEnd.Split(Environment.NewLine)
+            ' Lines may end in CR LF or LF, and empty lines, as after a final newline, are dropped.
+            Dim kS_Items As String() = kS_Text.ReadToEnd.Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries)
+            kS_Text.Close()
             ' UBound gives the last index, not the count. For example, three lines give rowCount =
             ' 2, and rows 0 to 2 are read, including the first line.
             Dim rowCount As Long = UBound(kS_Items)
@@ -169,7 +172,6 @@ Partial Public Class frmTimerSetup
             For row As Integer = 0 To rowCount
                 Dim node As String = kS_Items(row)
                 ' Each line must split into at least colCount + 1 fields, or itemTypes(i) throws.
-                ' A blank line, including one after the last record, splits into a single field.
                 itemTypes = node.Split(",")
                 For i As Integer = 0 To colCount
                     ksList(row, i) = itemTypes(i)

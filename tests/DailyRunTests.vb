@@ -32,7 +32,7 @@ Public Class DailyRunTests
 
     ''' <summary>Starts the program and fires the System Setup page's Timer1 at the page's run time.</summary>
     Private Shared Function RunAtRunTime(ParamArray setup() As String) As frmSystemSetup
-        WriteSystemSetup(setup.Concat({"WeatherProgram=" & Path.Combine(AppDir, "WeatherStandIn.exe")}).ToArray())
+        WriteSystemSetup({"WeatherProgram=" & Path.Combine(AppDir, "WeatherStandIn.exe")}.Concat(setup).ToArray())
         AppForms.Main1.Show()
         Dim page = AppForms.frmSystemSetup
         page.DateTimePicker1.Value = Date.Now
@@ -107,6 +107,69 @@ Public Class DailyRunTests
                        Assert.Equal("", answers.All)
                    End Using
                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AnUnusedStationWithNoFlowOrSoilIsScheduledByBothPaths()
+        Ui.Run(Sub()
+                   WriteStations()
+                   Dim setup = File.ReadAllText(Path.Combine(AppDir, "TimerSetup.xml"))
+                   WriteAppFile("TimerSetup.xml", setup.Replace("<ET1>1</ET1>", "<ET1>0</ET1>").Replace("<Flow1>8</Flow1>", "<Flow1>0</Flow1>").
+                                Replace("<SoilType1>Loam</SoilType1>", "<SoilType1></SoilType1>"))
+                   Dim seed = AppLines("0A1B2CMB.csv")
+                   Using timer As New TimerStandIn(), answers As New Dialogs()
+                       RunAtRunTime("Port=" & timer.Port)
+                       timer.WaitFor("wrote program C")
+                       Assert.Equal("", answers.All)
+                   End Using
+                   DeleteAppFile("weather.csv")
+                   File.WriteAllLines(Path.Combine(AppDir, "0A1B2CMB.csv"), seed)
+                   Using timer As New TimerStandIn(), answers As New Dialogs()
+                       WriteSystemSetup("Port=" & timer.Port, "WeatherProgram=" & Path.Combine(AppDir, "WeatherStandIn.exe"))
+                       AppForms.frmSystemSetup.btnWeatherAccess.PerformClick()
+                       timer.WaitFor("wrote program C")
+                       Assert.Equal("", answers.All)
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AWeatherProgramThatCannotStartLeavesTheDayUnwritten()
+        Ui.Run(Sub()
+                   WriteStations()
+                   WriteAppFile("data.txt", "01/02/2020,0.30,0.20,0.10,OK" & vbCrLf)
+                   Using answers As New Dialogs()
+                       RunAtRunTime("WeatherProgram=" & Path.Combine(AppDir, "NoSuchWeather.exe"))
+                       Pump(500)
+                       Assert.False(WaitWindowsOpen())
+                       AppForms.frmSystemSetup.btnWeatherAccess.PerformClick()
+                       Assert.Single(answers.Seen)
+                   End Using
+                   Assert.False(File.Exists(Path.Combine(AppDir, "weather.csv")))
+                   Assert.Single(AppLines("0A1B2CMB.csv"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub KsFileWithWindowsLineEndsAndAFinalNewlineIsReadByTheTimerSetupPageAndGetWeatherNow()
+        Ui.Run(Sub() KeepingFile("ks.csv", Sub()
+                   WriteStations()
+                   WriteAppFile("ks.csv", String.Join(vbCrLf, File.ReadAllLines(Path.Combine(AppDir, "ks.csv"))) & vbCrLf)
+                   Using timer As New TimerStandIn(), answers As New Dialogs()
+                       WriteSystemSetup("Port=" & timer.Port, "WeatherProgram=" & Path.Combine(AppDir, "WeatherStandIn.exe"))
+                       AppForms.Main1.Show()
+                       AppForms.Main1.btnTimerSetup.PerformClick()
+                       Dim page = AppForms.frmTimerSetup
+                       page.cbKs1.Items.Clear()
+                       ' The button is hidden: its Click is raised as the button would raise it.
+                       GetType(Button).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(page.btnLoadFormData, {EventArgs.Empty})
+                       Assert.Equal(5, page.cbKs1.Items.Count)
+                       Assert.Equal("Cool season turf", page.cbKs1.SelectedItem)
+                       AppForms.frmSystemSetup.btnWeatherAccess.PerformClick()
+                       timer.WaitFor("wrote program C")
+                       Assert.Equal("", answers.All)
+                   End Using
+               End Sub))
     End Sub
 
     <Fact>
