@@ -49,6 +49,7 @@ Public Class frmMoistureBalance
     Dim pCSWS7 As Decimal
     Dim pCSWS8 As Decimal
     Dim pCSWS(8) As Decimal
+    Dim stationToolTip As ToolTip
 
     Private Sub TrackBar1_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar1.Scroll
 
@@ -90,6 +91,8 @@ Public Class frmMoistureBalance
 
         dsTimers.ReadXml(xrTimers)
         dsSoilType.ReadXml(xrSoilType)
+        xrTimers.Close()
+        xrSoilType.Close()
 
         Dim pSoilType(8) As String
         Dim VA As Integer = 0
@@ -130,9 +133,8 @@ Public Class frmMoistureBalance
             ' Root depth per station comes from TimerSetup columns 16 to 23.
             pRootDZ(I) = dsTimers.Tables(0).Rows(0)(15 + I)
 
-            ' This loader reads element 1 of the soil entry as the per-depth factor.
-            ' UpDateMoistureBalanceForm reads element 7 instead.
-            pVolClassLookupTable(I) = pWhatSoil(I).Split(",").GetValue(1)
+            ' Element 7 of the soil entry is the per-depth factor, as in UpDateMoistureBalanceForm.
+            pVolClassLookupTable(I) = pWhatSoil(I).Split(",").GetValue(7)
 
             'This array can be replaced by pPAW()
             pPAW(I) = pVolClassLookupTable(I) * pRootDZ(I)
@@ -149,16 +151,16 @@ Public Class frmMoistureBalance
         txtPAW7.Text = Format(pPAW(7), "0.00")
         txtPAW8.Text = Format(pPAW(8), "0.00")
 
-        ' AD is PAW minus element 1 times PAW. With element 1 = 0.15 and root depth 12, PAW = 1.80
-        ' and AD = 1.80 - 0.27 = 1.53.
-        pAD(1) = pPAW(1) - (pWhatSoil(1).Split(",").GetValue(1) * (pPAW(1))) 'Get my soil's ALLOWABLE DEPLETION 
-        pAD(2) = pPAW(2) - (pWhatSoil(2).Split(",").GetValue(1) * (pPAW(2))) 'Get my soil's ALLOWABLE DEPLETION 
-        pAD(3) = pPAW(3) - (pWhatSoil(3).Split(",").GetValue(1) * (pPAW(3))) 'Get my soil's ALLOWABLE DEPLETION 
-        pAD(4) = pPAW(4) - (pWhatSoil(4).Split(",").GetValue(1) * (pPAW(4))) 'Get my soil's ALLOWABLE DEPLETION 
-        pAD(5) = pPAW(5) - (pWhatSoil(5).Split(",").GetValue(1) * (pPAW(5))) 'Get my soil's ALLOWABLE DEPLETION 
-        pAD(6) = pPAW(6) - (pWhatSoil(6).Split(",").GetValue(1) * (pPAW(6))) 'Get my soil's ALLOWABLE DEPLETION 
-        pAD(7) = pPAW(7) - (pWhatSoil(7).Split(",").GetValue(1) * (pPAW(7))) 'Get my soil's ALLOWABLE DEPLETION 
-        pAD(8) = pPAW(8) - (pWhatSoil(8).Split(",").GetValue(1) * (pPAW(8))) 'Get my soil's ALLOWABLE DEPLETION 
+        ' AD is PAW minus element 6 times PAW. With PAW 1.80 and element 6 = 0.5, AD = 1.80 - 0.90
+        ' = 0.90.
+        pAD(1) = pPAW(1) - (pWhatSoil(1).Split(",").GetValue(6) * (pPAW(1))) 'Get my soil's ALLOWABLE DEPLETION 
+        pAD(2) = pPAW(2) - (pWhatSoil(2).Split(",").GetValue(6) * (pPAW(2))) 'Get my soil's ALLOWABLE DEPLETION 
+        pAD(3) = pPAW(3) - (pWhatSoil(3).Split(",").GetValue(6) * (pPAW(3))) 'Get my soil's ALLOWABLE DEPLETION 
+        pAD(4) = pPAW(4) - (pWhatSoil(4).Split(",").GetValue(6) * (pPAW(4))) 'Get my soil's ALLOWABLE DEPLETION 
+        pAD(5) = pPAW(5) - (pWhatSoil(5).Split(",").GetValue(6) * (pPAW(5))) 'Get my soil's ALLOWABLE DEPLETION 
+        pAD(6) = pPAW(6) - (pWhatSoil(6).Split(",").GetValue(6) * (pPAW(6))) 'Get my soil's ALLOWABLE DEPLETION 
+        pAD(7) = pPAW(7) - (pWhatSoil(7).Split(",").GetValue(6) * (pPAW(7))) 'Get my soil's ALLOWABLE DEPLETION 
+        pAD(8) = pPAW(8) - (pWhatSoil(8).Split(",").GetValue(6) * (pPAW(8))) 'Get my soil's ALLOWABLE DEPLETION 
 
         txtAD1.Text = Format(pAD(1), "0.00")
         txtAD2.Text = Format(pAD(2), "0.00")
@@ -197,9 +199,12 @@ Public Class frmMoistureBalance
         TrackBar7.Maximum = pPAW(7) * 100
         TrackBar8.Maximum = pPAW(8) * 100
 
-        ' Here the CSV name comes from TimerSetup column 4. The save in Button1_Click uses
-        ' SystemSetup column 4, so both must hold the same name for a load to find what was saved.
-        Dim StnName As String = dsTimers.Tables(0).Rows(0)(4)
+        ' The CSV name comes from SystemSetup column 4, the name Button1_Click saves under.
+        Dim xrSystemSetup As XmlReader = XmlReader.Create(fPath & "\SystemSetup.xml", New XmlReaderSettings())
+        Dim dsSystemSetup As New DataSet()
+        dsSystemSetup.ReadXml(xrSystemSetup)
+        xrSystemSetup.Close()
+        Dim StnName As String = dsSystemSetup.Tables(0).Rows(0)(4)
         If System.IO.File.Exists(fPath & "\" & StnName & "MB.csv") Then
             MsgBox("There is a weather file")
             Dim aLine As String = ""
@@ -223,17 +228,26 @@ Public Class frmMoistureBalance
             ' indexing Columns(5) throws.
             Dim Columns As String() = Split(aLine, ",")
             '////////////Can convert the MBData into lines with the following//////////////////
-            TrackBar1.Value = Columns(5) * 100
-            TrackBar2.Value = Columns(10) * 100
+            ' Saved values above the new PAW are clamped to Maximum, as in UpDateMoistureBalanceForm.
+            TrackBar1.Value = Min(Columns(5) * 100, TrackBar1.Maximum)
+            TrackBar2.Value = Min(Columns(10) * 100, TrackBar2.Maximum)
 
-            TrackBar3.Value = Columns(15) * 100
-            TrackBar4.Value = Columns(20) * 100
+            TrackBar3.Value = Min(Columns(15) * 100, TrackBar3.Maximum)
+            TrackBar4.Value = Min(Columns(20) * 100, TrackBar4.Maximum)
 
-            TrackBar5.Value = Columns(25) * 100
-            TrackBar6.Value = Columns(30) * 100
+            TrackBar5.Value = Min(Columns(25) * 100, TrackBar5.Maximum)
+            TrackBar6.Value = Min(Columns(30) * 100, TrackBar6.Maximum)
 
-            TrackBar7.Value = Columns(35) * 100
-            TrackBar8.Value = Columns(40) * 100
+            TrackBar7.Value = Min(Columns(35) * 100, TrackBar7.Maximum)
+            TrackBar8.Value = Min(Columns(40) * 100, TrackBar8.Maximum)
+            txtCSWS1.Text = Format((TrackBar1.Value / 100), "0.00")
+            txtCSWS2.Text = Format((TrackBar2.Value / 100), "0.00")
+            txtCSWS3.Text = Format((TrackBar3.Value / 100), "0.00")
+            txtCSWS4.Text = Format((TrackBar4.Value / 100), "0.00")
+            txtCSWS5.Text = Format((TrackBar5.Value / 100), "0.00")
+            txtCSWS6.Text = Format((TrackBar6.Value / 100), "0.00")
+            txtCSWS7.Text = Format((TrackBar7.Value / 100), "0.00")
+            txtCSWS8.Text = Format((TrackBar8.Value / 100), "0.00")
             fileReader.Close()
         Else
 
@@ -287,6 +301,10 @@ Public Class frmMoistureBalance
         ' Places the AD label against the slider height: 280 minus 250 times AD/PAW. With AD half
         ' of PAW the result is 280 - 125 = 155. The label text is parsed back to a number here, so
         ' it must hold the formatted AD.
+        Dim height10 As Integer = 280 - ((250 * (txtAD1.Text / pPAW(1))))
+
+        txtAD1.Location = New Point(75, height10)
+
         Dim height15 As Integer = 280 - ((250 * (txtAD2.Text / pPAW(2))))
 
         txtAD2.Location = New Point(75, height15)
@@ -409,8 +427,7 @@ Public Class frmMoistureBalance
         '//////////Write Moisture Balance//////////
         Try
 
-            ' Any exception inside this Try is discarded. The success message and log entry below
-            ' run either way.
+            ' An exception inside this Try is shown and logged, and nothing is reported as updated.
             Dim aMoistureLine As String = ""
             Dim lineCount As Integer = 0
             Dim MyArrayList As ArrayList
@@ -478,7 +495,10 @@ Public Class frmMoistureBalance
                 oWrite.Close()
             End If
         Catch ex As Exception
-
+            xrSystemSetup.Close()
+            MessageBox.Show(ex.Message, "Error writing moisture balance file")
+            Main1.WriteLogFile(" ERROR: " + ex.Message)
+            Exit Sub
         End Try
         xrSystemSetup.Close()
 
@@ -652,7 +672,6 @@ Public Class frmMoistureBalance
         Dim pPAW(8) As Decimal
         Dim pAD(8) As Decimal
         Dim pAD1 As Decimal
-        Dim stationToolTip As ToolTip
         For I As Integer = 1 To 8
 
             ' Soil type per station is in TimerSetup columns 72 to 79, and root depth in columns
@@ -988,8 +1007,8 @@ Public Class frmMoistureBalance
         End If
 
         ' ''DEFINE MOUSEOVER TOOLTIPS
-        stationToolTip = Nothing
-        ' A new ToolTip is built on every call. Delays are in milliseconds.
+        If stationToolTip IsNot Nothing Then stationToolTip.Dispose()
+        ' The last call's ToolTip is disposed and a new one built. Delays are in milliseconds.
         stationToolTip = New ToolTip()
         stationToolTip.AutoPopDelay = 5000
         stationToolTip.InitialDelay = 250

@@ -62,6 +62,45 @@ Public Class GraphAndBalanceTests
     End Sub
 
     <Fact>
+    Public Sub HiddenLoadButtonShowsTheSavedBalanceAsThePageDoes()
+        Ui.Run(Sub() KeepingFile("TimerSetup.xml", Sub()
+                    ' Station 7's 2.05 and station 8's 2.10 are above the stations' PAW of 2.04.
+                    WriteAppFile("TEST6MB.csv", MbRow(#6/2/2024#, 1.7D) & vbCrLf)
+                    Dim page = ShowBalancePage()
+                    Dim shown = {page.txtPAW1.Text, page.txtAD1.Text, page.txtCSWS1.Text, page.txtCSWS8.Text}
+                    Dim adAt = page.txtAD1.Location
+                    page.txtAD1.Location = Drawing.Point.Empty
+                    page.txtCSWS1.Text = ""
+                    page.txtCSWS8.Text = ""
+                    Using answers As New Dialogs()
+                        ' The button is hidden: its Click is raised as the button would raise it.
+                        GetType(Button).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(page.btnFormLoad, {EventArgs.Empty})
+                        Assert.Contains("There is a weather file", answers.All)
+                    End Using
+                    Assert.Equal({"2.04", "1.22", "1.75", "2.04"}, shown)
+                    Assert.Equal(shown, {page.txtPAW1.Text, page.txtAD1.Text, page.txtCSWS1.Text, page.txtCSWS8.Text})
+                    Assert.Equal(204, page.TrackBar8.Value)
+                    Assert.Equal(adAt, page.txtAD1.Location)
+                    Assert.Equal(Drawing.Color.Green, page.txtCSWS1.ForeColor)
+                End Sub))
+    End Sub
+
+    <Fact>
+    Public Sub UpdateReportsAFileItCannotWriteInsteadOfUpdated()
+        Ui.Run(Sub() KeepingFile("TimerSetup.xml", Sub()
+                    DeleteAppFile("TEST6MB.csv")
+                    Dim page = ShowBalancePage()
+                    WriteAppFile("TEST6MB.csv", "06/02/2024,1.00,0.10" & vbCrLf)
+                    Using answers As New Dialogs()
+                        page.Button1.PerformClick()
+                        Assert.Contains("Error writing moisture balance file", answers.All)
+                        Assert.DoesNotContain("Updated", answers.All)
+                    End Using
+                    Assert.Equal("06/02/2024,1.00,0.10", File.ReadAllText(Path.Combine(AppDir, "TEST6MB.csv")).Trim())
+                End Sub))
+    End Sub
+
+    <Fact>
     Public Sub UpdateSeedsAMissingMoistureBalanceFileDatedYesterday()
         Ui.Run(Sub() KeepingFile("TimerSetup.xml", Sub()
                     DeleteAppFile("TEST6MB.csv")
