@@ -10,6 +10,7 @@ Public Class frmPlantSpecies
             Dim reader As System.Xml.XmlReader = System.Xml.XmlReader.Create(strFile + "\ks.xml", New System.Xml.XmlReaderSettings())
             Dim ds As New DataSet
             ds.ReadXml(reader)
+            reader.Close()
             DataGridView1.DataSource = ds 'bind the grid to the table in the dataSet
 
             ' The widths set for columns 1 to 12 assume the file's first table has at least
@@ -21,8 +22,6 @@ Public Class frmPlantSpecies
             Next
             ' The name column stays read-only because Add New matches species by this column.
             DataGridView1.Columns.Item(0).ReadOnly = True
-
-            reader.Close()
 
         Else
             MsgBox("No file found")
@@ -87,16 +86,17 @@ Public Class frmPlantSpecies
             Dim reader As System.Xml.XmlReader = System.Xml.XmlReader.Create(strFile + "\ks.xml", New System.Xml.XmlReaderSettings())
             Dim ds As New DataSet
             Dim dt As New DataTable
-            ' The table is read again from the file, so rebinding below drops any unsaved edits in
-            ' the grid.
             ds.ReadXml(reader)
-            dt = ds.Tables(0)
             reader.Close()
+            dt = ds.Tables(0)
+            ' The name check and the new row use the table the grid shows, so edits not yet saved
+            ' stay.
+            Dim shown As DataTable = If(DataGridView1.DataSource, dt)
 
             Dim searchStr As String = tbPlantSpieces.Text
-            Dim i As Integer = ds.Tables(0).Rows.Count
+            Dim i As Integer = shown.Rows.Count
             For index As Integer = 0 To i - 1
-                If searchStr = ds.Tables(0).Rows(index)(0) Then
+                If searchStr = shown.Rows(index)(0) Then
                     MsgBox("Your currently selected Plant Species is already in use." & vbCrLf & vbCrLf & "Please pick a different name.")
                     ds.Clear()
                     dt.Clear()
@@ -106,8 +106,8 @@ Public Class frmPlantSpecies
 
 
             ' All twelve months start at 0.5, and the row stays in memory until Save.
-            dt.Rows.Add(tbPlantSpieces.Text, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5)
-            DataGridView1.DataSource = dt
+            shown.Rows.Add(tbPlantSpieces.Text, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5)
+            DataGridView1.DataSource = shown
             DataGridView1.Refresh()
             MsgBox("You have to edit the monthly data for this new plant species." & vbCrLf & vbCrLf & "Then click save when finished.")
             Main1.WriteLogFile(" ERROR: ")

@@ -222,11 +222,11 @@ Partial Public Class frmTimerSetup
             ' in the order noted at the end of this line. Fields are identified only by position,
             ' so every row must keep the same count and order.
             .WriteElementString("Clay", "Clay, 0.10, 0.2, 0.15, 0.10, 0.10, 0.30, 0.15") 'Soil Name, Total Avail Water, Water Holding Capacity, Management Allowed Deficit, Ks, Kmc, Kd, Depth
-            .WriteElementString("Silty Clay", "Silty Clay, 0.15, 0.23, 0.19, 0.16, 0.13, 0.35, 0.16")
-            .WriteElementString("Clay loam", "Clay Loam, 0.20, 0.26, 0.22, 0.18, 0.15, 0.40, 0.20")
+            .WriteElementString("SiltyClay", "Silty Clay, 0.15, 0.23, 0.19, 0.16, 0.13, 0.35, 0.16")
+            .WriteElementString("ClayLoam", "Clay Loam, 0.20, 0.26, 0.22, 0.18, 0.15, 0.40, 0.20")
             .WriteElementString("Loam", "Loam, 0.35, 0.30, 0.25, 0.21, 0.17, 0.40, 0.17")
-            .WriteElementString("Sandy Loam", "Sandy Loam, 0.40, 0.33, 0.29, 0.24, 0.20, 0.45, 0.12")
-            .WriteElementString("Loamy Sand", "Loam Sand, 0.50, 0.36, 0.30, 0.26, 0.22, 0.45, 0.07")
+            .WriteElementString("SandyLoam", "Sandy Loam, 0.40, 0.33, 0.29, 0.24, 0.20, 0.45, 0.12")
+            .WriteElementString("LoamySand", "Loamy Sand, 0.50, 0.36, 0.30, 0.26, 0.22, 0.45, 0.07")
             .WriteElementString("Sand", "Sand, 0.60, 0.40, 0.35, 0.30, 0.25, 0.50, 0.02")
             .WriteEndElement()
             .WriteEndElement()

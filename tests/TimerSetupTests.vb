@@ -22,6 +22,11 @@ Public Class TimerSetupTests
                            Assert.Equal(5, editor.DataGridView1.Rows.Count)
                            editor.tbPlantSpieces.Text = "Roses"
                            Using answers As New Dialogs()
+                               ' An edit not yet saved stays when a species is added.
+                               editor.DataGridView1.CurrentCell = editor.DataGridView1(3, 1)
+                               editor.DataGridView1.BeginEdit(True)
+                               editor.DataGridView1.EditingControl.Text = "0.85"
+                               editor.DataGridView1.EndEdit()
                                editor.GroupBox2.Controls.OfType(Of Button).Single().PerformClick()
                                editor.btnSave.PerformClick()
                                Assert.Contains("File updated!", answers.All)
@@ -32,6 +37,7 @@ Public Class TimerSetupTests
                            Assert.Equal("Roses", ds.Tables(0).Rows(5).Item(0))
                            Assert.Equal("0.5", ds.Tables(0).Rows(5).Item(12))
                            Assert.Equal("Cool season turf", ds.Tables(0).Rows(0).Item(0))
+                           Assert.Equal("0.85", ds.Tables(0).Rows(1).Item(3))
                        End Sub)
                End Sub)
     End Sub
@@ -161,6 +167,22 @@ Public Class TimerSetupTests
                            Assert.Equal(page.txtStationName1.Text, XmlItem("TimerSetup.xml", 0))
                            Assert.Equal("100", XmlItem("TimerSetup.xml", 120))
                            Assert.Equal(5, page.cbKs1.Items.Count)
+                       End Sub)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CreateTableWritesTheSevenSoilsUnderTheNamesThePageLists()
+        Ui.Run(Sub()
+                   WriteSystemSetup()
+                   KeepingFile("SoilTypes.xml",
+                       Sub()
+                           Dim page = OpenPage()
+                           ' The button is hidden: its Click is raised as the button would raise it.
+                           GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
+                               Invoke(page.btnCreateTable, {EventArgs.Empty})
+                           Dim names = Enumerable.Range(0, 7).Select(Function(n) XmlItem("SoilTypes.xml", n).Split(","c)(0))
+                           Assert.Equal(page.cbSoilType1.Items.Cast(Of String), names)
                        End Sub)
                End Sub)
     End Sub
