@@ -158,10 +158,6 @@ Partial Public Class Form3
                 cswsCurrent = cswsCurrent - (2 * cswsCurrent)
             End If
 
-            ' Runs for every line read, not only those in the date range. cswsMin starts at 0, so
-            ' it is never above 0. It becomes the Y-axis minimum below.
-            cswsMin = Math.Min(cswsCurrent, cswsMin)
-
             ' With the offsets below, station 3 reads columns 12 to 15 for its four values.
             index = Convert.ToInt32(3 + (5 * (numStation.Value - 1)))
             pwr = Decimal.Parse(splitStr(index), New CultureInfo("en-Us"))
@@ -186,6 +182,10 @@ Partial Public Class Form3
 
             ' Both bounds are inclusive and compare date parts only.
             If (dateTimeInstance.Date >= dpStartDate.Value.Date) And (dateTimeInstance.Date <= dpEndDate.Value.Date) Then
+
+                ' Only lines in the date range count. cswsMin starts at 0, so it is never above 0.
+                ' It becomes the Y-axis minimum below.
+                cswsMin = Math.Min(cswsCurrent, cswsMin)
 
                 littleRainfall = littleRainfall + cswsCurrent
                 littlePWR = littlePWR + pwr
