@@ -635,7 +635,13 @@ Partial Public Class frmSystemSetup
 
             Dim prpIrriTime(8) As Decimal
             For intCheckOdd = 0 To 7
-                prpIrriTime(intCheckOdd) = prpIrriMin(intCheckOdd) / prpIrriRate(intCheckOdd)
+                ' A zero rate, as from a slope that matched none of the four bands, gives 0: one
+                ' cycle.
+                If prpIrriRate(intCheckOdd) = 0 Then
+                    prpIrriTime(intCheckOdd) = 0
+                Else
+                    prpIrriTime(intCheckOdd) = prpIrriMin(intCheckOdd) / prpIrriRate(intCheckOdd)
+                End If
             Next
 
             Dim intHour As Short

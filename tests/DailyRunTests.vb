@@ -110,12 +110,12 @@ Public Class DailyRunTests
     End Sub
 
     <Fact>
-    Public Sub AnUnusedStationWithNoFlowOrSoilIsScheduledByBothPaths()
+    Public Sub AnUnusedStationWithNoFlowSoilOrSlopeIsScheduledByBothPaths()
         Ui.Run(Sub()
                    WriteStations()
                    Dim setup = File.ReadAllText(Path.Combine(AppDir, "TimerSetup.xml"))
                    WriteAppFile("TimerSetup.xml", setup.Replace("<ET1>1</ET1>", "<ET1>0</ET1>").Replace("<Flow1>8</Flow1>", "<Flow1>0</Flow1>").
-                                Replace("<SoilType1>Loam</SoilType1>", "<SoilType1></SoilType1>"))
+                                Replace("<SoilType1>Loam</SoilType1>", "<SoilType1></SoilType1>").Replace("<Slope1>0to3</Slope1>", "<Slope1></Slope1>"))
                    Dim seed = AppLines("0A1B2CMB.csv")
                    Using timer As New TimerStandIn(), answers As New Dialogs()
                        RunAtRunTime("Port=" & timer.Port)
