@@ -161,8 +161,7 @@ Public Class DailyRunTests
                        AppForms.Main1.btnTimerSetup.PerformClick()
                        Dim page = AppForms.frmTimerSetup
                        page.cbKs1.Items.Clear()
-                       ' The button is hidden: its Click is raised as the button would raise it.
-                       GetType(Button).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(page.btnLoadFormData, {EventArgs.Empty})
+                       ClickHidden(page.btnLoadFormData)
                        Assert.Equal(5, page.cbKs1.Items.Count)
                        Assert.Equal("Cool season turf", page.cbKs1.SelectedItem)
                        AppForms.frmSystemSetup.btnWeatherAccess.PerformClick()

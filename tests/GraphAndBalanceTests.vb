@@ -73,8 +73,7 @@ Public Class GraphAndBalanceTests
                     page.txtCSWS1.Text = ""
                     page.txtCSWS8.Text = ""
                     Using answers As New Dialogs()
-                        ' The button is hidden: its Click is raised as the button would raise it.
-                        GetType(Button).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(page.btnFormLoad, {EventArgs.Empty})
+                        ClickHidden(page.btnFormLoad)
                         Assert.Contains("There is a weather file", answers.All)
                     End Using
                     Assert.Equal({"2.04", "1.22", "1.75", "2.04"}, shown)

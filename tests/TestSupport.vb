@@ -86,6 +86,11 @@ Friend Module Ui
         Application.DoEvents()
     End Sub
 
+    ''' <summary>Raises a hidden button's Click as the button would raise it (PerformClick skips hidden buttons).</summary>
+    Public Sub ClickHidden(ByVal button As Button)
+        GetType(Button).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(button, {EventArgs.Empty})
+    End Sub
+
     ''' <summary>Writes a file beside the program.</summary>
     Public Sub WriteAppFile(ByVal name As String, ByVal text As String)
         File.WriteAllText(Path.Combine(AppDir, name), text)

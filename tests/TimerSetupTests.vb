@@ -178,9 +178,7 @@ Public Class TimerSetupTests
                    KeepingFile("SoilTypes.xml",
                        Sub()
                            Dim page = OpenPage()
-                           ' The button is hidden: its Click is raised as the button would raise it.
-                           GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
-                               Invoke(page.btnCreateTable, {EventArgs.Empty})
+                           ClickHidden(page.btnCreateTable)
                            Dim names = Enumerable.Range(0, 7).Select(Function(n) XmlItem("SoilTypes.xml", n).Split(","c)(0))
                            Assert.Equal(page.cbSoilType1.Items.Cast(Of String), names)
                        End Sub)
@@ -198,9 +196,7 @@ Public Class TimerSetupTests
                            ds.ReadXml(Path.Combine(AppDir, "ks.xml"))
                            ds.Tables(0).Rows.Add("Vegetables", 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5)
                            ds.WriteXml(Path.Combine(AppDir, "ks.xml"))
-                           ' The button is hidden: its Click is raised as the button would raise it.
-                           GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
-                               Invoke(page.btnTestKsLoad, {EventArgs.Empty})
+                           ClickHidden(page.btnTestKsLoad)
                            Assert.Contains("Vegetables", page.cbKs8.Items.Cast(Of Object).Select(Function(o) CStr(o)))
                        End Sub)
                End Sub)
