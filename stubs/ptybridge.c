@@ -7,6 +7,11 @@
  * TIOCMBIC succeed when the real call fails with ENOTTY, and reports every line as set for
  * TIOCMGET. Every other call goes to the real ioctl unchanged.
  *
+ * It also skips output flushes (tcflush TCOFLUSH, the output half of TCIOFLUSH) on such a pty.
+ * A real port's close waits until what was written has gone out, so DiscardOutBuffer after the
+ * next Open has nothing left to drop; on a pty the flush empties the peer's unread input, and a
+ * frame written just before Close and Open (the clock frame before program A) could be lost.
+ *
  * Build: gcc -shared -fPIC -o stubs/ptybridge.so stubs/ptybridge.c -ldl
  */
 #define _GNU_SOURCE
@@ -14,6 +19,8 @@
 #include <errno.h>
 #include <stdarg.h>
 #include <sys/ioctl.h>
+#include <termios.h>
+#include <unistd.h>
 
 int ioctl(int fd, unsigned long request, ...)
 {
@@ -36,4 +43,25 @@ int ioctl(int fd, unsigned long request, ...)
         return 0;
     }
     return ret;
+}
+
+int tcflush(int fd, int queue)
+{
+    static int (*real_tcflush)(int, int);
+    static int (*real_ioctl)(int, unsigned long, ...);
+    int lines, saved = errno;
+
+    if (!real_tcflush)
+        real_tcflush = (int (*)(int, int))dlsym(RTLD_NEXT, "tcflush");
+    if (!real_ioctl)
+        real_ioctl = (int (*)(int, unsigned long, ...))dlsym(RTLD_NEXT, "ioctl");
+    if ((queue == TCOFLUSH || queue == TCIOFLUSH) && isatty(fd) &&
+        real_ioctl(fd, TIOCMGET, &lines) == -1 && errno == ENOTTY) {
+        errno = saved;
+        if (queue == TCOFLUSH)
+            return 0;
+        queue = TCIFLUSH;
+    }
+    errno = saved;
+    return real_tcflush(fd, queue);
 }
