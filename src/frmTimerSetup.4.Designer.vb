@@ -1,4 +1,0 @@
-Partial Class frmTimerSetup
-    Inherits System.Windows.Forms.Form
-
-End Class
