@@ -13,7 +13,7 @@ Partial Public Class frmSystemSetup
     ''' </summary>
     Private Sub RunIrrigationAlgorithm()
         Dim executerDIR As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location)
-        Dim ET_WEATHER_EXECUTER As String
+        Dim weatherProgram As String
         Dim dataDIR As String
         Dim filereader As StreamReader
         Dim datafilereader As StreamReader
@@ -87,14 +87,14 @@ Partial Public Class frmSystemSetup
         '----------------------------------------------------------------
 
         dataDIR = Path.GetDirectoryName(TextBox1.Text)
-        ET_WEATHER_EXECUTER = TextBox1.Text
+        weatherProgram = TextBox1.Text
 
         Main1.WriteLogFile("STARTING process of getting weather data from weather application ...")
 
         Try
             Dim InitializeWeatherDataCollection As New Process
 
-            InitializeWeatherDataCollection.StartInfo.FileName = ET_WEATHER_EXECUTER
+            InitializeWeatherDataCollection.StartInfo.FileName = weatherProgram
             InitializeWeatherDataCollection.StartInfo.Arguments = "i"
             InitializeWeatherDataCollection.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
             InitializeWeatherDataCollection.Start()
@@ -146,7 +146,7 @@ Partial Public Class frmSystemSetup
 
         Dim weatherfile As StreamWriter
         ' Opened for appending, so weather.csv gains one row per run. Column 0 is what the
-        ' check at 64 compares against, written in the same MM/dd/yyyy format as 32.
+        ' check at the start of the run compares against, in the same MM/dd/yyyy format.
         weatherfile = New StreamWriter(executerDIR & "\weather.csv", True)
         weatherfile.WriteLine(Format(dataTODAY, "MM/dd/yyyy") & "," & dataparts(1) & "," & rainfall1 & "," & effectiverain1 & "," & dataparts(4))
         Eto = dataparts(1)
@@ -168,23 +168,23 @@ Partial Public Class frmSystemSetup
         'Set up data tables from input files
 
         Dim SoilType As New DataSet
-        Dim SoilDepletion As New DataSet
+        Dim TimerSetup As New DataSet
         Dim SystemSetup As New DataSet
         Dim ks As New DataSet
 
         SoilType.ReadXml(XmlReader1)
-        SoilDepletion.ReadXml(XmlReader3)
+        TimerSetup.ReadXml(XmlReader3)
         SystemSetup.ReadXml(XmlReader4)
         ks.ReadXml(XmlReader5)
 
         Dim MBFilename As String
         Dim MBfile As StreamReader
-        Dim soilgroup1 As String
-        Dim soilgroup2 As String
+        Dim unitCode As String
+        Dim timerPort As String
 
-        soilgroup1 = SystemSetup.Tables(0).Rows(0).Item(4)
-        soilgroup2 = SystemSetup.Tables(0).Rows(0).Item(5)
-        ' Opened and closed only to check that the balance file for the soil group in item 4
+        unitCode = SystemSetup.Tables(0).Rows(0).Item(4)
+        timerPort = SystemSetup.Tables(0).Rows(0).Item(5)
+        ' Opened and closed only to check that the balance file for the unit code in item 4
         ' exists. A missing file throws FileNotFoundException here, before any balance is
         ' written.
         MBFilename = SystemSetup.Tables(0).Rows(0).Item(4) & "MB.csv"
@@ -193,53 +193,52 @@ Partial Public Class frmSystemSetup
 
         'Get data from station tables corresponding to system setup data 
 
-        Dim soilctrl(8) As String
-        Dim skimcycver(8) As String
+        Dim soilName(8) As String
+        Dim soilRecord(8) As String
         Dim mbsoil(8) As Decimal
         Dim atcc(8) As Decimal
         Dim appl(8) As Decimal
-        Dim adj3val(8) As Decimal
-        Dim adj1(8) As String
-        Dim adj1val(8) As Double
-        Dim adj2(8) As String
-        Dim kc(8) As Double
-        Dim adj3(8) As String
-        Dim ksval(8) As Double
-        Dim kmc(8) As Double
+        Dim rootDepth(8) As Decimal
+        Dim ksName(8) As String
+        Dim ksValue(8) As Double
+        Dim kdName(8) As String
+        Dim kdFactor(8) As Double
+        Dim kmcName(8) As String
+        Dim kmcFactor(8) As Double
         Dim mad(8) As Decimal
-        Dim mbtemp(8) As Decimal
+        Dim slopeFactor(8) As Decimal
 
-        adj1(1) = SoilDepletion.Tables(0).Rows(0).Item(96)
-        adj1(2) = SoilDepletion.Tables(0).Rows(0).Item(97)
-        adj1(3) = SoilDepletion.Tables(0).Rows(0).Item(98)
-        adj1(4) = SoilDepletion.Tables(0).Rows(0).Item(99)
-        adj1(5) = SoilDepletion.Tables(0).Rows(0).Item(100)
-        adj1(6) = SoilDepletion.Tables(0).Rows(0).Item(101)
-        adj1(7) = SoilDepletion.Tables(0).Rows(0).Item(102)
-        adj1(8) = SoilDepletion.Tables(0).Rows(0).Item(103)
+        ksName(1) = TimerSetup.Tables(0).Rows(0).Item(96)
+        ksName(2) = TimerSetup.Tables(0).Rows(0).Item(97)
+        ksName(3) = TimerSetup.Tables(0).Rows(0).Item(98)
+        ksName(4) = TimerSetup.Tables(0).Rows(0).Item(99)
+        ksName(5) = TimerSetup.Tables(0).Rows(0).Item(100)
+        ksName(6) = TimerSetup.Tables(0).Rows(0).Item(101)
+        ksName(7) = TimerSetup.Tables(0).Rows(0).Item(102)
+        ksName(8) = TimerSetup.Tables(0).Rows(0).Item(103)
 
-        Dim adjnameval As Integer
+        Dim soilIndex As Integer
         Dim recordcount As Integer
         Dim x As Integer
 
         recordcount = ks.Tables(0).Rows.Count
-        Dim ITsMonth As Integer
-        Dim PETimer As DateTime
-        PETimer = DateTime.Now
+        Dim thisMonth As Integer
+        Dim timeNow As DateTime
+        timeNow = DateTime.Now
 
-        ITsMonth = PETimer.Month
+        thisMonth = timeNow.Month
 
         For i = 1 To 8
 
-            adj1val(i) = 0.0
+            ksValue(i) = 0.0
 
             For x = 0 To recordcount - 1
 
                 ' The ks table has the name in column 0 and one column per month, read by
                 ' month number 1-12. Only stations whose enable flag (items 56-63) is "1" get
                 ' a value. If several rows match, the last wins, and no match leaves 0.
-                If ((adj1(i).ToString = ks.Tables(0).Rows(x).Item(0)) And (SoilDepletion.Tables(0).Rows(0).Item(55 + i) = "1")) Then
-                    adj1val(i) = (ks.Tables(0).Rows(x).Item(ITsMonth))
+                If ((ksName(i).ToString = ks.Tables(0).Rows(x).Item(0)) And (TimerSetup.Tables(0).Rows(0).Item(55 + i) = "1")) Then
+                    ksValue(i) = (ks.Tables(0).Rows(x).Item(thisMonth))
                 End If
 
             Next
@@ -248,16 +247,16 @@ Partial Public Class frmSystemSetup
 
         XmlReader5.Close()
 
-        adj2(1) = SoilDepletion.Tables(0).Rows(0).Item(80)
-        adj2(2) = SoilDepletion.Tables(0).Rows(0).Item(81)
-        adj2(3) = SoilDepletion.Tables(0).Rows(0).Item(82)
-        adj2(4) = SoilDepletion.Tables(0).Rows(0).Item(83)
-        adj2(5) = SoilDepletion.Tables(0).Rows(0).Item(84)
-        adj2(6) = SoilDepletion.Tables(0).Rows(0).Item(85)
-        adj2(7) = SoilDepletion.Tables(0).Rows(0).Item(86)
-        adj2(8) = SoilDepletion.Tables(0).Rows(0).Item(87)
+        kdName(1) = TimerSetup.Tables(0).Rows(0).Item(80)
+        kdName(2) = TimerSetup.Tables(0).Rows(0).Item(81)
+        kdName(3) = TimerSetup.Tables(0).Rows(0).Item(82)
+        kdName(4) = TimerSetup.Tables(0).Rows(0).Item(83)
+        kdName(5) = TimerSetup.Tables(0).Rows(0).Item(84)
+        kdName(6) = TimerSetup.Tables(0).Rows(0).Item(85)
+        kdName(7) = TimerSetup.Tables(0).Rows(0).Item(86)
+        kdName(8) = TimerSetup.Tables(0).Rows(0).Item(87)
 
-        ' Without KmcKd.xml, kc and ksval stay 0 for all stations, so no demand is subtracted
+        ' Without KmcKd.xml, kdFactor and kmcFactor stay 0 for all stations, so no demand is subtracted
         ' today.
         If (IO.File.Exists(executerDIR & "\KmcKd.xml")) Then
             Dim DataReader6 As XmlReader
@@ -268,40 +267,40 @@ Partial Public Class frmSystemSetup
 
             For i = 1 To 8
 
-                kc(i) = 0.0
+                kdFactor(i) = 0.0
 
                 For x = 0 To recordcount - 1
 
-                    ' kc comes from table 2 and ksval from table 1 of KmcKd.xml. Each is
+                    ' kdFactor comes from table 2 and kmcFactor from table 1 of KmcKd.xml. Each is
                     ' matched on column 0 and read from column 1, and the last matching row
                     ' wins.
-                    If (adj2(i).ToString = kmckd.Tables(2).Rows(x).Item(0)) Then
-                        kc(i) = (kmckd.Tables(2).Rows(x).Item(1))
+                    If (kdName(i).ToString = kmckd.Tables(2).Rows(x).Item(0)) Then
+                        kdFactor(i) = (kmckd.Tables(2).Rows(x).Item(1))
                     End If
 
                 Next
 
             Next
 
-            adj3(1) = SoilDepletion.Tables(0).Rows(0).Item(88)
-            adj3(2) = SoilDepletion.Tables(0).Rows(0).Item(89)
-            adj3(3) = SoilDepletion.Tables(0).Rows(0).Item(90)
-            adj3(4) = SoilDepletion.Tables(0).Rows(0).Item(91)
-            adj3(5) = SoilDepletion.Tables(0).Rows(0).Item(92)
-            adj3(6) = SoilDepletion.Tables(0).Rows(0).Item(93)
-            adj3(7) = SoilDepletion.Tables(0).Rows(0).Item(94)
-            adj3(8) = SoilDepletion.Tables(0).Rows(0).Item(95)
+            kmcName(1) = TimerSetup.Tables(0).Rows(0).Item(88)
+            kmcName(2) = TimerSetup.Tables(0).Rows(0).Item(89)
+            kmcName(3) = TimerSetup.Tables(0).Rows(0).Item(90)
+            kmcName(4) = TimerSetup.Tables(0).Rows(0).Item(91)
+            kmcName(5) = TimerSetup.Tables(0).Rows(0).Item(92)
+            kmcName(6) = TimerSetup.Tables(0).Rows(0).Item(93)
+            kmcName(7) = TimerSetup.Tables(0).Rows(0).Item(94)
+            kmcName(8) = TimerSetup.Tables(0).Rows(0).Item(95)
 
             recordcount = kmckd.Tables(1).Rows.Count
 
             For i = 1 To 8
 
-                ksval(i) = 0.0
+                kmcFactor(i) = 0.0
 
                 For x = 0 To recordcount - 1
 
-                    If (adj3(i).ToString = kmckd.Tables(1).Rows(x).Item(0)) Then
-                        ksval(i) = (kmckd.Tables(1).Rows(x).Item(1))
+                    If (kmcName(i).ToString = kmckd.Tables(1).Rows(x).Item(0)) Then
+                        kmcFactor(i) = (kmckd.Tables(1).Rows(x).Item(1))
                     End If
 
                 Next
@@ -315,20 +314,20 @@ Partial Public Class frmSystemSetup
 
         For i = 1 To 8
 
-            soilctrl(i) = SoilDepletion.Tables(0).Rows(0).Item(71 + i)
+            soilName(i) = TimerSetup.Tables(0).Rows(0).Item(71 + i)
             x = 0
 
             ' SoilType row 0 holds one comma-separated soil record in each of columns 0-6,
-            ' with the soil name first. If no column matches, adjnameval keeps the previous
+            ' with the soil name first. If no column matches, soilIndex keeps the previous
             ' station's match, or 0 for station 1.
             Do While x <= 6
 
-                skimcycver(i) = SoilType.Tables(0).Rows(0).Item(x)
-                skimcycver(i) = skimcycver(i).Split(",").GetValue(0)
+                soilRecord(i) = SoilType.Tables(0).Rows(0).Item(x)
+                soilRecord(i) = soilRecord(i).Split(",").GetValue(0)
 
-                If soilctrl(i) = skimcycver(i) Then
+                If soilName(i) = soilRecord(i) Then
 
-                    adjnameval = x
+                    soilIndex = x
                     Exit Do
 
                 End If
@@ -337,46 +336,46 @@ Partial Public Class frmSystemSetup
 
             Loop
 
-            skimcycver(i) = SoilType.Tables(0).Rows(0).Item(adjnameval)
-            adj3val(i) = SoilDepletion.Tables(0).Rows(0).Item(15 + i)
+            soilRecord(i) = SoilType.Tables(0).Rows(0).Item(soilIndex)
+            rootDepth(i) = TimerSetup.Tables(0).Rows(0).Item(15 + i)
             ' Record field 1 is mad, fields 3 to 6 hold the values for the four slope classes,
             ' and field 7 is the base for atcc. Example: 0.15 times a multiplier of 6 from
             ' items 16-23 gives an atcc of 0.9.
-            mbsoil(i) = skimcycver(i).Split(",").GetValue(7)
-            atcc(i) = mbsoil(i) * adj3val(i)
-            mad(i) = skimcycver(i).Split(",").GetValue(1)
+            mbsoil(i) = soilRecord(i).Split(",").GetValue(7)
+            atcc(i) = mbsoil(i) * rootDepth(i)
+            mad(i) = soilRecord(i).Split(",").GetValue(1)
 
-            ' A slope value other than the four listed leaves mbtemp at 0.
-            If SoilDepletion.Tables(0).Rows(0).Item(i + 64 - 1) = "0to3" Then
+            ' A slope value other than the four listed leaves slopeFactor at 0.
+            If TimerSetup.Tables(0).Rows(0).Item(i + 64 - 1) = "0to3" Then
 
-                mbtemp(i) = skimcycver(i).Split(",").GetValue(3)
-
-            End If
-
-            If SoilDepletion.Tables(0).Rows(0).Item(i + 64 - 1) = ">4to6" Then
-
-                mbtemp(i) = skimcycver(i).Split(",").GetValue(4)
+                slopeFactor(i) = soilRecord(i).Split(",").GetValue(3)
 
             End If
 
-            If SoilDepletion.Tables(0).Rows(0).Item(i + 64 - 1) = ">7to12" Then
-                mbtemp(i) = skimcycver(i).Split(",").GetValue(5)
+            If TimerSetup.Tables(0).Rows(0).Item(i + 64 - 1) = ">4to6" Then
+
+                slopeFactor(i) = soilRecord(i).Split(",").GetValue(4)
+
             End If
 
-            If SoilDepletion.Tables(0).Rows(0).Item(i + 64 - 1) = ">13" Then
-                mbtemp(i) = skimcycver(i).Split(",").GetValue(6)
+            If TimerSetup.Tables(0).Rows(0).Item(i + 64 - 1) = ">7to12" Then
+                slopeFactor(i) = soilRecord(i).Split(",").GetValue(5)
+            End If
+
+            If TimerSetup.Tables(0).Rows(0).Item(i + 64 - 1) = ">13" Then
+                slopeFactor(i) = soilRecord(i).Split(",").GetValue(6)
             End If
 
         Next
 
-        Dim PEPet(8) As Double
+        Dim etDemand(8) As Double
 
         For i = 1 To 8
 
             ' Daily demand per station. Example: ETo 0.20 with factors 0.8, 1.0 and 0.5 gives
             ' 0.08. Any factor left at 0 removes that station's demand; this happens with an
             ' unmatched name, a disabled station or a missing KmcKd.xml.
-            PEPet(i) = (Eto) * (adj1val(i)) * (kc(i)) * (ksval(i))
+            etDemand(i) = (Eto) * (ksValue(i)) * (kdFactor(i)) * (kmcFactor(i))
 
         Next
 
@@ -387,7 +386,7 @@ Partial Public Class frmSystemSetup
         Dim MBWrite As StreamWriter
 
         MBdata = ""
-        MBRead = System.IO.File.OpenText(executerDIR & "\" & soilgroup1 & "MB.csv")
+        MBRead = System.IO.File.OpenText(executerDIR & "\" & unitCode & "MB.csv")
 
         Do While MBRead.EndOfStream <> True
             MBdata = MBRead.ReadLine
@@ -397,7 +396,7 @@ Partial Public Class frmSystemSetup
         ' The last row of the MB file carries the balances to start from. After the date, each
         ' station has five fields: start balance, demand, effective rain, the zero column and
         ' end balance. The end balances therefore sit at fields 5, 10, ..., 40, the layout
-        ' written at 398. A file with no rows, or a last row with fewer fields, throws here.
+        ' written below. A file with no rows, or a last row with fewer fields, throws here.
         mb(1) = CDec(MBdata.Split(",").GetValue(5))
         mb(2) = CDec(MBdata.Split(",").GetValue(10))
         mb(3) = CDec(MBdata.Split(",").GetValue(15))
@@ -409,18 +408,18 @@ Partial Public Class frmSystemSetup
 
         MBRead.Close()
 
-        MBWrite = New StreamWriter(executerDIR & "\" & soilgroup1 & "MB.csv", True)
+        MBWrite = New StreamWriter(executerDIR & "\" & unitCode & "MB.csv", True)
 
         Dim startbalance(8) As Decimal
-        Dim rainfallzero(8) As Decimal
-        rainfallzero(1) = 0
-        rainfallzero(2) = 0
-        rainfallzero(3) = 0
-        rainfallzero(4) = 0
-        rainfallzero(5) = 0
-        rainfallzero(6) = 0
-        rainfallzero(7) = 0
-        rainfallzero(8) = 0
+        Dim irrigation(8) As Decimal
+        irrigation(1) = 0
+        irrigation(2) = 0
+        irrigation(3) = 0
+        irrigation(4) = 0
+        irrigation(5) = 0
+        irrigation(6) = 0
+        irrigation(7) = 0
+        irrigation(8) = 0
 
         x = 1
         Do While x <= 8
@@ -429,7 +428,7 @@ Partial Public Class frmSystemSetup
             ' to the range 0 to atcc. Example: 0.50 - 0.08 + 0.10 = 0.52, which is stored as
             ' 0.45 if atcc is 0.45. startbalance keeps the value before the update for the log
             ' row.
-            mb(x) = mb(x) - PEPet(x) + effectiverain
+            mb(x) = mb(x) - etDemand(x) + effectiverain
 
             If mb(x) > atcc(x) Then
                 mb(x) = atcc(x)
@@ -441,14 +440,14 @@ Partial Public Class frmSystemSetup
             x = x + 1
         Loop
 
-        MBWrite.WriteLine(Format(DateTime.Now, "MM/dd/yyyy") & "," & startbalance(1) & "," & PEPet(1) & "," & effectiverain & "," & rainfallzero(1) & "," & mb(1) & "," & _
-                           startbalance(2) & "," & PEPet(2) & "," & effectiverain & "," & rainfallzero(2) & "," & mb(2) & "," & _
-                           startbalance(3) & "," & PEPet(3) & "," & effectiverain & "," & rainfallzero(3) & "," & mb(3) & "," & _
-                           startbalance(4) & "," & PEPet(4) & "," & effectiverain & "," & rainfallzero(4) & "," & mb(4) & "," & _
-                           startbalance(5) & "," & PEPet(5) & "," & effectiverain & "," & rainfallzero(5) & "," & mb(5) & "," & _
-                           startbalance(6) & "," & PEPet(6) & "," & effectiverain & "," & rainfallzero(6) & "," & mb(6) & "," & _
-                           startbalance(7) & "," & PEPet(7) & "," & effectiverain & "," & rainfallzero(7) & "," & mb(7) & "," & _
-                           startbalance(8) & "," & PEPet(8) & "," & effectiverain & "," & rainfallzero(8) & "," & mb(8) & "," & _
+        MBWrite.WriteLine(Format(DateTime.Now, "MM/dd/yyyy") & "," & startbalance(1) & "," & etDemand(1) & "," & effectiverain & "," & irrigation(1) & "," & mb(1) & "," & _
+                           startbalance(2) & "," & etDemand(2) & "," & effectiverain & "," & irrigation(2) & "," & mb(2) & "," & _
+                           startbalance(3) & "," & etDemand(3) & "," & effectiverain & "," & irrigation(3) & "," & mb(3) & "," & _
+                           startbalance(4) & "," & etDemand(4) & "," & effectiverain & "," & irrigation(4) & "," & mb(4) & "," & _
+                           startbalance(5) & "," & etDemand(5) & "," & effectiverain & "," & irrigation(5) & "," & mb(5) & "," & _
+                           startbalance(6) & "," & etDemand(6) & "," & effectiverain & "," & irrigation(6) & "," & mb(6) & "," & _
+                           startbalance(7) & "," & etDemand(7) & "," & effectiverain & "," & irrigation(7) & "," & mb(7) & "," & _
+                           startbalance(8) & "," & etDemand(8) & "," & effectiverain & "," & irrigation(8) & "," & mb(8) & "," & _
                            "0.00,0.00,0.00,0.00,0.00,0.00,0.00,0.00")
 
         MBWrite.Close()
@@ -463,10 +462,10 @@ Partial Public Class frmSystemSetup
         Dim TodayDayofWeek As Integer
 
         RunToday = False
-        PETimer = DateTime.Now
-        TodayDate = PETimer.Day
-        PETimer = DateTime.Now
-        TodayDayofWeek = PETimer.DayOfWeek
+        timeNow = DateTime.Now
+        TodayDate = timeNow.Day
+        timeNow = DateTime.Now
+        TodayDayofWeek = timeNow.DayOfWeek
 
         ' The run rules are OR-ed together. Item 6 covers even days, item 7 odd days, and item
         ' 9 every day when item 11 is "0". Item 12 with items 13-19 covers days of the week,
@@ -514,7 +513,7 @@ Partial Public Class frmSystemSetup
         ' built and UpDateTimer is not called.
         If RunToday = False Then
 
-            ' Closes the readers opened at 144-148 before the early exit.
+            ' Closes the readers opened above before the early exit.
             XmlReader4.Close()
             XmlReader3.Close()
             XmlReader1.Close()
@@ -528,87 +527,86 @@ Partial Public Class frmSystemSetup
         MessageForm2.Show()
         Main1.WriteLogFile("Irrigation algorithm developing irrigation schedules")
 
-        Dim Rr(8) As Decimal
+        Dim flow(8) As Decimal
 
         x = 1
         Do While x <= 8
 
-            Rr(x) = SoilDepletion.Tables(0).Rows(0).Item(23 + x)
+            flow(x) = TimerSetup.Tables(0).Rows(0).Item(23 + x)
 
             x = x + 1
 
         Loop
 
-        Dim sprate(8) As Decimal
+        Dim area(8) As Decimal
 
         x = 1
         Do While x <= 8
 
-            sprate(x) = SoilDepletion.Tables(0).Rows(0).Item(7 + x)
+            area(x) = TimerSetup.Tables(0).Rows(0).Item(7 + x)
             x = x + 1
 
         Loop
 
-        Dim dpr(8) As Decimal
+        Dim efficiency(8) As Decimal
 
         x = 1
         Do While x <= 8
 
-            dpr(x) = SoilDepletion.Tables(0).Rows(0).Item(31 + x)
+            efficiency(x) = TimerSetup.Tables(0).Rows(0).Item(31 + x)
             x = x + 1
 
         Loop
 
-        Dim skimcycverear(8) As String
-        Dim cycdiff(8) As Decimal
+        Dim precipRate(8) As Decimal
 
         x = 1
         Do While x <= 8
 
-            ' Equal to 96.25 × Rr × dpr × 0.01 ÷ sprate. Example: Rr 0.04, sprate 2.0 and dpr
+            ' Equal to 96.25 × flow × efficiency × 0.01 ÷ area. Example: flow 0.04, area 2.0 and efficiency
             ' 80 give 96.25 × 0.04 ÷ 2.5 = 1.54. The × 60 conversions below treat the result
             ' as a per-hour rate.
-            cycdiff(x) = (96.25 * Rr(x)) / ((sprate(x)) / ((dpr(x)) * 0.01))
+            precipRate(x) = (96.25 * flow(x)) / ((area(x)) / ((efficiency(x)) * 0.01))
             x = x + 1
 
         Loop
 
-        Dim timeD(7) As Decimal
+        Dim extraMinutes(7) As Decimal
 
         ' Each pair of items 104-119 is one station's hours and minutes, turned into minutes.
-        ' timeD is indexed 0 to 7 like watertimezero.
-        timeD(0) = ((60 * SoilDepletion.Tables(0).Rows(0).Item(104)) + SoilDepletion.Tables(0).Rows(0).Item(105))
-        timeD(1) = ((60 * SoilDepletion.Tables(0).Rows(0).Item(106)) + SoilDepletion.Tables(0).Rows(0).Item(107))
-        timeD(2) = ((60 * SoilDepletion.Tables(0).Rows(0).Item(108)) + SoilDepletion.Tables(0).Rows(0).Item(109))
-        timeD(3) = ((60 * SoilDepletion.Tables(0).Rows(0).Item(110)) + SoilDepletion.Tables(0).Rows(0).Item(111))
-        timeD(4) = ((60 * SoilDepletion.Tables(0).Rows(0).Item(112)) + SoilDepletion.Tables(0).Rows(0).Item(113))
-        timeD(5) = ((60 * SoilDepletion.Tables(0).Rows(0).Item(114)) + SoilDepletion.Tables(0).Rows(0).Item(115))
-        timeD(6) = ((60 * SoilDepletion.Tables(0).Rows(0).Item(116)) + SoilDepletion.Tables(0).Rows(0).Item(117))
-        timeD(7) = ((60 * SoilDepletion.Tables(0).Rows(0).Item(118)) + SoilDepletion.Tables(0).Rows(0).Item(119))
+        ' extraMinutes is indexed 0 to 7 like runMinutes.
+        extraMinutes(0) = ((60 * TimerSetup.Tables(0).Rows(0).Item(104)) + TimerSetup.Tables(0).Rows(0).Item(105))
+        extraMinutes(1) = ((60 * TimerSetup.Tables(0).Rows(0).Item(106)) + TimerSetup.Tables(0).Rows(0).Item(107))
+        extraMinutes(2) = ((60 * TimerSetup.Tables(0).Rows(0).Item(108)) + TimerSetup.Tables(0).Rows(0).Item(109))
+        extraMinutes(3) = ((60 * TimerSetup.Tables(0).Rows(0).Item(110)) + TimerSetup.Tables(0).Rows(0).Item(111))
+        extraMinutes(4) = ((60 * TimerSetup.Tables(0).Rows(0).Item(112)) + TimerSetup.Tables(0).Rows(0).Item(113))
+        extraMinutes(5) = ((60 * TimerSetup.Tables(0).Rows(0).Item(114)) + TimerSetup.Tables(0).Rows(0).Item(115))
+        extraMinutes(6) = ((60 * TimerSetup.Tables(0).Rows(0).Item(116)) + TimerSetup.Tables(0).Rows(0).Item(117))
+        extraMinutes(7) = ((60 * TimerSetup.Tables(0).Rows(0).Item(118)) + TimerSetup.Tables(0).Rows(0).Item(119))
 
-        Dim DeficientPercent As Decimal
+        Dim seasonalAdjustment As Decimal
 
-        DeficientPercent = SoilDepletion.Tables(0).Rows(0).Item(120)
+        seasonalAdjustment = TimerSetup.Tables(0).Rows(0).Item(120)
 
         ' Compute watering time
 
-        Dim watertimezero(8) As Decimal
+        Dim runMinutes(8) As Decimal
 
         x = 0
 
         Do While x <= 7
 
-            If SoilDepletion.Tables(0).Rows(0).Item(56 + x) = "1" Then
+            If TimerSetup.Tables(0).Rows(0).Item(56 + x) = "1" Then
 
-                ' Minutes needed to refill from today's balance up to atcc at cycdiff per
-                ' hour. Example: atcc 0.9, mb 0.52 and cycdiff 1.54 give 0.38 ÷ 1.54 × 60 ≈
+                ' Minutes needed to refill from today's balance up to atcc at precipRate per
+                ' hour. Example: atcc 0.9, mb 0.52 and precipRate 1.54 give 0.38 ÷ 1.54 × 60 ≈
                 ' 14.8, which is truncated to 14 further down. Items 56-63 are the same enable
-                ' flags that gate the month factor at 218.
-                watertimezero(x) = ((atcc(x + 1) - mb(x + 1)) / (cycdiff(x + 1))) * 60
+                ' flags that gate the monthly Ks above.
+                runMinutes(x) = ((atcc(x + 1) - mb(x + 1)) / (precipRate(x + 1))) * 60
 
             Else 'no watering for this station
 
-                watertimezero(x) = 0
+                runMinutes(x) = 0
 
             End If
 
@@ -620,31 +618,31 @@ Partial Public Class frmSystemSetup
 
         x = 0
         Do While x <= 7
-            ' This is a Decimal division, so cycdiff must differ from mad for every station.
+            ' This is a Decimal division, so precipRate must differ from mad for every station.
             ' If mad is larger, cycletime is negative and the station runs in one cycle.
-            cycletime(x) = (60 * mbtemp(x + 1)) / (cycdiff(x + 1) - mad(x + 1))
+            cycletime(x) = (60 * slopeFactor(x + 1)) / (precipRate(x + 1) - mad(x + 1))
             x = x + 1
         Loop
 
         Dim gallonsallow(8) As Decimal
-        Dim tapplyrt(8) As Decimal
+        Dim soakMinutes(8) As Decimal
 
         x = 0
         Do While x <= 7
-            ' Runs for all eight stations, enabled or not; a zero cycdiff, as from a zero flow
+            ' Runs for all eight stations, enabled or not; a zero precipRate, as from a zero flow
             ' on an unused station, gives 0. Example: mad 0.5 at 1.54 per hour gives about
             ' 19.5 minutes.
-            If cycdiff(x + 1) = 0 Then
-                tapplyrt(x) = 0
+            If precipRate(x + 1) = 0 Then
+                soakMinutes(x) = 0
             Else
-                tapplyrt(x) = (mad(x + 1) / cycdiff(x + 1)) * 60
+                soakMinutes(x) = (mad(x + 1) / precipRate(x + 1)) * 60
             End If
             x = x + 1
         Loop
 
         x = 0
         Do While x <= 7
-            watertimezero(x) = Int(watertimezero(x))
+            runMinutes(x) = Int(runMinutes(x))
             x = x + 1
         Loop
 
@@ -655,38 +653,38 @@ Partial Public Class frmSystemSetup
             ' Item 120 is a percentage of each station's configured time. Example: 1 h 15 min
             ' is 75 minutes, and at 40 percent Int gives 30, which is added to the gross run
             ' time before the 599 cap.
-            timeD(x) = Int(timeD(x) * (DeficientPercent / 100))
+            extraMinutes(x) = Int(extraMinutes(x) * (seasonalAdjustment / 100))
             x = x + 1
         Loop
 
         x = 0
         Do While x <= 7
-            watertimezero(x) = watertimezero(x) + timeD(x)
+            runMinutes(x) = runMinutes(x) + extraMinutes(x)
             x = x + 1
         Loop
 
         x = 0
         Do While x <= 7
             ' 599 minutes is 9 h 59 min, the largest run time whose hour still fits the single
-            ' digit after the "0" prefix at 743. This keeps the hour parse at 886 two
+            ' digit after the "0" prefix below. This keeps the later hour parse two
             ' characters wide; a single cycle of 600 minutes or more would not fit the layout.
-            If watertimezero(x) > 599 Then
-                watertimezero(x) = 599
+            If runMinutes(x) > 599 Then
+                runMinutes(x) = 599
             Else
-                watertimezero(x) = watertimezero(x)
+                runMinutes(x) = runMinutes(x)
             End If
             x = x + 1
         Loop
 
-        Main1.WriteLogFile("Station gross run times, 1->" & watertimezero(0) & " 2->" & watertimezero(1) & " 3->" & watertimezero(2) & " 4->" & watertimezero(3) & _
-                           " 5->" & watertimezero(4) & " 6->" & watertimezero(5) & " 7->" & watertimezero(6) & " 8->" & watertimezero(7))
+        Main1.WriteLogFile("Station gross run times, 1->" & runMinutes(0) & " 2->" & runMinutes(1) & " 3->" & runMinutes(2) & " 4->" & runMinutes(3) & _
+                           " 5->" & runMinutes(4) & " 6->" & runMinutes(5) & " 7->" & runMinutes(6) & " 8->" & runMinutes(7))
 
         Dim watertoapply(8) As Decimal
 
         For i = 1 To 8
             ' Format rounds to two decimals before the value is converted back to Decimal.
-            ' Example: 14 minutes at Rr 0.04 gives 0.56.
-            watertoapply(i) = Format(watertimezero(i - 1) * Rr(i), "0.00")
+            ' Example: 14 minutes at flow 0.04 gives 0.56.
+            watertoapply(i) = Format(runMinutes(i - 1) * flow(i), "0.00")
         Next
 
         Main1.WriteLogFile("Water used for staions, 1->" & watertoapply(1) & " 2->" & watertoapply(2) & " 3->" & watertoapply(3) & " 4->" & watertoapply(4) & _
@@ -694,29 +692,29 @@ Partial Public Class frmSystemSetup
 
         'handles watering allowances
 
-        Dim waterallow(8) As Decimal
+        Dim cycleCount(8) As Decimal
 
         x = 0
         Do While x <= 7
             ' A zero cycletime, from a slope value that matched none of the four classes,
-            ' gives waterallow 0, which means a single cycle.
+            ' gives cycleCount 0, which means a single cycle.
             If cycletime(x) = 0 Then
-                waterallow(x) = 0
+                cycleCount(x) = 0
             Else
-                waterallow(x) = watertimezero(x) / cycletime(x)
+                cycleCount(x) = runMinutes(x) / cycletime(x)
             End If
             x = x + 1
         Loop
 
         Dim delaymin As Short
         Dim delaysec As Short
-        Dim Todayday As Integer
-        Dim Todaytime As Integer
+        Dim startHour As Integer
+        Dim startMinute As Integer
 
         delaymin = SystemSetup.Tables(0).Rows(0).Item(22)
         delaysec = SystemSetup.Tables(0).Rows(0).Item(23)
-        Todayday = SystemSetup.Tables(0).Rows(0).Item(20)
-        Todaytime = SystemSetup.Tables(0).Rows(0).Item(21)
+        startHour = SystemSetup.Tables(0).Rows(0).Item(20)
+        startMinute = SystemSetup.Tables(0).Rows(0).Item(21)
 
         Dim mbstarttime As DateTime
         mbstarttime = New DateTime(0)
@@ -726,15 +724,15 @@ Partial Public Class frmSystemSetup
         ' station cycle lengths written as "0H:MM:00", and 9 is the program end. Every later
         ' parse reads hours at characters 0-1, minutes at 3-4 and seconds at 6-7, so the
         ' strings must keep exactly this layout.
-        Dim str5() As String = {"00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00"}
-        Dim str6() As String = {"00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00"}
-        Dim str7() As String = {"00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00"}
+        Dim programA() As String = {"00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00"}
+        Dim programB() As String = {"00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00"}
+        Dim programC() As String = {"00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00"}
 
-        Dim timeallow1() As Decimal = {0, 0, 0, 0, 0, 0, 0, 0}
-        Dim timeallow2() As Decimal = {0, 0, 0, 0, 0, 0, 0, 0}
-        Dim timeallow3() As Decimal = {0, 0, 0, 0, 0, 0, 0, 0}
+        Dim cycle1Minutes() As Decimal = {0, 0, 0, 0, 0, 0, 0, 0}
+        Dim cycle2Minutes() As Decimal = {0, 0, 0, 0, 0, 0, 0, 0}
+        Dim cycle3Minutes() As Decimal = {0, 0, 0, 0, 0, 0, 0, 0}
 
-        Dim allowance As Short
+        Dim cycles As Short
         Dim waterremainder As Decimal
 
         'split the watering time into one, two or three cycles
@@ -742,65 +740,65 @@ Partial Public Class frmSystemSetup
         x = 0
         Do While x <= 7
 
-            ' waterallow is the number of cycletime-long cycles needed. Anything above two
+            ' cycleCount is the number of cycletime-long cycles needed. Anything above two
             ' still gives three cycles, so a cycle can be longer than cycletime.
-            If waterallow(x) <= 1 Then
-                allowance = 1
+            If cycleCount(x) <= 1 Then
+                cycles = 1
             End If
 
-            If (waterallow(x) > 1) And (waterallow(x) <= 2) Then
-                allowance = 2
+            If (cycleCount(x) > 1) And (cycleCount(x) <= 2) Then
+                cycles = 2
             End If
 
-            If waterallow(x) > 2 Then
-                allowance = 3
+            If cycleCount(x) > 2 Then
+                cycles = 3
             End If
 
-            Select Case allowance
+            Select Case cycles
 
                 Case 1
-                    timeallow1(x) = (watertimezero(x)) / 1
+                    cycle1Minutes(x) = (runMinutes(x)) / 1
 
                 Case 2
-                    ' watertimezero is a whole number here, so the remainder is 0 or 0.5 and
+                    ' runMinutes is a whole number here, so the remainder is 0 or 0.5 and
                     ' the extra half minute goes to the first cycle. Example: 45 minutes
                     ' splits into 23 and 22.
-                    waterremainder = ((watertimezero(x)) / 2) - Int((watertimezero(x)) / 2)
-                    timeallow1(x) = ((watertimezero(x)) / 2) + (waterremainder)
-                    timeallow2(x) = ((watertimezero(x)) / 2) - (waterremainder)
+                    waterremainder = ((runMinutes(x)) / 2) - Int((runMinutes(x)) / 2)
+                    cycle1Minutes(x) = ((runMinutes(x)) / 2) + (waterremainder)
+                    cycle2Minutes(x) = ((runMinutes(x)) / 2) - (waterremainder)
 
                 Case 3
                     ' A whole number divided by three leaves 0, about 0.33 or about 0.67,
                     ' which the tests below cover. The first cycle takes the extra minute for
                     ' a third, and the first two cycles take one each for two thirds. Example:
                     ' 46 gives 16, 15, 15 and 47 gives 16, 16, 15.
-                    waterremainder = ((watertimezero(x)) / 3) - Int((watertimezero(x)) / 3)
+                    waterremainder = ((runMinutes(x)) / 3) - Int((runMinutes(x)) / 3)
 
                     If waterremainder = 0 Then
-                        timeallow1(x) = ((watertimezero(x)) / 3)
+                        cycle1Minutes(x) = ((runMinutes(x)) / 3)
                     End If
 
                     If waterremainder > 0.3 And waterremainder < 0.4 Then
-                        timeallow1(x) = (Int((watertimezero(x)) / 3) + 1)
+                        cycle1Minutes(x) = (Int((runMinutes(x)) / 3) + 1)
                     End If
 
                     If waterremainder > 0.6 And waterremainder < 0.7 Then
-                        timeallow1(x) = (Int((watertimezero(x)) / 3)) + 1
+                        cycle1Minutes(x) = (Int((runMinutes(x)) / 3)) + 1
                     End If
 
                     If waterremainder = 0 Then
-                        timeallow2(x) = ((watertimezero(x)) / 3)
+                        cycle2Minutes(x) = ((runMinutes(x)) / 3)
                     End If
 
                     If waterremainder > 0.3 And waterremainder < 0.4 Then
-                        timeallow2(x) = (Int((watertimezero(x)) / 3))
+                        cycle2Minutes(x) = (Int((runMinutes(x)) / 3))
                     End If
 
                     If waterremainder > 0.6 And waterremainder < 0.7 Then
-                        timeallow2(x) = (Int((watertimezero(x)) / 3)) + 1
+                        cycle2Minutes(x) = (Int((runMinutes(x)) / 3)) + 1
                     End If
 
-                    timeallow3(x) = (Int((watertimezero(x)) / 3))
+                    cycle3Minutes(x) = (Int((runMinutes(x)) / 3))
 
             End Select
 
@@ -820,124 +818,124 @@ Partial Public Class frmSystemSetup
 
             '-------------------------------------------
 
-            If timeallow1(x) >= 60 Then
+            If cycle1Minutes(x) >= 60 Then
 
-                m1 = Int(timeallow1(x) / 60)
-
-            End If
-
-            If timeallow1(x) >= 60 Then
-
-                s1 = timeallow1(x) - (m1 * 60)
+                m1 = Int(cycle1Minutes(x) / 60)
 
             End If
 
-            If (timeallow1(x) >= 60) And (s1 <= 9) Then
+            If cycle1Minutes(x) >= 60 Then
 
-                str5(x + 1) = "0" & m1 & ":" & "0" & s1 & ":" & "00"
-
-            End If
-
-            If (timeallow1(x) >= 60) And (s1 > 9) Then
-
-                str5(x + 1) = "0" & m1 & ":" & s1 & ":" & "00"
-
-            End If
-            If (timeallow1(x) < 60) And (timeallow1(x) <= 9) Then
-
-                str5(x + 1) = "00" & ":" & "0" & Int(timeallow1(x)) & ":" & "00"
-
-            End If
-            If (timeallow1(x) < 60) And (timeallow1(x) > 9) Then
-
-                str5(x + 1) = "00" & ":" & Int(timeallow1(x)) & ":" & "00"
-
-            End If
-            If timeallow1(x) = 0 Then
-
-                str5(x + 1) = "00" & ":" & "00" & ":" & "00"
+                s1 = cycle1Minutes(x) - (m1 * 60)
 
             End If
 
-            '-------------------------------------------
+            If (cycle1Minutes(x) >= 60) And (s1 <= 9) Then
 
-            If timeallow2(x) >= 60 Then
-
-                m1 = Int(timeallow2(x) / 60)
+                programA(x + 1) = "0" & m1 & ":" & "0" & s1 & ":" & "00"
 
             End If
 
-            If timeallow2(x) >= 60 Then
+            If (cycle1Minutes(x) >= 60) And (s1 > 9) Then
 
-                s1 = timeallow2(x) - (m1 * 60)
-
-            End If
-
-            If (timeallow2(x) >= 60) And (s1 <= 9) Then
-
-                str6(x + 1) = "0" & m1 & ":" & "0" & s1 & ":" & "00"
+                programA(x + 1) = "0" & m1 & ":" & s1 & ":" & "00"
 
             End If
+            If (cycle1Minutes(x) < 60) And (cycle1Minutes(x) <= 9) Then
 
-            If (timeallow2(x) >= 60) And (s1 > 9) Then
-
-                str6(x + 1) = "0" & m1 & ":" & s1 & ":" & "00"
-
-            End If
-            If (timeallow2(x) < 60) And (timeallow2(x) <= 9) Then
-
-                str6(x + 1) = "00" & ":" & "0" & Int(timeallow2(x)) & ":" & "00"
+                programA(x + 1) = "00" & ":" & "0" & Int(cycle1Minutes(x)) & ":" & "00"
 
             End If
-            If (timeallow2(x) < 60) And (timeallow2(x) > 9) Then
+            If (cycle1Minutes(x) < 60) And (cycle1Minutes(x) > 9) Then
 
-                str6(x + 1) = "00" & ":" & Int(timeallow2(x)) & ":" & "00"
+                programA(x + 1) = "00" & ":" & Int(cycle1Minutes(x)) & ":" & "00"
 
             End If
-            If timeallow2(x) = 0 Then
+            If cycle1Minutes(x) = 0 Then
 
-                str6(x + 1) = "00" & ":" & "00" & ":" & "00"
+                programA(x + 1) = "00" & ":" & "00" & ":" & "00"
 
             End If
 
             '-------------------------------------------
 
-            If timeallow3(x) >= 60 Then
+            If cycle2Minutes(x) >= 60 Then
 
-                m1 = Int(timeallow3(x) / 60)
-
-            End If
-
-            If timeallow3(x) >= 60 Then
-
-                s1 = timeallow3(x) - (m1 * 60)
+                m1 = Int(cycle2Minutes(x) / 60)
 
             End If
 
-            If (timeallow3(x) >= 60) And (s1 <= 9) Then
+            If cycle2Minutes(x) >= 60 Then
 
-                str7(x + 1) = "0" & m1 & ":" & "0" & s1 & ":" & "00"
+                s1 = cycle2Minutes(x) - (m1 * 60)
+
+            End If
+
+            If (cycle2Minutes(x) >= 60) And (s1 <= 9) Then
+
+                programB(x + 1) = "0" & m1 & ":" & "0" & s1 & ":" & "00"
 
             End If
 
-            If (timeallow3(x) >= 60) And (s1 > 9) Then
+            If (cycle2Minutes(x) >= 60) And (s1 > 9) Then
 
-                str7(x + 1) = "0" & m1 & ":" & s1 & ":" & "00"
-
-            End If
-            If (timeallow3(x) < 60) And (timeallow3(x) <= 9) Then
-
-                str7(x + 1) = "00" & ":" & "0" & Int(timeallow3(x)) & ":" & "00"
+                programB(x + 1) = "0" & m1 & ":" & s1 & ":" & "00"
 
             End If
-            If (timeallow3(x) < 60) And (timeallow3(x) > 9) Then
+            If (cycle2Minutes(x) < 60) And (cycle2Minutes(x) <= 9) Then
 
-                str7(x + 1) = "00" & ":" & Int(timeallow3(x)) & ":" & "00"
+                programB(x + 1) = "00" & ":" & "0" & Int(cycle2Minutes(x)) & ":" & "00"
 
             End If
-            If timeallow3(x) = 0 Then
+            If (cycle2Minutes(x) < 60) And (cycle2Minutes(x) > 9) Then
 
-                str7(x + 1) = "00" & ":" & "00" & ":" & "00"
+                programB(x + 1) = "00" & ":" & Int(cycle2Minutes(x)) & ":" & "00"
+
+            End If
+            If cycle2Minutes(x) = 0 Then
+
+                programB(x + 1) = "00" & ":" & "00" & ":" & "00"
+
+            End If
+
+            '-------------------------------------------
+
+            If cycle3Minutes(x) >= 60 Then
+
+                m1 = Int(cycle3Minutes(x) / 60)
+
+            End If
+
+            If cycle3Minutes(x) >= 60 Then
+
+                s1 = cycle3Minutes(x) - (m1 * 60)
+
+            End If
+
+            If (cycle3Minutes(x) >= 60) And (s1 <= 9) Then
+
+                programC(x + 1) = "0" & m1 & ":" & "0" & s1 & ":" & "00"
+
+            End If
+
+            If (cycle3Minutes(x) >= 60) And (s1 > 9) Then
+
+                programC(x + 1) = "0" & m1 & ":" & s1 & ":" & "00"
+
+            End If
+            If (cycle3Minutes(x) < 60) And (cycle3Minutes(x) <= 9) Then
+
+                programC(x + 1) = "00" & ":" & "0" & Int(cycle3Minutes(x)) & ":" & "00"
+
+            End If
+            If (cycle3Minutes(x) < 60) And (cycle3Minutes(x) > 9) Then
+
+                programC(x + 1) = "00" & ":" & Int(cycle3Minutes(x)) & ":" & "00"
+
+            End If
+            If cycle3Minutes(x) = 0 Then
+
+                programC(x + 1) = "00" & ":" & "00" & ":" & "00"
 
             End If
 
@@ -966,7 +964,7 @@ Partial Public Class frmSystemSetup
 
         'GENERATE PROGRAM STARTING TIMES FOR ALL THREE PROGRAMS
 
-        str5(0) = "00:00:00"
+        programA(0) = "00:00:00"
         x = 0
 
         Do While x <= 7
@@ -979,9 +977,9 @@ Partial Public Class frmSystemSetup
             i33 = 0
             i333 = 0
 
-            i3 = CShort(str5(x + 1).Substring(0, 2))
-            i33 = CShort(str5(x + 1).Substring(3, 2))
-            i333 = CShort(str5(x + 1).Substring(6, 2))
+            i3 = CShort(programA(x + 1).Substring(0, 2))
+            i33 = CShort(programA(x + 1).Substring(3, 2))
+            i333 = CShort(programA(x + 1).Substring(6, 2))
 
             ' Stations with a zero-length cycle get no delay between stations.
             If i3 <> 0 Or i33 <> 0 Then
@@ -1005,8 +1003,8 @@ Partial Public Class frmSystemSetup
         Loop
 
         ' Until the offset applied further down, start and end times are counted from
-        ' midnight, since str5(0) is "00:00:00".
-        str5(9) = timeCA.ToString("HH:mm:ss")
+        ' midnight, since programA(0) is "00:00:00".
+        programA(9) = timeCA.ToString("HH:mm:ss")
 
         ' Rounds the next program's start up to the first whole minute strictly after this
         ' program's end, and the lines below then drop the seconds. Example: an end of
@@ -1025,7 +1023,7 @@ Partial Public Class frmSystemSetup
         timeCD = timeCB.Second
         timeCB = timeCB.AddSeconds(-timeCD)
 
-        str6(0) = timeCB.ToString("HH:mm:ss")
+        programB(0) = timeCB.ToString("HH:mm:ss")
         x = 0
 
         Do While x <= 7
@@ -1038,9 +1036,9 @@ Partial Public Class frmSystemSetup
             o1 = 0
             o2 = 0
 
-            o = str6(x + 1).Substring(0, 2)
-            o1 = str6(x + 1).Substring(3, 2)
-            o2 = str6(x + 1).Substring(6, 2)
+            o = programB(x + 1).Substring(0, 2)
+            o1 = programB(x + 1).Substring(3, 2)
+            o2 = programB(x + 1).Substring(6, 2)
 
             If o <> 0 Or o1 <> 0 Then
 
@@ -1062,7 +1060,7 @@ Partial Public Class frmSystemSetup
 
         Loop
 
-        str6(9) = timeCB.ToString("HH:mm:ss")
+        programB(9) = timeCB.ToString("HH:mm:ss")
 
         timeCB = timeCB.AddSeconds(1.0)
 
@@ -1078,7 +1076,7 @@ Partial Public Class frmSystemSetup
 
         timeCC = timeCC.AddSeconds(-timeCD)
 
-        str7(0) = timeCC.ToString("HH:mm:ss")
+        programC(0) = timeCC.ToString("HH:mm:ss")
         x = 0
 
         Do While x <= 7
@@ -1091,9 +1089,9 @@ Partial Public Class frmSystemSetup
             j1 = 0
             j2 = 0
 
-            j = str7(x + 1).Substring(0, 2)
-            j1 = str7(x + 1).Substring(3, 2)
-            j2 = str7(x + 1).Substring(6, 2)
+            j = programC(x + 1).Substring(0, 2)
+            j1 = programC(x + 1).Substring(3, 2)
+            j2 = programC(x + 1).Substring(6, 2)
 
             If j <> 0 Or j1 <> 0 Then
 
@@ -1114,7 +1112,7 @@ Partial Public Class frmSystemSetup
             x = x + 1
         Loop
 
-        str7(9) = timeCC.ToString("HH:mm:ss")
+        programC(9) = timeCC.ToString("HH:mm:ss")
 
         '----------------------------------------------------------------
         'Re-compute station starting times for each program in sequence so that it accounts for
@@ -1135,15 +1133,15 @@ Partial Public Class frmSystemSetup
         Dim startB2() As String = {"00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00"}
         Dim startC() As String = {"00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00"}
 
-        startA(0) = str5(0)
-        timeA = CDate(str5(0))
+        startA(0) = programA(0)
+        timeA = CDate(programA(0))
 
         Dim mm1 As Short
         Dim mm11 As Short
         Dim s11 As Short
 
         x = 1
-        ' startA(x) ends up as the time station x's A cycle finishes, counted from str5(0). It
+        ' startA(x) ends up as the time station x's A cycle finishes, counted from programA(0). It
         ' is the sum of the durations of stations 1 to x plus the delays of stations 1 to x -
         ' 1. Stations whose length is 00:00 add neither time nor delay. The writes to startA(x
         ' + 1) are overwritten on the next pass.
@@ -1153,9 +1151,9 @@ Partial Public Class frmSystemSetup
             mm11 = 0
             s11 = 0
 
-            mm1 = str5(x).Substring(0, 2)
-            mm11 = str5(x).Substring(3, 2)
-            s11 = str5(x).Substring(6, 2)
+            mm1 = programA(x).Substring(0, 2)
+            mm11 = programA(x).Substring(3, 2)
+            s11 = programA(x).Substring(6, 2)
 
             If (mm1 + mm11) <> 0 Then
                 timeA = timeA.AddHours(mm1)
@@ -1187,7 +1185,7 @@ Partial Public Class frmSystemSetup
             x = x + 1
         Loop
 
-        timeAA = CDate(str6(0))
+        timeAA = CDate(programB(0))
 
         x = 1
         ' startB(x) is taken before station x's own delay and duration are added. It is
@@ -1205,9 +1203,9 @@ Partial Public Class frmSystemSetup
             mm22 = 0
             s22 = 0
 
-            mm2 = str6(x).Substring(0, 2)
-            mm22 = str6(x).Substring(3, 2)
-            s22 = str6(x).Substring(6, 2)
+            mm2 = programB(x).Substring(0, 2)
+            mm22 = programB(x).Substring(3, 2)
+            s22 = programB(x).Substring(6, 2)
 
             If (mm2 + mm22) <> 0 Then
                 timeAA = timeAA.AddMinutes(delaymin)
@@ -1236,9 +1234,9 @@ Partial Public Class frmSystemSetup
         x = 0
 
         ' Applies to each station that has a second cycle. The gap in minutes between the end
-        ' of its A cycle (startA) and its slot in B (startB) must be at least tapplyrt. The
+        ' of its A cycle (startA) and its slot in B (startB) must be at least soakMinutes. The
         ' largest shortfall becomes mshift2, and B and C are then moved later by that many
-        ' whole minutes. Example: A ends at 00:40, the B slot is at 00:50 and tapplyrt is 25,
+        ' whole minutes. Example: A ends at 00:40, the B slot is at 00:50 and soakMinutes is 25,
         ' so delta is -15 and B starts 15 minutes later. The gap is an absolute value, and
         ' TotalMinutes is rounded into an Int16.
         Do While x <= 7
@@ -1254,8 +1252,8 @@ Partial Public Class frmSystemSetup
             timeAL = timeAM.Subtract(timeAN)
             timeAP = Math.Abs(timeAL.TotalMinutes())
 
-            If str6(x + 1) <> "00:00:00" Then
-                delta = (timeAP - tapplyrt(x))
+            If programB(x + 1) <> "00:00:00" Then
+                delta = (timeAP - soakMinutes(x))
             End If
 
             If delta < 0 Then
@@ -1277,25 +1275,25 @@ Partial Public Class frmSystemSetup
 
         ' Only the start and end entries of B and C need moving, because entries 1 to 8 are
         ' lengths, not times.
-        timeUA = CDate(str6(0))
-        timeUB = CDate(str6(9))
-        timeUC = CDate(str7(0))
-        timeUD = CDate(str7(9))
+        timeUA = CDate(programB(0))
+        timeUB = CDate(programB(9))
+        timeUC = CDate(programC(0))
+        timeUD = CDate(programC(9))
 
         timeUA = timeUA.AddMinutes(mshift2)
-        str6(0) = timeUA.ToString("HH:mm:ss")
+        programB(0) = timeUA.ToString("HH:mm:ss")
 
         timeUB = timeUB.AddMinutes(mshift2)
-        str6(9) = timeUB.ToString("HH:mm:ss")
+        programB(9) = timeUB.ToString("HH:mm:ss")
 
         timeUC = timeUC.AddMinutes(mshift2)
-        str7(0) = timeUC.ToString("HH:mm:ss")
+        programC(0) = timeUC.ToString("HH:mm:ss")
 
         timeUD = timeUD.AddMinutes(mshift2)
-        str7(9) = timeUD.ToString("HH:mm:ss")
+        programC(9) = timeUD.ToString("HH:mm:ss")
 
-        startB2(0) = str6(0)
-        timeAB = CDate(str6(0))
+        startB2(0) = programB(0)
+        timeAB = CDate(programB(0))
 
         ' Repeats the startA walk for B from its shifted start, so startB2(x) is when station
         ' x's B cycle finishes.
@@ -1310,9 +1308,9 @@ Partial Public Class frmSystemSetup
             mm33 = 0
             s33 = 0
 
-            mm3 = str6(x).Substring(0, 2)
-            mm33 = str6(x).Substring(3, 2)
-            s33 = str6(x).Substring(6, 2)
+            mm3 = programB(x).Substring(0, 2)
+            mm33 = programB(x).Substring(3, 2)
+            s33 = programB(x).Substring(6, 2)
 
             If (mm3 + mm33) <> 0 Then
                 timeAB = timeAB.AddHours(mm3)
@@ -1343,7 +1341,7 @@ Partial Public Class frmSystemSetup
             x = x + 1
         Loop
 
-        timeAC = CDate(str7(0))
+        timeAC = CDate(programC(0))
 
         x = 1
         Do While x <= 8
@@ -1358,9 +1356,9 @@ Partial Public Class frmSystemSetup
             b22 = 0
             b33 = 0
 
-            b11 = str7(x).Substring(0, 2)
-            b22 = str7(x).Substring(3, 2)
-            b33 = str7(x).Substring(6, 2)
+            b11 = programC(x).Substring(0, 2)
+            b22 = programC(x).Substring(3, 2)
+            b33 = programC(x).Substring(6, 2)
 
             If (b11 + b22) <> 0 Then
                 timeAC = timeAC.AddMinutes(delaymin)
@@ -1403,8 +1401,8 @@ Partial Public Class frmSystemSetup
             timeBL = timeBM.Subtract(timeBN)
             timeBP = Math.Abs(timeBL.TotalMinutes())
 
-            If str7(x + 1) <> "00:00:00" Then
-                delta2 = (timeBP - tapplyrt(x))
+            If programC(x + 1) <> "00:00:00" Then
+                delta2 = (timeBP - soakMinutes(x))
             End If
 
             If delta2 < 0 Then
@@ -1420,105 +1418,105 @@ Partial Public Class frmSystemSetup
         Loop
 
         timeUC = timeUC.AddMinutes(mshift2)
-        str7(0) = timeUC.ToString("HH:mm:ss")
+        programC(0) = timeUC.ToString("HH:mm:ss")
 
         timeUD = timeUD.AddMinutes(mshift2)
-        str7(9) = timeUD.ToString("HH:mm:ss")
+        programC(9) = timeUD.ToString("HH:mm:ss")
 
         Dim x1 As Integer
 
         Dim time11A As DateTime
         time11A = New DateTime(0)
-        time11A = CDate(str5(0))
+        time11A = CDate(programA(0))
 
         ' x1 is 0 at this test, so each start and end time is moved from its midnight-based
         ' value by the configured hour (item 20) and minute (item 21). Only the time of day is
         ' kept, so a program running past midnight wraps. Example: A ending at 01:24:00 with 5
         ' and 30 becomes 06:54:00.
         If x1 = 0 Then
-            time11A = time11A.AddHours(Todayday)
-            time11A = time11A.AddMinutes(Todaytime)
+            time11A = time11A.AddHours(startHour)
+            time11A = time11A.AddMinutes(startMinute)
         Else
             time11A = time11A.AddHours(mbstarttime.Hour)
             time11A = time11A.AddMinutes(mbstarttime.Minute)
         End If
 
-        str5(0) = time11A.ToString("HH:mm:ss")
+        programA(0) = time11A.ToString("HH:mm:ss")
 
         Dim timeCX As DateTime
         timeCX = New DateTime(0)
-        timeCX = CDate(str5(9))
+        timeCX = CDate(programA(9))
 
         If x1 = 0 Then
-            timeCX = timeCX.AddHours(Todayday)
-            timeCX = timeCX.AddMinutes(Todaytime)
+            timeCX = timeCX.AddHours(startHour)
+            timeCX = timeCX.AddMinutes(startMinute)
         Else
             timeCX = timeCX.AddHours(mbstarttime.Hour)
             timeCX = timeCX.AddMinutes(mbstarttime.Minute)
         End If
 
-        str5(9) = timeCX.ToString("HH:mm:ss")
+        programA(9) = timeCX.ToString("HH:mm:ss")
 
         Dim timeCY1 As DateTime
         timeCY1 = New DateTime(0)
-        timeCY1 = CDate(str6(0))
+        timeCY1 = CDate(programB(0))
 
         If x1 = 0 Then
-            timeCY1 = timeCY1.AddHours(Todayday)
-            timeCY1 = timeCY1.AddMinutes(Todaytime)
+            timeCY1 = timeCY1.AddHours(startHour)
+            timeCY1 = timeCY1.AddMinutes(startMinute)
         Else
             timeCY1 = timeCY1.AddHours(mbstarttime.Hour)
             timeCY1 = timeCY1.AddMinutes(mbstarttime.Minute)
         End If
 
-        str6(0) = timeCY1.ToString("HH:mm:ss")
+        programB(0) = timeCY1.ToString("HH:mm:ss")
 
         Dim timeCY2 As DateTime
         timeCY2 = New DateTime(0)
-        timeCY2 = CDate(str6(9))
+        timeCY2 = CDate(programB(9))
 
         If x1 = 0 Then
-            timeCY2 = timeCY2.AddHours(Todayday)
-            timeCY2 = timeCY2.AddMinutes(Todaytime)
+            timeCY2 = timeCY2.AddHours(startHour)
+            timeCY2 = timeCY2.AddMinutes(startMinute)
         Else
             timeCY2 = timeCY2.AddHours(mbstarttime.Hour)
             timeCY2 = timeCY2.AddMinutes(mbstarttime.Minute)
         End If
 
-        str6(9) = timeCY2.ToString("HH:mm:ss")
+        programB(9) = timeCY2.ToString("HH:mm:ss")
 
         Dim timeCZ As DateTime
         timeCZ = New DateTime(0)
-        timeCZ = CDate(str7(0))
+        timeCZ = CDate(programC(0))
 
         If x1 = 0 Then
-            timeCZ = timeCZ.AddHours(Todayday)
-            timeCZ = timeCZ.AddMinutes(Todaytime)
+            timeCZ = timeCZ.AddHours(startHour)
+            timeCZ = timeCZ.AddMinutes(startMinute)
         Else
             timeCZ = timeCZ.AddHours(mbstarttime.Hour)
             timeCZ = timeCZ.AddMinutes(mbstarttime.Minute)
         End If
 
-        str7(0) = timeCZ.ToString("HH:mm:ss")
+        programC(0) = timeCZ.ToString("HH:mm:ss")
 
         Dim timeDA As DateTime
         timeDA = New DateTime(0)
-        timeDA = CDate(str7(9))
+        timeDA = CDate(programC(9))
 
         If x1 = 0 Then
-            timeDA = timeDA.AddHours(Todayday)
-            timeDA = timeDA.AddMinutes(Todaytime)
+            timeDA = timeDA.AddHours(startHour)
+            timeDA = timeDA.AddMinutes(startMinute)
         Else
             timeDA = timeDA.AddHours(mbstarttime.Hour)
             timeDA = timeDA.AddMinutes(mbstarttime.Minute)
         End If
 
-        str7(9) = timeDA.ToString("HH:mm:ss")
+        programC(9) = timeDA.ToString("HH:mm:ss")
 
         '--------------------------------------------------------
         'Next start time follows the end of the last program
         '--------------------------------------------------------
-        mbstarttime = CDate(str7(9))
+        mbstarttime = CDate(programC(9))
         mbstarttime = mbstarttime.AddSeconds(1.0)
 
         If mbstarttime.Second <> 0 Then
@@ -1533,213 +1531,205 @@ Partial Public Class frmSystemSetup
         'Update moisture balances based on newly developed irrigation schedules
         '----------------------------------------------------------------------------------
 
-        UpDateMB(soilgroup1, cycdiff, watertimezero, rainfallzero, mb, executerDIR, atcc, watertoapply)
+        UpDateMB(unitCode, precipRate, runMinutes, irrigation, mb, executerDIR, atcc, watertoapply)
         Main1.WriteLogFile("Irrigation algorithm updated moisture balance based on newly developed irrigation schedules")
 
         '-------------------------------
-        Dim Programs As Byte = 0
+        Dim ProgramType As Byte = 0
 
         ' Later tests override earlier ones, so only one value is sent. It is 8 for item 12,
         ' else 4 for item 6, else 2 for item 7, else 1 for item 9, and 0 when none is "True".
         If SystemSetup.Tables(0).Rows(0).Item(9) = "True" Then
-            Programs = 1
+            ProgramType = 1
         End If
 
         If SystemSetup.Tables(0).Rows(0).Item(7) = "True" Then
-            Programs = 2
+            ProgramType = 2
         End If
 
         If SystemSetup.Tables(0).Rows(0).Item(6) = "True" Then
-            Programs = 4
+            ProgramType = 4
         End If
         If SystemSetup.Tables(0).Rows(0).Item(12) = "True" Then
-            Programs = 8
+            ProgramType = 8
         End If
 
-        Dim day2Water As Boolean
-        day2Water = SystemSetup.Tables(0).Rows(0).Item(13)
         Dim Sunday As Boolean
-        Sunday = SystemSetup.Tables(0).Rows(0).Item(14)
+        Sunday = SystemSetup.Tables(0).Rows(0).Item(13)
         Dim Monday As Boolean
-        Monday = SystemSetup.Tables(0).Rows(0).Item(15)
+        Monday = SystemSetup.Tables(0).Rows(0).Item(14)
         Dim Tuesday As Boolean
-        Tuesday = SystemSetup.Tables(0).Rows(0).Item(16)
+        Tuesday = SystemSetup.Tables(0).Rows(0).Item(15)
         Dim Wednesday As Boolean
-        Wednesday = SystemSetup.Tables(0).Rows(0).Item(17)
+        Wednesday = SystemSetup.Tables(0).Rows(0).Item(16)
         Dim Thursday As Boolean
-        Thursday = SystemSetup.Tables(0).Rows(0).Item(18)
+        Thursday = SystemSetup.Tables(0).Rows(0).Item(17)
         Dim Friday As Boolean
-        Friday = SystemSetup.Tables(0).Rows(0).Item(19)
+        Friday = SystemSetup.Tables(0).Rows(0).Item(18)
+        Dim Saturday As Boolean
+        Saturday = SystemSetup.Tables(0).Rows(0).Item(19)
 
         ' Items 13 to 19 map to bits 1 to 7 (values 2 to 128); bit 0 is not set here.
-        Dim Days As Byte = 0
-
-        If day2Water = "1" Then
-            Days += 2
-        End If
+        Dim WeeklyBits As Byte = 0
 
         If Sunday = "1" Then
-            Days += 4
+            WeeklyBits += 2
         End If
 
         If Monday = "1" Then
-            Days += 8
+            WeeklyBits += 4
         End If
 
         If Tuesday = "1" Then
-            Days += 16
+            WeeklyBits += 8
         End If
 
         If Wednesday = "1" Then
-            Days += 32
+            WeeklyBits += 16
         End If
 
         If Thursday = "1" Then
-            Days += 64
+            WeeklyBits += 32
         End If
 
         If Friday = "1" Then
-            Days += 128
+            WeeklyBits += 64
         End If
 
-        Dim RainDelay As Byte
-        RainDelay = SystemSetup.Tables(0).Rows(0).Item(10)
+        If Saturday = "1" Then
+            WeeklyBits += 128
+        End If
 
-        Dim SoakTime As Byte
-        ' Item 11 is also the item that must be "0" for the every-day rule at 437.
-        SoakTime = SystemSetup.Tables(0).Rows(0).Item(11)
+        Dim WaterEvery As Byte
+        WaterEvery = SystemSetup.Tables(0).Rows(0).Item(10)
 
-        Dim StartTimeHr As Byte
-        ' These read items 22 and 23, the same values used above as the delay between
-        ' stations.
-        StartTimeHr = SystemSetup.Tables(0).Rows(0).Item(22)
+        Dim StartIn As Byte
+        ' Item 11 is also the item that must be "0" for the every-day rule above.
+        StartIn = SystemSetup.Tables(0).Rows(0).Item(11)
 
-        Dim StartTimeMin As Byte
-        StartTimeMin = SystemSetup.Tables(0).Rows(0).Item(23)
+        Dim Pump1 As Boolean
+        Pump1 = TimerSetup.Tables(0).Rows(0).Item(40)
 
-        Dim ST1 As Boolean
-        ST1 = SoilDepletion.Tables(0).Rows(0).Item(40)
+        Dim Pump2 As Boolean
+        Pump2 = TimerSetup.Tables(0).Rows(0).Item(41)
 
-        Dim ST2 As Boolean
-        ST2 = SoilDepletion.Tables(0).Rows(0).Item(41)
+        Dim Pump3 As Boolean
+        Pump3 = TimerSetup.Tables(0).Rows(0).Item(42)
 
-        Dim ST3 As Boolean
-        ST3 = SoilDepletion.Tables(0).Rows(0).Item(42)
+        Dim Pump4 As Boolean
+        Pump4 = TimerSetup.Tables(0).Rows(0).Item(43)
 
-        Dim ST4 As Boolean
-        ST4 = SoilDepletion.Tables(0).Rows(0).Item(43)
+        Dim Pump5 As Boolean
+        Pump5 = TimerSetup.Tables(0).Rows(0).Item(44)
 
-        Dim ST5 As Boolean
-        ST5 = SoilDepletion.Tables(0).Rows(0).Item(44)
+        Dim Pump6 As Boolean
+        Pump6 = TimerSetup.Tables(0).Rows(0).Item(45)
 
-        Dim ST6 As Boolean
-        ST6 = SoilDepletion.Tables(0).Rows(0).Item(45)
+        Dim Pump7 As Boolean
+        Pump7 = TimerSetup.Tables(0).Rows(0).Item(46)
 
-        Dim ST7 As Boolean
-        ST7 = SoilDepletion.Tables(0).Rows(0).Item(46)
-
-        Dim ST8 As Boolean
-        ST8 = SoilDepletion.Tables(0).Rows(0).Item(47)
+        Dim Pump8 As Boolean
+        Pump8 = TimerSetup.Tables(0).Rows(0).Item(47)
 
         ' Items 40-47 map station 1 to bit 0 through station 8 to bit 7.
-        Dim AllStations As Byte = 0
+        Dim PumpStartBits As Byte = 0
 
-        If ST1 = "1" Then
-            AllStations += 1
+        If Pump1 = "1" Then
+            PumpStartBits += 1
         End If
 
-        If ST2 = "1" Then
-            AllStations += 2
+        If Pump2 = "1" Then
+            PumpStartBits += 2
         End If
 
-        If ST3 = "1" Then
-            AllStations += 4
+        If Pump3 = "1" Then
+            PumpStartBits += 4
         End If
 
-        If ST4 = "1" Then
-            AllStations += 8
+        If Pump4 = "1" Then
+            PumpStartBits += 8
         End If
 
-        If ST5 = "1" Then
-            AllStations += 16
+        If Pump5 = "1" Then
+            PumpStartBits += 16
         End If
 
-        If ST6 = "1" Then
-            AllStations += 32
+        If Pump6 = "1" Then
+            PumpStartBits += 32
         End If
 
-        If ST7 = "1" Then
-            AllStations += 64
+        If Pump7 = "1" Then
+            PumpStartBits += 64
         End If
 
-        If ST8 = "1" Then
-            AllStations += 128
+        If Pump8 = "1" Then
+            PumpStartBits += 128
         End If
 
-        Dim Alpha1 As Boolean
-        Alpha1 = SoilDepletion.Tables(0).Rows(0).Item(48)
+        Dim Master1 As Boolean
+        Master1 = TimerSetup.Tables(0).Rows(0).Item(48)
 
-        Dim Alpha2 As Boolean
-        Alpha2 = SoilDepletion.Tables(0).Rows(0).Item(49)
+        Dim Master2 As Boolean
+        Master2 = TimerSetup.Tables(0).Rows(0).Item(49)
 
-        Dim Beta1 As Boolean
-        Beta1 = SoilDepletion.Tables(0).Rows(0).Item(50)
+        Dim Master3 As Boolean
+        Master3 = TimerSetup.Tables(0).Rows(0).Item(50)
 
-        Dim Beta2 As Boolean
-        Beta2 = SoilDepletion.Tables(0).Rows(0).Item(51)
+        Dim Master4 As Boolean
+        Master4 = TimerSetup.Tables(0).Rows(0).Item(51)
 
-        Dim Gamma1 As Boolean
-        Gamma1 = SoilDepletion.Tables(0).Rows(0).Item(52)
+        Dim Master5 As Boolean
+        Master5 = TimerSetup.Tables(0).Rows(0).Item(52)
 
-        Dim Gamma2 As Boolean
-        Gamma2 = SoilDepletion.Tables(0).Rows(0).Item(53)
+        Dim Master6 As Boolean
+        Master6 = TimerSetup.Tables(0).Rows(0).Item(53)
 
-        Dim Delta1 As Boolean
-        Delta1 = SoilDepletion.Tables(0).Rows(0).Item(54)
+        Dim Master7 As Boolean
+        Master7 = TimerSetup.Tables(0).Rows(0).Item(54)
 
-        Dim Delta2Prog As Boolean
-        Delta2Prog = SoilDepletion.Tables(0).Rows(0).Item(55)
+        Dim Master8 As Boolean
+        Master8 = TimerSetup.Tables(0).Rows(0).Item(55)
 
         ' Items 48-55 map to bits 0 to 7 in the same way.
-        Dim ALLProgram As Byte = 0
+        Dim MasterValveBits As Byte = 0
 
-        If Alpha1 = "1" Then
-            ALLProgram += 1
+        If Master1 = "1" Then
+            MasterValveBits += 1
         End If
 
-        If Alpha2 = "1" Then
-            ALLProgram += 2
+        If Master2 = "1" Then
+            MasterValveBits += 2
         End If
 
-        If Beta1 = "1" Then
-            ALLProgram += 4
+        If Master3 = "1" Then
+            MasterValveBits += 4
         End If
 
-        If Beta2 = "1" Then
-            ALLProgram += 8
+        If Master4 = "1" Then
+            MasterValveBits += 8
         End If
 
-        If Gamma1 = "1" Then
-            ALLProgram += 16
+        If Master5 = "1" Then
+            MasterValveBits += 16
         End If
 
-        If Gamma2 = "1" Then
-            ALLProgram += 32
+        If Master6 = "1" Then
+            MasterValveBits += 32
         End If
 
-        If Delta1 = "1" Then
-            ALLProgram += 64
+        If Master7 = "1" Then
+            MasterValveBits += 64
         End If
 
-        If Delta2Prog = "1" Then
-            ALLProgram += 128
+        If Master8 = "1" Then
+            MasterValveBits += 128
         End If
 
-        Main1.WriteLogFile("Program start times for A / B / C -> " & str5(0) & " / " & str6(0) & " / " & str7(0))
+        Main1.WriteLogFile("Program start times for A / B / C -> " & programA(0) & " / " & programB(0) & " / " & programC(0))
 
-        ' str5, str6 and str7 keep the layout described at 644, with their start and end times
+        ' programA, programB and programC keep the layout described where they are declared, with their start and end times
         ' already offset to the configured time of day.
-        UpDateTimer(soilgroup1, soilgroup2, str5, str6, str7, Programs, StartTimeHr, StartTimeMin, Days, AllStations, ALLProgram, RainDelay, SoakTime)
+        UpDateTimer(unitCode, timerPort, programA, programB, programC, ProgramType, delaymin, delaysec, WeeklyBits, PumpStartBits, MasterValveBits, WaterEvery, StartIn)
 
         Main1.WriteLogFile("Irrigation algorithm updated Timer with programs")
 
