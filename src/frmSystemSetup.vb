@@ -57,34 +57,32 @@ Partial Public Class frmSystemSetup
 
             End Try
             'gets the rain gauge level
-            Dim strGauge As String = TextBox1.Text
+            Dim weatherProgram As String = TextBox1.Text
             Try
                 ' Starts the program named in TextBox1 with the argument " i" and waits for it to
                 ' leave data.txt. A failure shows a message and the method ends without reading
                 ' data.txt.
-                Process.Start(strGauge, " i").WaitForExit()
+                Process.Start(weatherProgram, " i").WaitForExit()
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
                 reader.Close()
                 Exit Sub
             End Try
 
-            Dim rdrGauge As StreamReader
-            rdrGauge = New StreamReader(strDirectory + "\data.txt")
-            Dim strStart As String
-            strStart = rdrGauge.ReadLine
-            Dim strStop As String
-            strStop = strStart
-            Dim separators As Char() = New Char(0) {Microsoft.VisualBasic.ChrW(44)}
+            Dim dataReader As StreamReader
+            dataReader = New StreamReader(strDirectory + "\data.txt")
+            Dim firstLine As String
+            firstLine = dataReader.ReadLine
+            Dim separators As Char() = New Char(0) {","c}
             ' The first line of data.txt needs five comma fields. Field 0 is the date, fields 1 to
-            ' 3 become intTempToday, rainToday and effRainToday, and field 4 is only copied to
+            ' 3 become etoToday, rainToday and effRainToday, and field 4 is only copied to
             ' weather.csv.
-            Dim word As String() = strStop.Split(separators)
+            Dim word As String() = firstLine.Split(separators)
 
             dateToday = CDate(word(0))
             rainfall1 = CDec(word(2))
             effectiverain1 = CDec(word(3))
-            rdrGauge.Close()
+            dataReader.Close()
             ' Column 29 of the first SystemSetup row decides whether ResetRainGauge runs.
             If .Tables(0).Rows(0).Item(29) = True Then
                 ResetRainGauge()
@@ -99,15 +97,15 @@ Partial Public Class frmSystemSetup
             ' Each run appends one dated row, and that date is what the check above compares on a
             ' later run.
             sw.WriteLine(Format(dateToday, "MM/dd/yyyy") + "," + word(1) + "," + word(2) + "," + word(3) + "," + word(4))
-            Dim intTempToday As Decimal
+            Dim etoToday As Decimal
             Dim rainToday As Decimal
             Dim effRainToday As Decimal
-            intTempToday = CDec(word(1))
+            etoToday = CDec(word(1))
             rainToday = CDec(word(2))
             effRainToday = CDec(word(3))
             sw.Close()
             reader.Close()
-            Dim arrRain(,) = New String(1, 1) {}
+            Dim ksTable(,) = New String(1, 1) {}
             'open Kimberly level break file
             Dim sr2 As StreamReader
             sr2 = File.OpenText(strDirectory + "\ks.csv")
@@ -121,25 +119,25 @@ Partial Public Class frmSystemSetup
             reader4 = System.Xml.XmlReader.Create(strDirectory + "\SystemSetup.xml", New System.Xml.XmlReaderSettings())
 
             Dim dsSoils As New System.Data.DataSet
-            Dim dsHours As New System.Data.DataSet
+            Dim dsTimerSetup As New System.Data.DataSet
             Dim dsSystem As New System.Data.DataSet
 
             dsSoils.ReadXml(reader2)
 
-            dsHours.ReadXml(reader3)
+            dsTimerSetup.ReadXml(reader3)
 
             dsSystem.ReadXml(reader4)
 
-            Dim address1 As String
-            Dim address2 As String
-            address1 = dsSystem.Tables(0).Rows(0).Item(4)
-            address2 = dsSystem.Tables(0).Rows(0).Item(5)
+            Dim unitCode As String
+            Dim timerPort As String
+            unitCode = dsSystem.Tables(0).Rows(0).Item(4)
+            timerPort = dsSystem.Tables(0).Rows(0).Item(5)
 
             'get the moisture bank
 
             Dim strFileIn As String
 
-            ' Column 4 of SystemSetup is both the moisture file prefix and address1, which is sent
+            ' Column 4 of SystemSetup is both the moisture file prefix and unitCode, which is sent
             ' to the timer.
             strFileIn = dsSystem.Tables(0).Rows(0).Item(4) & "MB.csv"
 
@@ -149,34 +147,34 @@ Partial Public Class frmSystemSetup
             fsMB = New StreamReader(strDirectory + "\" + strFileIn)
             fsMB.Close()
 
-            Dim stringSoilChosen(8) As String
-            Dim stringSunExp(8) As String
+            Dim soilName(8) As String
+            Dim soilRecord(8) As String
             Dim doubSetPercent(8) As Decimal
             Dim doubTankChosen(8) As Decimal
-            Dim doubMatChosen(8) As Decimal
-            Dim strIrriMethod(8) As String
+            Dim rootDepth(8) As Decimal
+            Dim ksName(8) As String
             Dim doubKs(8) As Double
-            Dim stringOverPercent(8) As String
-            Dim doubOverPercent(8) As Double
-            Dim stringChill(8) As String
-            Dim doubChill(8) As Double
-            Dim doubSunExp(8) As Decimal
-            Dim doubCropCoef(8) As Decimal
+            Dim kdName(8) As String
+            Dim kdFactor(8) As Double
+            Dim kmcName(8) As String
+            Dim kmcFactor(8) As Double
+            Dim mad(8) As Decimal
+            Dim slopeFactor(8) As Decimal
 
 
-            ' Items 96 to 103 name each zone's irrigation method, matched against column 0 of
+            ' Items 96 to 103 name each zone's plant species, matched against column 0 of
             ' ks.csv.
-            strIrriMethod(1) = dsHours.Tables(0).Rows(0).Item(96)
+            ksName(1) = dsTimerSetup.Tables(0).Rows(0).Item(96)
 
-            strIrriMethod(2) = dsHours.Tables(0).Rows(0).Item(97)
-            strIrriMethod(3) = dsHours.Tables(0).Rows(0).Item(98)
-            strIrriMethod(4) = dsHours.Tables(0).Rows(0).Item(99)
-            strIrriMethod(5) = dsHours.Tables(0).Rows(0).Item(100)
+            ksName(2) = dsTimerSetup.Tables(0).Rows(0).Item(97)
+            ksName(3) = dsTimerSetup.Tables(0).Rows(0).Item(98)
+            ksName(4) = dsTimerSetup.Tables(0).Rows(0).Item(99)
+            ksName(5) = dsTimerSetup.Tables(0).Rows(0).Item(100)
 
-            strIrriMethod(6) = dsHours.Tables(0).Rows(0).Item(101)
+            ksName(6) = dsTimerSetup.Tables(0).Rows(0).Item(101)
 
-            strIrriMethod(7) = dsHours.Tables(0).Rows(0).Item(102)
-            strIrriMethod(8) = dsHours.Tables(0).Rows(0).Item(103)
+            ksName(7) = dsTimerSetup.Tables(0).Rows(0).Item(102)
+            ksName(8) = dsTimerSetup.Tables(0).Rows(0).Item(103)
 
             Dim value As String
 
@@ -192,30 +190,30 @@ Partial Public Class frmSystemSetup
 
 
 
-            Dim rodRecord As String = strRecord(0)
+            Dim ksLine As String = strRecord(0)
 
-            Dim separators1 As Char() = New Char(0) {Microsoft.VisualBasic.ChrW(44)}
-            Dim word1 As String() = rodRecord.Split(separators1)
+            Dim separators1 As Char() = New Char(0) {","c}
+            Dim word1 As String() = ksLine.Split(separators1)
 
             Dim intArraySize2 As Long
             intArraySize2 = UBound(word1, 1)
 
 
             'set up multi dimensional array
-            ReDim arrRain(intArraySize1, intArraySize2)
+            ReDim ksTable(intArraySize1, intArraySize2)
 
             Dim intX As Integer
             Dim intY As Integer
 
             For intX = 0 To intArraySize1
-                rodRecord = strRecord(intX)
+                ksLine = strRecord(intX)
 
-                separators1 = New Char(0) {Microsoft.VisualBasic.ChrW(44)}
-                word1 = rodRecord.Split(separators1)
+                separators1 = New Char(0) {","c}
+                word1 = ksLine.Split(separators1)
 
 
                 For intY = 0 To intArraySize2
-                    arrRain(intX, intY) = word1(intY)
+                    ksTable(intX, intY) = word1(intY)
                 Next
                 'this is the end of the loop
             Next
@@ -225,109 +223,109 @@ Partial Public Class frmSystemSetup
             Dim intMonth As Integer = rodCurrentDate.Month() 'Variable to store the current month
 
 
-            For intFindWater = 1 To 8
-                doubKs(intFindWater) = 0
+            For zone = 1 To 8
+                doubKs(zone) = 0
 
 
-                For intF = 0 To intArraySize1
+                For row = 0 To intArraySize1
                     ' Only zones enabled in items 56 to 63 get a Ks; the others stay 0. If several
                     ' ks.csv rows name the same method, the last one wins. intMonth (1 to 12) is
                     ' the column index, so rows need at least 13 fields.
-                    If strIrriMethod(intFindWater).ToString = arrRain(intF, 0) And dsHours.Tables(0).Rows(0).Item(55 + intFindWater) = "1" Then
-                        doubKs(intFindWater) = arrRain(intF, intMonth)
+                    If ksName(zone).ToString = ksTable(row, 0) And dsTimerSetup.Tables(0).Rows(0).Item(55 + zone) = "1" Then
+                        doubKs(zone) = ksTable(row, intMonth)
                     End If
 
 
-                Next intF
+                Next row
             Next
 
-            stringOverPercent(1) = dsHours.Tables(0).Rows(0).Item(80)
+            kdName(1) = dsTimerSetup.Tables(0).Rows(0).Item(80)
 
-            stringOverPercent(2) = dsHours.Tables(0).Rows(0).Item(81)
-            stringOverPercent(3) = dsHours.Tables(0).Rows(0).Item(82)
-            stringOverPercent(4) = dsHours.Tables(0).Rows(0).Item(83)
-            stringOverPercent(5) = dsHours.Tables(0).Rows(0).Item(84)
+            kdName(2) = dsTimerSetup.Tables(0).Rows(0).Item(81)
+            kdName(3) = dsTimerSetup.Tables(0).Rows(0).Item(82)
+            kdName(4) = dsTimerSetup.Tables(0).Rows(0).Item(83)
+            kdName(5) = dsTimerSetup.Tables(0).Rows(0).Item(84)
 
-            stringOverPercent(6) = dsHours.Tables(0).Rows(0).Item(85)
+            kdName(6) = dsTimerSetup.Tables(0).Rows(0).Item(85)
 
-            stringOverPercent(7) = dsHours.Tables(0).Rows(0).Item(86)
-            stringOverPercent(8) = dsHours.Tables(0).Rows(0).Item(87)
+            kdName(7) = dsTimerSetup.Tables(0).Rows(0).Item(86)
+            kdName(8) = dsTimerSetup.Tables(0).Rows(0).Item(87)
 
-            For inchGet = 1 To 8
+            For zone = 1 To 8
                 ' Text outside these seven leaves the factor at 0, which zeroes that zone's
                 ' evapotranspiration.
-                If stringOverPercent(inchGet) = "Extremely high" Then
-                    doubOverPercent(inchGet) = 1.3
+                If kdName(zone) = "Extremely high" Then
+                    kdFactor(zone) = 1.3
                 End If
 
-                If stringOverPercent(inchGet) = "Very high" Then
-                    doubOverPercent(inchGet) = 1.2
+                If kdName(zone) = "Very high" Then
+                    kdFactor(zone) = 1.2
                 End If
 
-                If stringOverPercent(inchGet) = "High" Then
-                    doubOverPercent(inchGet) = 1.1
+                If kdName(zone) = "High" Then
+                    kdFactor(zone) = 1.1
                 End If
 
-                If stringOverPercent(inchGet) = "Average" Then
-                    doubOverPercent(inchGet) = 1.0
+                If kdName(zone) = "Average" Then
+                    kdFactor(zone) = 1.0
                 End If
 
-                If stringOverPercent(inchGet) = "Low" Then
-                    doubOverPercent(inchGet) = 0.9
+                If kdName(zone) = "Low" Then
+                    kdFactor(zone) = 0.9
                 End If
 
-                If stringOverPercent(inchGet) = "Very low" Then
-                    doubOverPercent(inchGet) = 0.8
+                If kdName(zone) = "Very low" Then
+                    kdFactor(zone) = 0.8
                 End If
 
-                If stringOverPercent(inchGet) = "Extremely low" Then
-                    doubOverPercent(inchGet) = 0.7
+                If kdName(zone) = "Extremely low" Then
+                    kdFactor(zone) = 0.7
                 End If
             Next
 
 
 
-            stringChill(1) = dsHours.Tables(0).Rows(0).Item(88)
+            kmcName(1) = dsTimerSetup.Tables(0).Rows(0).Item(88)
 
-            stringChill(2) = dsHours.Tables(0).Rows(0).Item(89)
-            stringChill(3) = dsHours.Tables(0).Rows(0).Item(90)
-            stringChill(4) = dsHours.Tables(0).Rows(0).Item(91)
-            stringChill(5) = dsHours.Tables(0).Rows(0).Item(92)
+            kmcName(2) = dsTimerSetup.Tables(0).Rows(0).Item(89)
+            kmcName(3) = dsTimerSetup.Tables(0).Rows(0).Item(90)
+            kmcName(4) = dsTimerSetup.Tables(0).Rows(0).Item(91)
+            kmcName(5) = dsTimerSetup.Tables(0).Rows(0).Item(92)
 
-            stringChill(6) = dsHours.Tables(0).Rows(0).Item(93)
+            kmcName(6) = dsTimerSetup.Tables(0).Rows(0).Item(93)
 
-            stringChill(7) = dsHours.Tables(0).Rows(0).Item(94)
-            stringChill(8) = dsHours.Tables(0).Rows(0).Item(95)
+            kmcName(7) = dsTimerSetup.Tables(0).Rows(0).Item(94)
+            kmcName(8) = dsTimerSetup.Tables(0).Rows(0).Item(95)
 
-            For inchGet = 1 To 8
+            For zone = 1 To 8
                 ' Same 1.3 to 0.7 scale as above; unmatched text leaves 0.
-                If stringChill(inchGet) = "Full sun and wind" Then
-                    doubChill(inchGet) = 1.3
+                If kmcName(zone) = "Full sun and wind" Then
+                    kmcFactor(zone) = 1.3
                 End If
 
-                If stringChill(inchGet) = "Full sun" Then
-                    doubChill(inchGet) = 1.2
+                If kmcName(zone) = "Full sun" Then
+                    kmcFactor(zone) = 1.2
 
                 End If
 
-                If stringChill(inchGet) = "Most sun" Then
-                    doubChill(inchGet) = 1.1
+                If kmcName(zone) = "Most sun" Then
+                    kmcFactor(zone) = 1.1
                 End If
 
-                If stringChill(inchGet) = "Half sun" Then
-                    doubChill(inchGet) = 1.0
+                If kmcName(zone) = "Half sun" Then
+                    kmcFactor(zone) = 1.0
                 End If
 
 
-                If stringChill(inchGet) = "Some sun" Then
-                    doubChill(inchGet) = 0.9
+                If kmcName(zone) = "Some sun" Then
+                    kmcFactor(zone) = 0.9
                 End If
-                If stringChill(inchGet) = "Little sun" Then
-                    doubChill(inchGet) = 0.8
+                If kmcName(zone) = "Little sun" Then
+                    kmcFactor(zone) = 0.8
                 End If
 
-                If stringChill(inchGet) = "No sun" Then
-                    doubChill(inchGet) = 0.7
+                If kmcName(zone) = "No sun" Then
+                    kmcFactor(zone) = 0.7
                 End If
             Next
 
@@ -340,29 +338,29 @@ Partial Public Class frmSystemSetup
             intY = 0
             For cntr = 1 To 8
                 ' Soil entries are comma lists in columns 0 to 6 of SoilTypes.xml. Field 0 is the
-                ' name matched against items 72 to 79, field 1 feeds doubSunExp, field 2 the set
+                ' name matched against items 72 to 79, field 1 feeds mad, field 2 the set
                 ' percent, and fields 3 to 6 the crop coefficient for each age band.
-                stringSoilChosen(cntr) = dsHours.Tables(0).Rows(0).Item(71 + cntr)
+                soilName(cntr) = dsTimerSetup.Tables(0).Rows(0).Item(71 + cntr)
                 For cntr2 = 0 To 6
 
 
-                    stringSunExp(cntr) = dsSoils.Tables(0).Rows(0).Item(cntr2)
-                    stringSunExp(cntr) = stringSunExp(cntr).Split(Microsoft.VisualBasic.ChrW(44)).GetValue(0)
-                    If stringSoilChosen(cntr) = stringSunExp(cntr) Then
+                    soilRecord(cntr) = dsSoils.Tables(0).Rows(0).Item(cntr2)
+                    soilRecord(cntr) = soilRecord(cntr).Split(","c).GetValue(0)
+                    If soilName(cntr) = soilRecord(cntr) Then
 
                         intY = cntr2
                     End If
 
-                    If stringSoilChosen(cntr) = stringSunExp(cntr) Then
+                    If soilName(cntr) = soilRecord(cntr) Then
 
                         Exit For
 
                     End If
                 Next cntr2
 
-                stringSunExp(cntr) = dsSoils.Tables(0).Rows(0).Item(intY)
+                soilRecord(cntr) = dsSoils.Tables(0).Rows(0).Item(intY)
 
-                doubMatChosen(cntr) = dsHours.Tables(0).Rows(0).Item(15 + cntr)
+                rootDepth(cntr) = dsTimerSetup.Tables(0).Rows(0).Item(15 + cntr)
 
 
                 'get the crop coefficients
@@ -370,29 +368,29 @@ Partial Public Class frmSystemSetup
 
 
 
-                doubSetPercent(cntr) = stringSunExp(cntr).Split(Microsoft.VisualBasic.ChrW(44)).GetValue(2)
+                doubSetPercent(cntr) = soilRecord(cntr).Split(","c).GetValue(2)
 
                 ' Example: 0.15 with item value 12 gives a tank of 1.8.
-                doubTankChosen(cntr) = doubSetPercent(cntr) * doubMatChosen(cntr)
+                doubTankChosen(cntr) = doubSetPercent(cntr) * rootDepth(cntr)
 
-                doubSunExp(cntr) = stringSunExp(cntr).Split(Microsoft.VisualBasic.ChrW(44)).GetValue(1)
+                mad(cntr) = soilRecord(cntr).Split(","c).GetValue(1)
 
                 ' Items 64 to 71 hold each zone's band. A value outside the four listed leaves the
                 ' coefficient at 0.
-                If dsHours.Tables(0).Rows(0).Item(cntr + 64 - 1) = "0to3" Then
-                    doubCropCoef(cntr) = stringSunExp(cntr).Split(Microsoft.VisualBasic.ChrW(44)).GetValue(3)
+                If dsTimerSetup.Tables(0).Rows(0).Item(cntr + 64 - 1) = "0to3" Then
+                    slopeFactor(cntr) = soilRecord(cntr).Split(","c).GetValue(3)
                 End If
 
-                If dsHours.Tables(0).Rows(0).Item(cntr + 64 - 1) = ">4to6" Then
-                    doubCropCoef(cntr) = stringSunExp(cntr).Split(Microsoft.VisualBasic.ChrW(44)).GetValue(4)
+                If dsTimerSetup.Tables(0).Rows(0).Item(cntr + 64 - 1) = ">4to6" Then
+                    slopeFactor(cntr) = soilRecord(cntr).Split(","c).GetValue(4)
                 End If
 
-                If dsHours.Tables(0).Rows(0).Item(cntr + 64 - 1) = ">7to12" Then
-                    doubCropCoef(cntr) = stringSunExp(cntr).Split(Microsoft.VisualBasic.ChrW(44)).GetValue(5)
+                If dsTimerSetup.Tables(0).Rows(0).Item(cntr + 64 - 1) = ">7to12" Then
+                    slopeFactor(cntr) = soilRecord(cntr).Split(","c).GetValue(5)
                 End If
 
-                If dsHours.Tables(0).Rows(0).Item(cntr + 64 - 1) = ">13" Then
-                    doubCropCoef(cntr) = stringSunExp(cntr).Split(Microsoft.VisualBasic.ChrW(44)).GetValue(6)
+                If dsTimerSetup.Tables(0).Rows(0).Item(cntr + 64 - 1) = ">13" Then
+                    slopeFactor(cntr) = soilRecord(cntr).Split(","c).GetValue(6)
                 End If
 
             Next cntr
@@ -401,57 +399,57 @@ Partial Public Class frmSystemSetup
             'calculating the crop coefficient, chilling factor, and sun exposure
             'factor
             Dim x As Integer
-            Dim doubEvapo(8) As Double
+            Dim etDemand(8) As Double
             For x = 1 To 8
                 ' Example: a reading of 0.25 with Ks 0.8, factor 1.1 and chill 1.2 gives 0.264. A
                 ' zone with Ks 0 gets 0.
-                doubEvapo(x) = intTempToday * doubKs(x) * doubOverPercent(x) * doubChill(x)
+                etDemand(x) = etoToday * doubKs(x) * kdFactor(x) * kmcFactor(x)
 
             Next x
 
-            Dim strCalculatedDate As String = ""
+            Dim lastBalanceLine As String = ""
 
             Dim fsMB1 As StreamReader
 
-            fsMB1 = File.OpenText(strDirectory + "\" + address1 + "MB.csv")
+            fsMB1 = File.OpenText(strDirectory + "\" + unitCode + "MB.csv")
             While fsMB1.EndOfStream <> True
-                strCalculatedDate = fsMB1.ReadLine()
+                lastBalanceLine = fsMB1.ReadLine()
             End While
             Dim doubMb(8) As Decimal
             ' Zone k's balance is field 5k of the last row. This matches the layout written below,
             ' a date followed by five fields per zone, so the two must change together. The file
             ' must already hold at least one full row.
-            doubMb(1) = strCalculatedDate.Split(Microsoft.VisualBasic.ChrW(44)).GetValue(5)
-            doubMb(2) = strCalculatedDate.Split(Microsoft.VisualBasic.ChrW(44)).GetValue(10)
-            doubMb(3) = strCalculatedDate.Split(Microsoft.VisualBasic.ChrW(44)).GetValue(15)
-            doubMb(4) = strCalculatedDate.Split(Microsoft.VisualBasic.ChrW(44)).GetValue(20)
-            doubMb(5) = strCalculatedDate.Split(Microsoft.VisualBasic.ChrW(44)).GetValue(25)
-            doubMb(6) = strCalculatedDate.Split(Microsoft.VisualBasic.ChrW(44)).GetValue(30)
-            doubMb(7) = strCalculatedDate.Split(Microsoft.VisualBasic.ChrW(44)).GetValue(35)
-            doubMb(8) = strCalculatedDate.Split(Microsoft.VisualBasic.ChrW(44)).GetValue(40)
+            doubMb(1) = lastBalanceLine.Split(","c).GetValue(5)
+            doubMb(2) = lastBalanceLine.Split(","c).GetValue(10)
+            doubMb(3) = lastBalanceLine.Split(","c).GetValue(15)
+            doubMb(4) = lastBalanceLine.Split(","c).GetValue(20)
+            doubMb(5) = lastBalanceLine.Split(","c).GetValue(25)
+            doubMb(6) = lastBalanceLine.Split(","c).GetValue(30)
+            doubMb(7) = lastBalanceLine.Split(","c).GetValue(35)
+            doubMb(8) = lastBalanceLine.Split(","c).GetValue(40)
             fsMB1.Close()
 
             Dim swMB As StreamWriter
-            swMB = New StreamWriter(strDirectory + "\" + address1 + "MB.csv", True)
+            swMB = New StreamWriter(strDirectory + "\" + unitCode + "MB.csv", True)
             Dim i As Integer
 
-            Dim tempWaterSupplied(8) As Decimal
-            Dim doubWaterLose(8) As Decimal
-            doubWaterLose(1) = 0
-            doubWaterLose(2) = 0
-            doubWaterLose(3) = 0
-            doubWaterLose(4) = 0
-            doubWaterLose(5) = 0
-            doubWaterLose(6) = 0
-            doubWaterLose(7) = 0
-            doubWaterLose(8) = 0
+            Dim startBalance(8) As Decimal
+            Dim irrigation(8) As Decimal
+            irrigation(1) = 0
+            irrigation(2) = 0
+            irrigation(3) = 0
+            irrigation(4) = 0
+            irrigation(5) = 0
+            irrigation(6) = 0
+            irrigation(7) = 0
+            irrigation(8) = 0
 
             For i = 1 To 8
                 ' Keeps the balance from before today's change for the written row.
-                tempWaterSupplied(i) = doubMb(i)
+                startBalance(i) = doubMb(i)
                 ' New balance = old − evapotranspiration + effective rain, kept between 0 and the
                 ' zone's tank. Example: 1.0 − 0.264 + 0.1 = 0.836.
-                doubMb(i) = doubMb(i) - doubEvapo(i) + effRainToday
+                doubMb(i) = doubMb(i) - etDemand(i) + effRainToday
 
                 If doubMb(i) > doubTankChosen(i) Then
                     doubMb(i) = doubTankChosen(i)
@@ -464,10 +462,10 @@ Partial Public Class frmSystemSetup
             Next i
             ' The row is dated by the PC clock, not by the date read from data.txt. It is written
             ' whether or not watering runs today.
-            swMB.WriteLine(Format(Date.Now, "MM/dd/yyyy") + "," + CStr(tempWaterSupplied(1)) + "," + CStr(doubEvapo(1)) + "," + CStr(effRainToday) + "," + CStr(doubWaterLose(1)) + "," + CStr(doubMb(1)) + "," + CStr(tempWaterSupplied(2)) + "," + CStr(doubEvapo(2)) + "," + CStr(effRainToday) + "," + CStr(doubWaterLose(2)) + "," + CStr(doubMb(2)) + "," + CStr(tempWaterSupplied(3)) + "," + CStr(doubEvapo(3)) + "," + CStr(effRainToday) + "," + CStr(doubWaterLose(3)) + "," + CStr(doubMb(3)) + "," + CStr(tempWaterSupplied(4)) + "," + CStr(doubEvapo(4)) + "," + CStr(effRainToday) + "," + CStr(doubWaterLose(4)) + "," + CStr(doubMb(4)) + "," + CStr(tempWaterSupplied(5)) + "," + CStr(doubEvapo(5)) + "," + CStr(effRainToday) + "," + CStr(doubWaterLose(5)) + "," + CStr(doubMb(5)) + "," + CStr(tempWaterSupplied(6)) + "," + CStr(doubEvapo(6)) + "," + CStr(effRainToday) + "," + CStr(doubWaterLose(6)) + "," + CStr(doubMb(6)) + "," + CStr(tempWaterSupplied(7)) + "," + CStr(doubEvapo(7)) + "," + CStr(effRainToday) + "," + CStr(doubWaterLose(7)) + "," + CStr(doubMb(7)) + "," + CStr(tempWaterSupplied(8)) + "," + CStr(doubEvapo(8)) + "," + CStr(effRainToday) + "," + CStr(doubWaterLose(8)) + "," + CStr(doubMb(8)) + ",0.00,0.00,0.00,0.00,0.00,0.00,0.00,0.00")
+            swMB.WriteLine(Format(Date.Now, "MM/dd/yyyy") + "," + CStr(startBalance(1)) + "," + CStr(etDemand(1)) + "," + CStr(effRainToday) + "," + CStr(irrigation(1)) + "," + CStr(doubMb(1)) + "," + CStr(startBalance(2)) + "," + CStr(etDemand(2)) + "," + CStr(effRainToday) + "," + CStr(irrigation(2)) + "," + CStr(doubMb(2)) + "," + CStr(startBalance(3)) + "," + CStr(etDemand(3)) + "," + CStr(effRainToday) + "," + CStr(irrigation(3)) + "," + CStr(doubMb(3)) + "," + CStr(startBalance(4)) + "," + CStr(etDemand(4)) + "," + CStr(effRainToday) + "," + CStr(irrigation(4)) + "," + CStr(doubMb(4)) + "," + CStr(startBalance(5)) + "," + CStr(etDemand(5)) + "," + CStr(effRainToday) + "," + CStr(irrigation(5)) + "," + CStr(doubMb(5)) + "," + CStr(startBalance(6)) + "," + CStr(etDemand(6)) + "," + CStr(effRainToday) + "," + CStr(irrigation(6)) + "," + CStr(doubMb(6)) + "," + CStr(startBalance(7)) + "," + CStr(etDemand(7)) + "," + CStr(effRainToday) + "," + CStr(irrigation(7)) + "," + CStr(doubMb(7)) + "," + CStr(startBalance(8)) + "," + CStr(etDemand(8)) + "," + CStr(effRainToday) + "," + CStr(irrigation(8)) + "," + CStr(doubMb(8)) + ",0.00,0.00,0.00,0.00,0.00,0.00,0.00,0.00")
 
             swMB.Close()
-            Dim boolRunCheck As Boolean = False
+            Dim runToday As Boolean = False
 
             Dim intToday As Integer
             Dim rodTimeToday As Date = Date.Now()
@@ -478,15 +476,15 @@ Partial Public Class frmSystemSetup
             ' Items 6, 7, 9 and 12 select even days, odd days, every day and chosen weekdays. Each
             ' test only sets True, so a later match overrides the day-31 skip.
             If dsSystem.Tables(0).Rows(0).Item(6) = "True" And intToday Mod 2 = 0 Then
-                boolRunCheck = True
+                runToday = True
             End If
 
             If dsSystem.Tables(0).Rows(0).Item(7) = "True" And intToday Mod 2 = 1 Then
-                boolRunCheck = True
+                runToday = True
 
                 ' On the 31st with item 8 set to 1, the odd-day run is cancelled.
                 If intToday = 31 And dsSystem.Tables(0).Rows(0).Item(8) = "1" Then
-                    boolRunCheck = False
+                    runToday = False
                     InitializeTimer()
                 End If
 
@@ -494,153 +492,153 @@ Partial Public Class frmSystemSetup
 
             'go by minutes
             If dsSystem.Tables(0).Rows(0).Item(9) = "True" Then
-                boolRunCheck = True
+                runToday = True
             End If
 
             ' DayOfWeek gives 0 for Sunday through 6 for Saturday, so items 13 to 19 are the
-            ' Sunday to Saturday flags. The same columns are read again as the PI flags further
+            ' Sunday to Saturday flags. The same columns are read again as the weekday bits further
             ' down.
             If dsSystem.Tables(0).Rows(0).Item(12) = "True" And dsSystem.Tables(0).Rows(0).Item(13) = "1" And intToday2 = "0" Then
-                boolRunCheck = True
+                runToday = True
             End If
 
             If dsSystem.Tables(0).Rows(0).Item(12) = "True" And dsSystem.Tables(0).Rows(0).Item(14) = "1" And intToday2 = "1" Then
-                boolRunCheck = True
+                runToday = True
             End If
 
             If dsSystem.Tables(0).Rows(0).Item(12) = "True" And dsSystem.Tables(0).Rows(0).Item(15) = "1" And intToday2 = "2" Then
-                boolRunCheck = True
+                runToday = True
             End If
 
             If dsSystem.Tables(0).Rows(0).Item(12) = "True" And dsSystem.Tables(0).Rows(0).Item(16) = "1" And intToday2 = "3" Then
-                boolRunCheck = True
+                runToday = True
             End If
 
             If dsSystem.Tables(0).Rows(0).Item(12) = "True" And dsSystem.Tables(0).Rows(0).Item(17) = "1" And intToday2 = "4" Then
-                boolRunCheck = True
+                runToday = True
             End If
 
             If dsSystem.Tables(0).Rows(0).Item(12) = "True" And dsSystem.Tables(0).Rows(0).Item(18) = "1" And intToday2 = "5" Then
-                boolRunCheck = True
+                runToday = True
             End If
 
             If dsSystem.Tables(0).Rows(0).Item(12) = "True" And dsSystem.Tables(0).Rows(0).Item(19) = "1" And intToday2 = "6" Then
-                boolRunCheck = True
+                runToday = True
             End If
 
             ' Today's weather and moisture rows are already written, so a day without watering
             ' still advances the balance.
-            If boolRunCheck = False Then
+            If runToday = False Then
                 sr2.Close()
                 reader4.Close()
                 reader3.Close()
                 reader2.Close()
                 Exit Sub
             End If
-            Dim prpConstantLawnPa(8) As Decimal
+            Dim flow(8) As Decimal
 
             For intX = 1 To 8
-                prpConstantLawnPa(intX) = dsHours.Tables(0).Rows(0).Item(23 + intX)
+                flow(intX) = dsTimerSetup.Tables(0).Rows(0).Item(23 + intX)
             Next
-            Dim doubIrriAmount(8) As Decimal
+            Dim area(8) As Decimal
 
             For intX = 1 To 8
-                doubIrriAmount(intX) = dsHours.Tables(0).Rows(0).Item(7 + intX)
+                area(intX) = dsTimerSetup.Tables(0).Rows(0).Item(7 + intX)
             Next
 
-            Dim prpRunTimeMaxArray(8) As Decimal
+            Dim efficiency(8) As Decimal
 
             For intX = 1 To 8
-                prpRunTimeMaxArray(intX) = dsHours.Tables(0).Rows(0).Item(31 + intX)
+                efficiency(intX) = dsTimerSetup.Tables(0).Rows(0).Item(31 + intX)
             Next
 
-            Dim doubWater(8) As Decimal
+            Dim precipRate(8) As Decimal
 
             For intX = 1 To 8
                 ' Example: item values 2, 10 and 50 give 96.25 × 2 / (10 / 0.5) = 9.625. The
                 ' amount and run-time items must be non-zero, since Decimal division by zero
                 ' throws.
-                doubWater(intX) = 96.25 * prpConstantLawnPa(intX) / (doubIrriAmount(intX) / (prpRunTimeMaxArray(intX) * 0.01))
+                precipRate(intX) = 96.25 * flow(intX) / (area(intX) / (efficiency(intX) * 0.01))
             Next
             ' Index k pairs hour and minute items 104 + 2k and 105 + 2k for zone k + 1. Example: 1
             ' hour 30 gives 90 minutes.
-            Dim prpMaxCurrent(7) As Decimal
+            Dim extraMinutes(7) As Decimal
 
-            prpMaxCurrent(0) = CType(60 * dsHours.Tables(0).Rows(0).Item(104) + dsHours.Tables(0).Rows(0).Item(105), Decimal)
-            prpMaxCurrent(1) = CType(60 * dsHours.Tables(0).Rows(0).Item(106) + dsHours.Tables(0).Rows(0).Item(107), Decimal)
-            prpMaxCurrent(2) = CType(60 * dsHours.Tables(0).Rows(0).Item(108) + dsHours.Tables(0).Rows(0).Item(109), Decimal)
-            prpMaxCurrent(3) = CType(60 * dsHours.Tables(0).Rows(0).Item(110) + dsHours.Tables(0).Rows(0).Item(111), Decimal)
-            prpMaxCurrent(4) = CType(60 * dsHours.Tables(0).Rows(0).Item(112) + dsHours.Tables(0).Rows(0).Item(113), Decimal)
-            prpMaxCurrent(5) = CType(60 * dsHours.Tables(0).Rows(0).Item(114) + dsHours.Tables(0).Rows(0).Item(115), Decimal)
-            prpMaxCurrent(6) = CType(60 * dsHours.Tables(0).Rows(0).Item(116) + dsHours.Tables(0).Rows(0).Item(117), Decimal)
-            prpMaxCurrent(7) = CType(60 * dsHours.Tables(0).Rows(0).Item(118) + dsHours.Tables(0).Rows(0).Item(119), Decimal)
+            extraMinutes(0) = 60 * dsTimerSetup.Tables(0).Rows(0).Item(104) + dsTimerSetup.Tables(0).Rows(0).Item(105)
+            extraMinutes(1) = 60 * dsTimerSetup.Tables(0).Rows(0).Item(106) + dsTimerSetup.Tables(0).Rows(0).Item(107)
+            extraMinutes(2) = 60 * dsTimerSetup.Tables(0).Rows(0).Item(108) + dsTimerSetup.Tables(0).Rows(0).Item(109)
+            extraMinutes(3) = 60 * dsTimerSetup.Tables(0).Rows(0).Item(110) + dsTimerSetup.Tables(0).Rows(0).Item(111)
+            extraMinutes(4) = 60 * dsTimerSetup.Tables(0).Rows(0).Item(112) + dsTimerSetup.Tables(0).Rows(0).Item(113)
+            extraMinutes(5) = 60 * dsTimerSetup.Tables(0).Rows(0).Item(114) + dsTimerSetup.Tables(0).Rows(0).Item(115)
+            extraMinutes(6) = 60 * dsTimerSetup.Tables(0).Rows(0).Item(116) + dsTimerSetup.Tables(0).Rows(0).Item(117)
+            extraMinutes(7) = 60 * dsTimerSetup.Tables(0).Rows(0).Item(118) + dsTimerSetup.Tables(0).Rows(0).Item(119)
 
-            Dim prpPercentMax As Decimal = dsHours.Tables(0).Rows(0).Item(120)
+            Dim seasonalAdjustment As Decimal = dsTimerSetup.Tables(0).Rows(0).Item(120)
 
-            Dim prpIrriMin(8) As Decimal
-            For intCheckOdd = 0 To 7
-                If dsHours.Tables(0).Rows(0).Item(56 + intCheckOdd) = "1" Then
+            Dim runMinutes(8) As Decimal
+            For zone = 0 To 7
+                If dsTimerSetup.Tables(0).Rows(0).Item(56 + zone) = "1" Then
                     ' Minutes needed to refill the zone to its tank from today's balance, only for
                     ' zones enabled in items 56 to 63, the same flags used for Ks. Example: (1.8 −
                     ' 0.836) / 9.625 × 60 ≈ 6.01, truncated to 6 below.
-                    prpIrriMin(intCheckOdd) = (doubTankChosen(intCheckOdd + 1) - doubMb(intCheckOdd + 1)) / doubWater(intCheckOdd + 1) * 60
+                    runMinutes(zone) = (doubTankChosen(zone + 1) - doubMb(zone + 1)) / precipRate(zone + 1) * 60
                 Else
-                    prpIrriMin(intCheckOdd) = 0
+                    runMinutes(zone) = 0
                 End If
             Next
 
-            Dim prpIrriRate(8) As Double
-            For intCheckOdd = 0 To 7
-                ' doubWater must differ from doubSunExp for every zone, or this Decimal division
+            Dim cycletime(8) As Double
+            For zone = 0 To 7
+                ' precipRate must differ from mad for every zone, or this Decimal division
                 ' throws.
-                prpIrriRate(intCheckOdd) = 60 * doubCropCoef(intCheckOdd + 1) / (doubWater(intCheckOdd + 1) - doubSunExp(intCheckOdd + 1))
+                cycletime(zone) = 60 * slopeFactor(zone + 1) / (precipRate(zone + 1) - mad(zone + 1))
             Next
 
 
-            Dim intGravity(8) As Decimal
-            For intCheckOdd = 0 To 7
+            Dim soakMinutes(8) As Decimal
+            For zone = 0 To 7
                 ' Soak time in minutes, checked below against the gap between cycles. Example: 0.5
                 ' / 9.625 × 60 ≈ 3.1. A zero rate, as from a zero flow on an unused zone, gives 0.
-                If doubWater(intCheckOdd + 1) = 0 Then
-                    intGravity(intCheckOdd) = 0
+                If precipRate(zone + 1) = 0 Then
+                    soakMinutes(zone) = 0
                 Else
-                    intGravity(intCheckOdd) = (doubSunExp(intCheckOdd + 1) / doubWater(intCheckOdd + 1)) * 60
+                    soakMinutes(zone) = (mad(zone + 1) / precipRate(zone + 1)) * 60
                 End If
             Next
 
-            For intCheckOdd = 0 To 7
-                prpIrriMin(intCheckOdd) = Int(prpIrriMin(intCheckOdd))
+            For zone = 0 To 7
+                runMinutes(zone) = Int(runMinutes(zone))
             Next
 
 
-            For intCheckOdd = 0 To 7
+            For zone = 0 To 7
                 ' Scaled by the percentage in item 120 and truncated: 90 minutes at 80 gives 72.
-                prpMaxCurrent(intCheckOdd) = Int(prpMaxCurrent(intCheckOdd) * (prpPercentMax / 100))
+                extraMinutes(zone) = Int(extraMinutes(zone) * (seasonalAdjustment / 100))
             Next
 
-            For intCheckOdd = 0 To 7
+            For zone = 0 To 7
                 ' 599 minutes is 9:59, the largest value the "0" + hour formatting below renders
                 ' as a two-digit hour.
-                If prpMaxCurrent(intCheckOdd) > 599 Then
-                    prpMaxCurrent(intCheckOdd) = 599
+                If extraMinutes(zone) > 599 Then
+                    extraMinutes(zone) = 599
                 Else
-                    prpMaxCurrent(intCheckOdd) = prpMaxCurrent(intCheckOdd)
+                    extraMinutes(zone) = extraMinutes(zone)
                 End If
             Next
 
-            For intCheckOdd = 0 To 7
+            For zone = 0 To 7
                 ' Added to every zone, including those whose minutes were set to 0 above.
-                prpIrriMin(intCheckOdd) = prpIrriMin(intCheckOdd) + prpMaxCurrent(intCheckOdd)
+                runMinutes(zone) = runMinutes(zone) + extraMinutes(zone)
             Next
 
-            Dim prpIrriTime(8) As Decimal
-            For intCheckOdd = 0 To 7
+            Dim cycleCount(8) As Decimal
+            For zone = 0 To 7
                 ' A zero rate, as from a slope that matched none of the four bands, gives 0: one
                 ' cycle.
-                If prpIrriRate(intCheckOdd) = 0 Then
-                    prpIrriTime(intCheckOdd) = 0
+                If cycletime(zone) = 0 Then
+                    cycleCount(zone) = 0
                 Else
-                    prpIrriTime(intCheckOdd) = prpIrriMin(intCheckOdd) / prpIrriRate(intCheckOdd)
+                    cycleCount(zone) = runMinutes(zone) / cycletime(zone)
                 End If
             Next
 
@@ -662,9 +660,9 @@ Partial Public Class frmSystemSetup
             rodStopDate = Convert.ToDateTime("01-01-2010 00:00:00")
 
             ' Slot 0 and slot 9 hold a pass's start and end; slots 1 to 8 hold zones 1 to 8.
-            Dim stringBase() As String = New String(9) {"00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00"}
-            Dim stringRM() As String = New String(9) {"00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00"}
-            Dim stringPURM() As String = New String(9) {"00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00"}
+            Dim programA() As String = New String(9) {"00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00"}
+            Dim programB() As String = New String(9) {"00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00"}
+            Dim programC() As String = New String(9) {"00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00"}
 
             ' These are indexed 0 to 7 for zones 1 to 8, one lower than the 1-based per-zone
             ' arrays above.
@@ -678,13 +676,13 @@ Partial Public Class frmSystemSetup
             For inc = 0 To 7
                 ' Up to 1 gives one cycle, over 1 up to 2 gives two, and over 2 gives three. The
                 ' three tests cover every value, so intSplit is always set for the current zone.
-                If prpIrriTime(inc) <= 1 Then
+                If cycleCount(inc) <= 1 Then
                     intSplit = 1
                 End If
-                If prpIrriTime(inc) > 1 And prpIrriTime(inc) <= 2 Then
+                If cycleCount(inc) > 1 And cycleCount(inc) <= 2 Then
                     intSplit = 2
                 End If
-                If prpIrriTime(inc) > 2 Then
+                If cycleCount(inc) > 2 Then
                     intSplit = 3
                 End If
 
@@ -692,38 +690,38 @@ Partial Public Class frmSystemSetup
                     Case 1
                         ' One cycle takes every minute. intMinTotal and intMinRM stay 0, which the
                         ' later passes treat as no cycle for this zone.
-                        intBaseMin(inc) = prpIrriMin(inc) / 1
+                        intBaseMin(inc) = runMinutes(inc) / 1
                     Case 2
-                        ' prpIrriMin is whole after Int, so the fraction is 0 or 0.5, and the
+                        ' runMinutes is whole after Int, so the fraction is 0 or 0.5, and the
                         ' first cycle takes the extra minute. Example: 7 minutes splits into 4 and
                         ' 3.
-                        decFraction = prpIrriMin(inc) / 2 - Int(prpIrriMin(inc) / 2)
-                        intBaseMin(inc) = prpIrriMin(inc) / 2 + decFraction
-                        intMinTotal(inc) = prpIrriMin(inc) / 2 - decFraction
+                        decFraction = runMinutes(inc) / 2 - Int(runMinutes(inc) / 2)
+                        intBaseMin(inc) = runMinutes(inc) / 2 + decFraction
+                        intMinTotal(inc) = runMinutes(inc) / 2 - decFraction
                     Case 3
                         ' The fraction is 0, about 0.333 or about 0.667, which the range tests
-                        ' below pick out. The cycles always sum to prpIrriMin: 10 gives 4, 3, 3
+                        ' below pick out. The cycles always sum to runMinutes: 10 gives 4, 3, 3
                         ' and 11 gives 4, 4, 3.
-                        decFraction = prpIrriMin(inc) / 3 - Int(prpIrriMin(inc) / 3)
+                        decFraction = runMinutes(inc) / 3 - Int(runMinutes(inc) / 3)
                         If decFraction = 0 Then
-                            intBaseMin(inc) = prpIrriMin(inc) / 3
+                            intBaseMin(inc) = runMinutes(inc) / 3
                         End If
                         If decFraction > 0.3 And decFraction < 0.4 Then
-                            intBaseMin(inc) = Int(prpIrriMin(inc) / 3) + 1
+                            intBaseMin(inc) = Int(runMinutes(inc) / 3) + 1
                         End If
                         If decFraction > 0.6 And decFraction < 0.7 Then
-                            intBaseMin(inc) = Int(prpIrriMin(inc) / 3) + 1
+                            intBaseMin(inc) = Int(runMinutes(inc) / 3) + 1
                         End If
                         If decFraction = 0 Then
-                            intMinTotal(inc) = prpIrriMin(inc) / 3
+                            intMinTotal(inc) = runMinutes(inc) / 3
                         End If
                         If decFraction > 0.3 And decFraction < 0.4 Then
-                            intMinTotal(inc) = Int(prpIrriMin(inc) / 3)
+                            intMinTotal(inc) = Int(runMinutes(inc) / 3)
                         End If
                         If decFraction > 0.6 And decFraction < 0.7 Then
-                            intMinTotal(inc) = Int(prpIrriMin(inc) / 3) + 1
+                            intMinTotal(inc) = Int(runMinutes(inc) / 3) + 1
                         End If
-                        intMinRM(inc) = Int(prpIrriMin(inc) / 3)
+                        intMinRM(inc) = Int(runMinutes(inc) / 3)
                 End Select
             Next
 
@@ -740,12 +738,12 @@ Partial Public Class frmSystemSetup
                 If intBaseMin(inc) >= 60 Then
                     intMin = intBaseMin(inc) - intHour * 60
                 End If
-                If intBaseMin(inc) >= 60 And intMin <= 9 Then stringBase(inc + 1) = "0" + CStr(intHour) + ":0" + CStr(intMin) + ":00"
-                If intBaseMin(inc) >= 60 And intMin > 9 Then stringBase(inc + 1) = "0" + CStr(intHour) + ":" + CStr(intMin) + ":00"
+                If intBaseMin(inc) >= 60 And intMin <= 9 Then programA(inc + 1) = "0" + CStr(intHour) + ":0" + CStr(intMin) + ":00"
+                If intBaseMin(inc) >= 60 And intMin > 9 Then programA(inc + 1) = "0" + CStr(intHour) + ":" + CStr(intMin) + ":00"
 
-                If intBaseMin(inc) < 60 And intBaseMin(inc) <= 9 Then stringBase(inc + 1) = "00:0" + CStr(Int(intBaseMin(inc))) + ":00"
-                If intBaseMin(inc) < 60 And intBaseMin(inc) > 9 Then stringBase(inc + 1) = "00:" + CStr(Int(intBaseMin(inc))) + ":00"
-                If intBaseMin(inc) = 0 Then stringBase(inc + 1) = "00:00:00"
+                If intBaseMin(inc) < 60 And intBaseMin(inc) <= 9 Then programA(inc + 1) = "00:0" + CStr(Int(intBaseMin(inc))) + ":00"
+                If intBaseMin(inc) < 60 And intBaseMin(inc) > 9 Then programA(inc + 1) = "00:" + CStr(Int(intBaseMin(inc))) + ":00"
+                If intBaseMin(inc) = 0 Then programA(inc + 1) = "00:00:00"
 
                 If intMinTotal(inc) >= 60 Then
                     intHour = Int(intMinTotal(inc) / 60)
@@ -754,12 +752,12 @@ Partial Public Class frmSystemSetup
                 If intMinTotal(inc) >= 60 Then
                     intMin = intMinTotal(inc) - intHour * 60
                 End If
-                If intMinTotal(inc) >= 60 And intMin <= 9 Then stringRM(inc + 1) = "0" + CStr(intHour) + ":0" + CStr(intMin) + ":00"
-                If intMinTotal(inc) >= 60 And intMin > 9 Then stringRM(inc + 1) = "0" + CStr(intHour) + ":" + CStr(intMin) + ":00"
+                If intMinTotal(inc) >= 60 And intMin <= 9 Then programB(inc + 1) = "0" + CStr(intHour) + ":0" + CStr(intMin) + ":00"
+                If intMinTotal(inc) >= 60 And intMin > 9 Then programB(inc + 1) = "0" + CStr(intHour) + ":" + CStr(intMin) + ":00"
 
-                If intMinTotal(inc) < 60 And intMinTotal(inc) <= 9 Then stringRM(inc + 1) = "00:0" + CStr(Int(intMinTotal(inc))) + ":00"
-                If intMinTotal(inc) < 60 And intMinTotal(inc) > 9 Then stringRM(inc + 1) = "00:" + CStr(Int(intMinTotal(inc))) + ":00"
-                If intMinTotal(inc) = 0 Then stringRM(inc + 1) = "00:00:00"
+                If intMinTotal(inc) < 60 And intMinTotal(inc) <= 9 Then programB(inc + 1) = "00:0" + CStr(Int(intMinTotal(inc))) + ":00"
+                If intMinTotal(inc) < 60 And intMinTotal(inc) > 9 Then programB(inc + 1) = "00:" + CStr(Int(intMinTotal(inc))) + ":00"
+                If intMinTotal(inc) = 0 Then programB(inc + 1) = "00:00:00"
 
                 If intMinRM(inc) >= 60 Then
                     intHour = Int(intMinRM(inc) / 60)
@@ -768,12 +766,12 @@ Partial Public Class frmSystemSetup
                 If intMinRM(inc) >= 60 Then
                     intMin = intMinRM(inc) - intHour * 60
                 End If
-                If intMinRM(inc) >= 60 And intMin <= 9 Then stringPURM(inc + 1) = "0" + CStr(intHour) + ":0" + CStr(intMin) + ":00"
-                If intMinRM(inc) >= 60 And intMin > 9 Then stringPURM(inc + 1) = "0" + CStr(intHour) + ":" + CStr(intMin) + ":00"
+                If intMinRM(inc) >= 60 And intMin <= 9 Then programC(inc + 1) = "0" + CStr(intHour) + ":0" + CStr(intMin) + ":00"
+                If intMinRM(inc) >= 60 And intMin > 9 Then programC(inc + 1) = "0" + CStr(intHour) + ":" + CStr(intMin) + ":00"
 
-                If intMinRM(inc) < 60 And intMinRM(inc) <= 9 Then stringPURM(inc + 1) = "00:0" + CStr(Int(intMinRM(inc))) + ":00"
-                If intMinRM(inc) < 60 And intMinRM(inc) > 9 Then stringPURM(inc + 1) = "00:" + CStr(Int(intMinRM(inc))) + ":00"
-                If intMinRM(inc) = 0 Then stringPURM(inc + 1) = "00:00:00"
+                If intMinRM(inc) < 60 And intMinRM(inc) <= 9 Then programC(inc + 1) = "00:0" + CStr(Int(intMinRM(inc))) + ":00"
+                If intMinRM(inc) < 60 And intMinRM(inc) > 9 Then programC(inc + 1) = "00:" + CStr(Int(intMinRM(inc))) + ":00"
+                If intMinRM(inc) = 0 Then programC(inc + 1) = "00:00:00"
 
             Next
 
@@ -788,16 +786,16 @@ Partial Public Class frmSystemSetup
 
             'This section adds the cycle times to the base time
 
-            stringBase(0) = "00:00:00"
+            programA(0) = "00:00:00"
 
             For inc = 0 To 7
 
                 Dim strSplitBaseHour As Short = 0
                 Dim strSplitBaseMin As Short = 0
                 Dim strSplitBaseSec As Short = 0
-                strSplitBaseHour = stringBase(inc + 1).Substring(0, 2)
-                strSplitBaseMin = stringBase(inc + 1).Substring(3, 2)
-                strSplitBaseSec = stringBase(inc + 1).Substring(6, 2)
+                strSplitBaseHour = programA(inc + 1).Substring(0, 2)
+                strSplitBaseMin = programA(inc + 1).Substring(3, 2)
+                strSplitBaseSec = programA(inc + 1).Substring(6, 2)
 
 
                 ' <> binds tighter than Or, so this reads Hour Or (Min <> 0), which is non-zero
@@ -813,7 +811,7 @@ Partial Public Class frmSystemSetup
 
             ' Slot 9 holds the end of the first pass, counted from 00:00 until the start time is
             ' added later.
-            stringBase(9) = rodBase.ToString("HH:mm:ss")
+            programA(9) = rodBase.ToString("HH:mm:ss")
 
 
             ' Rounds up to the next whole minute and always moves forward at least one minute:
@@ -829,7 +827,7 @@ Partial Public Class frmSystemSetup
             rodRatioStart = rodRatioStart.AddSeconds(-intSecTest)
 
 
-            stringRM(0) = rodRatioStart.ToString("HH:mm:ss")
+            programB(0) = rodRatioStart.ToString("HH:mm:ss")
 
             'End First work area
 
@@ -839,9 +837,9 @@ Partial Public Class frmSystemSetup
                 Dim strSplitBaseHour As Short = 0
                 Dim strSplitBaseMin As Short = 0
                 Dim strSplitBaseSec As Short = 0
-                strSplitBaseHour = stringRM(inc + 1).Substring(0, 2)
-                strSplitBaseMin = stringRM(inc + 1).Substring(3, 2)
-                strSplitBaseSec = stringRM(inc + 1).Substring(6, 2)
+                strSplitBaseHour = programB(inc + 1).Substring(0, 2)
+                strSplitBaseMin = programB(inc + 1).Substring(3, 2)
+                strSplitBaseSec = programB(inc + 1).Substring(6, 2)
 
 
                 If strSplitBaseHour Or strSplitBaseMin <> 0 Then strSplitBaseMin = strSplitBaseMin + intGapMin
@@ -852,7 +850,7 @@ Partial Public Class frmSystemSetup
 
 
             Next
-            stringRM(9) = rodRatioStart.ToString("HH:mm:ss")
+            programB(9) = rodRatioStart.ToString("HH:mm:ss")
 
             rodRatioStart = rodRatioStart.AddSeconds(1)
             If rodRatioStart.Second <> 0 Then
@@ -863,7 +861,7 @@ Partial Public Class frmSystemSetup
             intSecTest = rodPURMStart.Second
             rodPURMStart = rodPURMStart.AddSeconds(-intSecTest)
 
-            stringPURM(0) = rodPURMStart.ToString("HH:mm:ss")
+            programC(0) = rodPURMStart.ToString("HH:mm:ss")
 
             'End Second work Area
 
@@ -873,9 +871,9 @@ Partial Public Class frmSystemSetup
                 Dim strSplitBaseHour As Short = 0
                 Dim strSplitBaseMin As Short = 0
                 Dim strSplitBaseSec As Short = 0
-                strSplitBaseHour = stringPURM(inc + 1).Substring(0, 2)
-                strSplitBaseMin = stringPURM(inc + 1).Substring(3, 2)
-                strSplitBaseSec = stringPURM(inc + 1).Substring(6, 2)
+                strSplitBaseHour = programC(inc + 1).Substring(0, 2)
+                strSplitBaseMin = programC(inc + 1).Substring(3, 2)
+                strSplitBaseSec = programC(inc + 1).Substring(6, 2)
 
 
                 If strSplitBaseHour Or strSplitBaseMin <> 0 Then strSplitBaseMin = strSplitBaseMin + intGapMin
@@ -886,7 +884,7 @@ Partial Public Class frmSystemSetup
 
 
             Next
-            stringPURM(9) = rodPURMStart.ToString("HH:mm:ss")
+            programC(9) = rodPURMStart.ToString("HH:mm:ss")
 
 
             Dim rodStartBase As New Date(0)
@@ -899,22 +897,22 @@ Partial Public Class frmSystemSetup
             Dim stringRatioStart() As String = New String(8) {"00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00"}
             Dim stringPURMStop() As String = New String(8) {"00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00"}
 
-            stringBaseStart(0) = stringBase(0)
+            stringBaseStart(0) = programA(0)
 
             ' After this loop stringBaseStart(k) holds the time zone k's first cycle ends, counted
             ' from 00:00. The slot inc + 1 written ahead is overwritten on the next pass. Example
             ' with a 1:00 gap: zone 1 at 4 minutes gives slot 1 = 00:04:00 and slot 2 = 00:05:00.
-            ' Zone 2 at 3 minutes then sets slot 2 to 00:08:00. Seconds in stringBase are not read
+            ' Zone 2 at 3 minutes then sets slot 2 to 00:08:00. Seconds in programA are not read
             ' here.
-            rodStartBase = stringBase(0)
+            rodStartBase = programA(0)
             'This section sets the start stop times for the base
             For inc = 1 To 8
                 Dim strSplitBaseHour1 As Short = 0
                 Dim strSplitBaseMin1 As Short = 0
                 Dim intSecUp As Short = 0
-                strSplitBaseHour1 = stringBase(inc).Substring(0, 2)
-                strSplitBaseMin1 = stringBase(inc).Substring(3, 2)
-                intSecUp = stringBase(inc).Substring(6, 2)
+                strSplitBaseHour1 = programA(inc).Substring(0, 2)
+                strSplitBaseMin1 = programA(inc).Substring(3, 2)
+                intSecUp = programA(inc).Substring(6, 2)
 
 
                 If strSplitBaseHour1 + strSplitBaseMin1 <> 0 Then rodStartBase = rodStartBase.AddHours(strSplitBaseHour1)
@@ -933,16 +931,16 @@ Partial Public Class frmSystemSetup
 
             Next
             ' stringRatioStop(k) is recorded before zone k is added. It is therefore where zone
-            ' k's second cycle begins: stringRM(0) plus every earlier non-empty cycle and its gap.
-            rodStopRatio = stringRM(0)
+            ' k's second cycle begins: programB(0) plus every earlier non-empty cycle and its gap.
+            rodStopRatio = programB(0)
             For inc = 1 To 8
                 stringRatioStop(inc) = rodStopRatio.ToString("HH:mm:ss")
                 Dim strSplitBaseHour3 As Short = 0
                 Dim strSplitBaseMin3 As Short = 0
                 Dim intSecUp3 As Short = 0
-                strSplitBaseHour3 = stringRM(inc).Substring(0, 2)
-                strSplitBaseMin3 = stringRM(inc).Substring(3, 2)
-                intSecUp3 = stringRM(inc).Substring(6, 2)
+                strSplitBaseHour3 = programB(inc).Substring(0, 2)
+                strSplitBaseMin3 = programB(inc).Substring(3, 2)
+                intSecUp3 = programB(inc).Substring(6, 2)
 
 
                 If strSplitBaseHour3 + strSplitBaseMin3 <> 0 Then rodStopRatio = rodStopRatio.AddMinutes(intGapMin)
@@ -957,7 +955,7 @@ Partial Public Class frmSystemSetup
             Dim intMaxShift As Short
             intMaxShift = 0
             ' For each zone with a second cycle, the soak time between its first-cycle end and its
-            ' second-cycle start is compared with intGravity. The largest shortfall in whole
+            ' second-cycle start is compared with soakMinutes. The largest shortfall in whole
             ' minutes then delays the second and third passes together, so each such zone gets at
             ' least that soak time.
             For inc = 0 To 7
@@ -973,8 +971,8 @@ Partial Public Class frmSystemSetup
                 ' The absolute TotalMinutes is rounded to the nearest whole Short, so small
                 ' differences count as 0.
                 intDiffMin = Math.Abs(tsGap.TotalMinutes)
-                If stringRM(inc + 1) <> "00:00:00" Then
-                    intShortfall = intDiffMin - intGravity(inc)
+                If programB(inc + 1) <> "00:00:00" Then
+                    intShortfall = intDiffMin - soakMinutes(inc)
                 End If
                 If intShortfall < 0 Then
                     intAbsShort = Math.Abs(intShortfall)
@@ -984,33 +982,33 @@ Partial Public Class frmSystemSetup
                 End If
             Next
 
-            Dim rodRMStart As Date = stringRM(0)
-            Dim rodRMStop As Date = stringRM(9)
-            Dim rodPURMBegin As Date = stringPURM(0)
-            Dim rodPURMEnd As Date = stringPURM(9)
+            Dim rodRMStart As Date = programB(0)
+            Dim rodRMStop As Date = programB(9)
+            Dim rodPURMBegin As Date = programC(0)
+            Dim rodPURMEnd As Date = programC(9)
             ' Both ends of the second and third passes move by the same amount, so the third pass
             ' still starts after the second ends.
             rodRMStart = rodRMStart.AddMinutes(intMaxShift)
-            stringRM(0) = rodRMStart.ToString("HH:mm:ss")
+            programB(0) = rodRMStart.ToString("HH:mm:ss")
             rodRMStop = rodRMStop.AddMinutes(intMaxShift)
-            stringRM(9) = rodRMStop.ToString("HH:mm:ss")
+            programB(9) = rodRMStop.ToString("HH:mm:ss")
             rodPURMBegin = rodPURMBegin.AddMinutes(intMaxShift)
-            stringPURM(0) = rodPURMBegin.ToString("HH:mm:ss")
+            programC(0) = rodPURMBegin.ToString("HH:mm:ss")
             rodPURMEnd = rodPURMEnd.AddMinutes(intMaxShift)
-            stringPURM(9) = rodPURMEnd.ToString("HH:mm:ss")
+            programC(9) = rodPURMEnd.ToString("HH:mm:ss")
 
             'This section sets the start stop times for the rationing
-            stringRatioStart(0) = stringRM(0)
-            ' Rebuilt from the shifted stringRM(0). As in the base loop, stringRatioStart(k) ends
+            stringRatioStart(0) = programB(0)
+            ' Rebuilt from the shifted programB(0). As in the base loop, stringRatioStart(k) ends
             ' up as the time zone k's second cycle ends.
-            rodStartRatio = stringRM(0)
+            rodStartRatio = programB(0)
             For inc = 1 To 8
                 Dim strSplitBaseHour2 As Short = 0
                 Dim strSplitBaseMin2 As Short = 0
                 Dim intSecUp2 As Short = 0
-                strSplitBaseHour2 = stringRM(inc).Substring(0, 2)
-                strSplitBaseMin2 = stringRM(inc).Substring(3, 2)
-                intSecUp2 = stringRM(inc).Substring(6, 2)
+                strSplitBaseHour2 = programB(inc).Substring(0, 2)
+                strSplitBaseMin2 = programB(inc).Substring(3, 2)
+                intSecUp2 = programB(inc).Substring(6, 2)
 
 
                 If strSplitBaseHour2 + strSplitBaseMin2 <> 0 Then rodStartRatio = rodStartRatio.AddHours(strSplitBaseHour2)
@@ -1030,17 +1028,17 @@ Partial Public Class frmSystemSetup
             Next
 
             'This section sets the stop times for the pulsed rationing
-            rodStopPURM = stringPURM(0)
+            rodStopPURM = programC(0)
             ' stringPURMStop(k) is where zone k's third cycle begins, measured from the
-            ' once-shifted stringPURM(0).
+            ' once-shifted programC(0).
             For inc = 1 To 8
                 stringPURMStop(inc) = rodStopPURM.ToString("HH:mm:ss")
                 Dim strSplitBaseHour5 As Short = 0
                 Dim strSplitBaseMin5 As Short = 0
                 Dim intSecUp5 As Short = 0
-                strSplitBaseHour5 = stringPURM(inc).Substring(0, 2)
-                strSplitBaseMin5 = stringPURM(inc).Substring(3, 2)
-                intSecUp5 = stringPURM(inc).Substring(6, 2)
+                strSplitBaseHour5 = programC(inc).Substring(0, 2)
+                strSplitBaseMin5 = programC(inc).Substring(3, 2)
+                intSecUp5 = programC(inc).Substring(6, 2)
 
 
                 If strSplitBaseHour5 + strSplitBaseMin5 <> 0 Then rodStopPURM = rodStopPURM.AddMinutes(intGapMin)
@@ -1065,8 +1063,8 @@ Partial Public Class frmSystemSetup
                 tsGap = rodStartTime.Subtract(rodStopTime)
                 Dim intDiffMin As Short
                 intDiffMin = Math.Abs(tsGap.TotalMinutes)
-                If stringPURM(inc + 1) <> "00:00:00" Then
-                    intShortfall = intDiffMin - intGravity(inc)
+                If programC(inc + 1) <> "00:00:00" Then
+                    intShortfall = intDiffMin - soakMinutes(inc)
                 End If
                 If intShortfall < 0 Then
                     intAbsShort = Math.Abs(intShortfall)
@@ -1077,9 +1075,9 @@ Partial Public Class frmSystemSetup
             Next
 
             rodPURMBegin = rodPURMBegin.AddMinutes(intMaxShift)
-            stringPURM(0) = rodPURMBegin.ToString("HH:mm:ss")
+            programC(0) = rodPURMBegin.ToString("HH:mm:ss")
             rodPURMEnd = rodPURMEnd.AddMinutes(intMaxShift)
-            stringPURM(9) = rodPURMEnd.ToString("HH:mm:ss")
+            programC(9) = rodPURMEnd.ToString("HH:mm:ss")
 
 
             Dim intPI As Integer
@@ -1090,7 +1088,7 @@ Partial Public Class frmSystemSetup
             ' times by adding the start hour and minute from items 20 and 21. Slots 1 to 8 stay as
             ' per-zone durations. HH:mm:ss drops the date, so a schedule running past midnight
             ' wraps to early-morning times.
-            rodPIBase = stringBase(0)
+            rodPIBase = programA(0)
 
             If intPI = 0 Then
                 rodPIBase = rodPIBase.AddHours(intStartHour)
@@ -1099,10 +1097,10 @@ Partial Public Class frmSystemSetup
                 rodPIBase = rodPIBase.AddHours(rodStopDate.Hour)
                 rodPIBase = rodPIBase.AddMinutes(rodStopDate.Minute)
             End If
-            stringBase(0) = rodPIBase.ToString("HH:mm:ss")
+            programA(0) = rodPIBase.ToString("HH:mm:ss")
 
             Dim rodPIBase9 As New Date(0)
-            rodPIBase9 = stringBase(9)
+            rodPIBase9 = programA(9)
 
             If intPI = 0 Then
                 rodPIBase9 = rodPIBase9.AddHours(intStartHour)
@@ -1111,13 +1109,13 @@ Partial Public Class frmSystemSetup
                 rodPIBase9 = rodPIBase9.AddHours(rodStopDate.Hour)
                 rodPIBase9 = rodPIBase9.AddMinutes(rodStopDate.Minute)
             End If
-            stringBase(9) = rodPIBase9.ToString("HH:mm:ss")
+            programA(9) = rodPIBase9.ToString("HH:mm:ss")
 
 
             'Second section
             Dim rodPIRatio As New Date(0)
 
-            rodPIRatio = stringRM(0)
+            rodPIRatio = programB(0)
 
             If intPI = 0 Then
                 rodPIRatio = rodPIRatio.AddHours(intStartHour)
@@ -1126,10 +1124,10 @@ Partial Public Class frmSystemSetup
                 rodPIRatio = rodPIRatio.AddHours(rodStopDate.Hour)
                 rodPIRatio = rodPIRatio.AddMinutes(rodStopDate.Minute)
             End If
-            stringRM(0) = rodPIRatio.ToString("HH:mm:ss")
+            programB(0) = rodPIRatio.ToString("HH:mm:ss")
 
             Dim rodPIRatio9 As New Date(0)
-            rodPIRatio9 = stringRM(9)
+            rodPIRatio9 = programB(9)
 
             If intPI = 0 Then
                 rodPIRatio9 = rodPIRatio9.AddHours(intStartHour)
@@ -1138,13 +1136,13 @@ Partial Public Class frmSystemSetup
                 rodPIRatio9 = rodPIRatio9.AddHours(rodStopDate.Hour)
                 rodPIRatio9 = rodPIRatio9.AddMinutes(rodStopDate.Minute)
             End If
-            stringRM(9) = rodPIRatio9.ToString("HH:mm:ss")
+            programB(9) = rodPIRatio9.ToString("HH:mm:ss")
 
 
             'Third section
             Dim rodPIPURM As New Date(0)
 
-            rodPIPURM = stringPURM(0)
+            rodPIPURM = programC(0)
 
             If intPI = 0 Then
                 rodPIPURM = rodPIPURM.AddHours(intStartHour)
@@ -1153,10 +1151,10 @@ Partial Public Class frmSystemSetup
                 rodPIPURM = rodPIPURM.AddHours(rodStopDate.Hour)
                 rodPIPURM = rodPIPURM.AddMinutes(rodStopDate.Minute)
             End If
-            stringPURM(0) = rodPIPURM.ToString("HH:mm:ss")
+            programC(0) = rodPIPURM.ToString("HH:mm:ss")
 
             Dim rodPIPURM9 As New Date(0)
-            rodPIPURM9 = stringPURM(9)
+            rodPIPURM9 = programC(9)
 
             If intPI = 0 Then
                 rodPIPURM9 = rodPIPURM9.AddHours(intStartHour)
@@ -1165,12 +1163,12 @@ Partial Public Class frmSystemSetup
                 rodPIPURM9 = rodPIPURM9.AddHours(rodStopDate.Hour)
                 rodPIPURM9 = rodPIPURM9.AddMinutes(rodStopDate.Minute)
             End If
-            stringPURM(9) = rodPIPURM9.ToString("HH:mm:ss")
+            programC(9) = rodPIPURM9.ToString("HH:mm:ss")
 
 
-            'add 1 second to stringbase
+            'add 1 second to the end of program C
 
-            rodStopDate = stringPURM(9)
+            rodStopDate = programC(9)
             rodStopDate = rodStopDate.AddSeconds(1)
             If rodStopDate.Second <> 0 Then
                 rodStopDate = rodStopDate.AddMinutes(1)
@@ -1182,117 +1180,109 @@ Partial Public Class frmSystemSetup
 
             ' Later tests overwrite earlier ones, so a single value is sent. Weekday mode takes
             ' precedence, then even days, odd days and every day.
-            Dim byteOption1 As Byte
-            byteOption1 = 0
-            If dsSystem.Tables(0).Rows(0).Item(9) = "True" Then byteOption1 = 1
-            If dsSystem.Tables(0).Rows(0).Item(7) = "True" Then byteOption1 = 2
-            If dsSystem.Tables(0).Rows(0).Item(6) = "True" Then byteOption1 = 4
-            If dsSystem.Tables(0).Rows(0).Item(12) = "True" Then byteOption1 = 8
+            Dim ProgramType As Byte
+            ProgramType = 0
+            If dsSystem.Tables(0).Rows(0).Item(9) = "True" Then ProgramType = 1
+            If dsSystem.Tables(0).Rows(0).Item(7) = "True" Then ProgramType = 2
+            If dsSystem.Tables(0).Rows(0).Item(6) = "True" Then ProgramType = 4
+            If dsSystem.Tables(0).Rows(0).Item(12) = "True" Then ProgramType = 8
 
             'default PI
-            Dim boolPIBase As Boolean
-            Dim boolPIRM As Boolean
-            Dim boolPIPURM As Boolean
-            Dim boolPIEVA As Boolean
-            Dim boolPITOR As Boolean
-            Dim boolPIAnytime As Boolean
-            Dim boolPIConstant As Boolean
+            Dim Sunday As Boolean
+            Dim Monday As Boolean
+            Dim Tuesday As Boolean
+            Dim Wednesday As Boolean
+            Dim Thursday As Boolean
+            Dim Friday As Boolean
+            Dim Saturday As Boolean
 
-            boolPIBase = dsSystem.Tables(0).Rows(0).Item(13)
-            boolPIRM = dsSystem.Tables(0).Rows(0).Item(14)
-            boolPIPURM = dsSystem.Tables(0).Rows(0).Item(15)
-            boolPIEVA = dsSystem.Tables(0).Rows(0).Item(16)
-            boolPITOR = dsSystem.Tables(0).Rows(0).Item(17)
-            boolPIAnytime = dsSystem.Tables(0).Rows(0).Item(18)
-            boolPIConstant = dsSystem.Tables(0).Rows(0).Item(19)
+            Sunday = dsSystem.Tables(0).Rows(0).Item(13)
+            Monday = dsSystem.Tables(0).Rows(0).Item(14)
+            Tuesday = dsSystem.Tables(0).Rows(0).Item(15)
+            Wednesday = dsSystem.Tables(0).Rows(0).Item(16)
+            Thursday = dsSystem.Tables(0).Rows(0).Item(17)
+            Friday = dsSystem.Tables(0).Rows(0).Item(18)
+            Saturday = dsSystem.Tables(0).Rows(0).Item(19)
 
             'Option check boxes
-            Dim byteOption2 As Byte
-            byteOption2 = 0
+            Dim WeeklyBits As Byte
+            WeeklyBits = 0
             ' Bit value 1 is never set in this byte.
-            If boolPIBase = "1" Then byteOption2 = byteOption2 + 2
-            If boolPIRM = "1" Then byteOption2 = byteOption2 + 4
-            If boolPIPURM = "1" Then byteOption2 = byteOption2 + 8
-            If boolPIEVA = "1" Then byteOption2 = byteOption2 + 16
-            If boolPITOR = "1" Then byteOption2 = byteOption2 + 32
-            If boolPIAnytime = "1" Then byteOption2 = byteOption2 + 64
-            If boolPIConstant = "1" Then byteOption2 = byteOption2 + 128
+            If Sunday = "1" Then WeeklyBits = WeeklyBits + 2
+            If Monday = "1" Then WeeklyBits = WeeklyBits + 4
+            If Tuesday = "1" Then WeeklyBits = WeeklyBits + 8
+            If Wednesday = "1" Then WeeklyBits = WeeklyBits + 16
+            If Thursday = "1" Then WeeklyBits = WeeklyBits + 32
+            If Friday = "1" Then WeeklyBits = WeeklyBits + 64
+            If Saturday = "1" Then WeeklyBits = WeeklyBits + 128
 
-            Dim bytePICount As Byte = dsSystem.Tables(0).Rows(0).Item(10)
+            Dim WaterEvery As Byte = dsSystem.Tables(0).Rows(0).Item(10)
 
-            Dim bytePIStart As Byte = dsSystem.Tables(0).Rows(0).Item(11)
+            Dim StartIn As Byte = dsSystem.Tables(0).Rows(0).Item(11)
 
-            Dim ByteWatering As Byte
-            Dim byteDaysPerWeek As Byte
-            ' Items 22 and 23 are the same columns read above as gap minutes and seconds. Their
-            ' values must fit in a Byte.
-            byteDaysPerWeek = dsSystem.Tables(0).Rows(0).Item(22)
+            Dim Pump1 As Boolean
+            Dim Pump2 As Boolean
+            Dim Pump3 As Boolean
+            Dim Pump4 As Boolean
+            Dim Pump5 As Boolean
+            Dim Pump6 As Boolean
+            Dim Pump7 As Boolean
+            Dim Pump8 As Boolean
+            Pump1 = dsTimerSetup.Tables(0).Rows(0).Item(40)
+            Pump2 = dsTimerSetup.Tables(0).Rows(0).Item(41)
+            Pump3 = dsTimerSetup.Tables(0).Rows(0).Item(42)
+            Pump4 = dsTimerSetup.Tables(0).Rows(0).Item(43)
+            Pump5 = dsTimerSetup.Tables(0).Rows(0).Item(44)
+            Pump6 = dsTimerSetup.Tables(0).Rows(0).Item(45)
+            Pump7 = dsTimerSetup.Tables(0).Rows(0).Item(46)
+            Pump8 = dsTimerSetup.Tables(0).Rows(0).Item(47)
 
-            ByteWatering = dsSystem.Tables(0).Rows(0).Item(23)
-
-            Dim boolGraph1Ration As Boolean
-            Dim boolGraph1Pulsed As Boolean
-            Dim boolGraph1Normal As Boolean
-            Dim boolGraph1PI As Boolean
-            Dim boolGraph2Ration As Boolean
-            Dim boolGraph2Pulsed As Boolean
-            Dim boolGraph2Normal As Boolean
-            Dim boolGraph2PI As Boolean
-            boolGraph1Ration = dsHours.Tables(0).Rows(0).Item(40)
-            boolGraph1Pulsed = dsHours.Tables(0).Rows(0).Item(41)
-            boolGraph1Normal = dsHours.Tables(0).Rows(0).Item(42)
-            boolGraph1PI = dsHours.Tables(0).Rows(0).Item(43)
-            boolGraph2Ration = dsHours.Tables(0).Rows(0).Item(44)
-            boolGraph2Pulsed = dsHours.Tables(0).Rows(0).Item(45)
-            boolGraph2Normal = dsHours.Tables(0).Rows(0).Item(46)
-            boolGraph2PI = dsHours.Tables(0).Rows(0).Item(47)
-
-            Dim byteGraph1 As Byte
-            byteGraph1 = 0
+            Dim PumpStartBits As Byte
+            PumpStartBits = 0
             ' Items 40 to 47 map to bit values 1 to 128 in order. The sum is at most 255 and fits
             ' in a Byte.
-            If boolGraph1Ration = "1" Then byteGraph1 = byteGraph1 + 1
-            If boolGraph1Pulsed = "1" Then byteGraph1 = byteGraph1 + 2
-            If boolGraph1Normal = "1" Then byteGraph1 = byteGraph1 + 4
-            If boolGraph1PI = "1" Then byteGraph1 = byteGraph1 + 8
-            If boolGraph2Ration = "1" Then byteGraph1 = byteGraph1 + 16
-            If boolGraph2Pulsed = "1" Then byteGraph1 = byteGraph1 + 32
-            If boolGraph2Normal = "1" Then byteGraph1 = byteGraph1 + 64
-            If boolGraph2PI = "1" Then byteGraph1 = byteGraph1 + 128
+            If Pump1 = "1" Then PumpStartBits = PumpStartBits + 1
+            If Pump2 = "1" Then PumpStartBits = PumpStartBits + 2
+            If Pump3 = "1" Then PumpStartBits = PumpStartBits + 4
+            If Pump4 = "1" Then PumpStartBits = PumpStartBits + 8
+            If Pump5 = "1" Then PumpStartBits = PumpStartBits + 16
+            If Pump6 = "1" Then PumpStartBits = PumpStartBits + 32
+            If Pump7 = "1" Then PumpStartBits = PumpStartBits + 64
+            If Pump8 = "1" Then PumpStartBits = PumpStartBits + 128
 
 
-            Dim boolGraph1PIRM As Boolean
-            Dim boolGraph1PIPURM As Boolean
-            Dim boolGraph1PIEVA As Boolean
-            Dim boolGraph1PIWinter As Boolean
-            Dim boolGraph1PITOR As Boolean
-            Dim boolGraph1PIAnytime As Boolean
-            Dim boolGraph1PIConstant As Boolean
-            Dim boolGraph2PIRM As Boolean
+            Dim Master1 As Boolean
+            Dim Master2 As Boolean
+            Dim Master3 As Boolean
+            Dim Master4 As Boolean
+            Dim Master5 As Boolean
+            Dim Master6 As Boolean
+            Dim Master7 As Boolean
+            Dim Master8 As Boolean
 
-            boolGraph1PIRM = dsHours.Tables(0).Rows(0).Item(48)
-            boolGraph1PIPURM = dsHours.Tables(0).Rows(0).Item(49)
-            boolGraph1PIEVA = dsHours.Tables(0).Rows(0).Item(50)
-            boolGraph1PIWinter = dsHours.Tables(0).Rows(0).Item(51)
-            boolGraph1PITOR = dsHours.Tables(0).Rows(0).Item(52)
-            boolGraph1PIAnytime = dsHours.Tables(0).Rows(0).Item(53)
-            boolGraph1PIConstant = dsHours.Tables(0).Rows(0).Item(54)
-            boolGraph2PIRM = dsHours.Tables(0).Rows(0).Item(55)
+            Master1 = dsTimerSetup.Tables(0).Rows(0).Item(48)
+            Master2 = dsTimerSetup.Tables(0).Rows(0).Item(49)
+            Master3 = dsTimerSetup.Tables(0).Rows(0).Item(50)
+            Master4 = dsTimerSetup.Tables(0).Rows(0).Item(51)
+            Master5 = dsTimerSetup.Tables(0).Rows(0).Item(52)
+            Master6 = dsTimerSetup.Tables(0).Rows(0).Item(53)
+            Master7 = dsTimerSetup.Tables(0).Rows(0).Item(54)
+            Master8 = dsTimerSetup.Tables(0).Rows(0).Item(55)
 
-            Dim byteGraph2 As Byte
-            byteGraph2 = 0
+            Dim MasterValveBits As Byte
+            MasterValveBits = 0
             ' Same layout for items 48 to 55.
-            If boolGraph1PIRM = "1" Then byteGraph2 = byteGraph2 + 1
-            If boolGraph1PIPURM = "1" Then byteGraph2 = byteGraph2 + 2
-            If boolGraph1PIEVA = "1" Then byteGraph2 = byteGraph2 + 4
-            If boolGraph1PIWinter = "1" Then byteGraph2 = byteGraph2 + 8
-            If boolGraph1PITOR = "1" Then byteGraph2 = byteGraph2 + 16
-            If boolGraph1PIAnytime = "1" Then byteGraph2 = byteGraph2 + 32
-            If boolGraph1PIConstant = "1" Then byteGraph2 = byteGraph2 + 64
-            If boolGraph2PIRM = "1" Then byteGraph2 = byteGraph2 + 128
+            If Master1 = "1" Then MasterValveBits = MasterValveBits + 1
+            If Master2 = "1" Then MasterValveBits = MasterValveBits + 2
+            If Master3 = "1" Then MasterValveBits = MasterValveBits + 4
+            If Master4 = "1" Then MasterValveBits = MasterValveBits + 8
+            If Master5 = "1" Then MasterValveBits = MasterValveBits + 16
+            If Master6 = "1" Then MasterValveBits = MasterValveBits + 32
+            If Master7 = "1" Then MasterValveBits = MasterValveBits + 64
+            If Master8 = "1" Then MasterValveBits = MasterValveBits + 128
             ' Each array carries the pass start and end times in slots 0 and 9 and the durations
             ' for zones 1 to 8 in slots 1 to 8.
-            UpDateTimer(address1, address2, stringBase, stringRM, stringPURM, byteOption1, byteDaysPerWeek, ByteWatering, byteOption2, byteGraph1, byteGraph2, bytePICount, bytePIStart)
+            UpDateTimer(unitCode, timerPort, programA, programB, programC, ProgramType, intGapMin, intGapSec, WeeklyBits, PumpStartBits, MasterValveBits, WaterEvery, StartIn)
 
 
             sr2.Close()
