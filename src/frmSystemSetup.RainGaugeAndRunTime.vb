@@ -30,15 +30,13 @@ Partial Public Class frmSystemSetup
             XMLreader.Close()
             ' Item 4 of the first row of SystemSetup.xml holds the unit code as hex text, and
             ' item 5 holds the serial port name.
-            Dim tempvar As String = dts.Tables(0).Rows(0).Item(4)
-            Dim pname As Object
-            pname = dts.Tables(0).Rows(0).Item(5)
-            serial1.PortName = Convert.ToString(pname)
+            Dim unitCodeText As String = dts.Tables(0).Rows(0).Item(4)
+            serial1.PortName = Convert.ToString(dts.Tables(0).Rows(0).Item(5))
             ' The first six hex characters become the three unit-code bytes. A shorter or non-hex
             ' value throws, and the catch block handles it.
-            unitcode(0) = Convert.ToInt32(tempvar.Substring(0, 2), 16)
-            unitcode(1) = Convert.ToInt32(tempvar.Substring(2, 2), 16)
-            unitcode(2) = Convert.ToInt32(tempvar.Substring(4, 2), 16)
+            unitcode(0) = Convert.ToInt32(unitCodeText.Substring(0, 2), 16)
+            unitcode(1) = Convert.ToInt32(unitCodeText.Substring(2, 2), 16)
+            unitcode(2) = Convert.ToInt32(unitCodeText.Substring(4, 2), 16)
             serial1.Open()
             serial1.DiscardInBuffer()
             serial1.DiscardOutBuffer()
@@ -50,11 +48,11 @@ Partial Public Class frmSystemSetup
             Dim readtimerdata(4) As Byte
             ' Each request frame is five bytes: the three unit-code bytes, a command byte and a
             ' trailing zero.
-            readtimerdata(0) = CByte(unitcode(0))
-            readtimerdata(1) = CByte(unitcode(1))
-            readtimerdata(2) = CByte(unitcode(2))
+            readtimerdata(0) = unitcode(0)
+            readtimerdata(1) = unitcode(1)
+            readtimerdata(2) = unitcode(2)
             readtimerdata(3) = &H80 '80hex - return rain reading
-            readtimerdata(4) = CByte(0)
+            readtimerdata(4) = 0
             serial1.Write(readtimerdata, 0, 5)
             Cursor = Cursors.WaitCursor
             Dim c As Integer
@@ -82,28 +80,28 @@ Partial Public Class frmSystemSetup
             'now deal with data
             Dim byte_first As Integer
             Dim byte_second As Integer
-            Dim tipreveal1 As String
-            Dim tipreveal2 As String
+            Dim tipsHighHex As String
+            Dim tipsLowHex As String
             byte_first = ReadtimerBuffer(0)
             byte_second = ReadtimerBuffer(1)
-            tipreveal1 = byte_first.ToString("X")
-            tipreveal2 = byte_second.ToString("X2")
+            tipsHighHex = byte_first.ToString("X")
+            tipsLowHex = byte_second.ToString("X2")
             Dim numberOfTips As Integer
             ' The tip count is a 16-bit big-endian value. The first byte goes unpadded and the
             ' second is padded to two hex digits, so the result equals first*256 + second. For
             ' example, bytes 01 and 2C give "12C", which is 300 tips. The range is 0–65535.
-            numberOfTips = Integer.Parse(tipreveal1 & tipreveal2, System.Globalization.NumberStyles.HexNumber)
+            numberOfTips = Integer.Parse(tipsHighHex & tipsLowHex, System.Globalization.NumberStyles.HexNumber)
 
             'step 2 update screen
             Dim bucketsize As Decimal = Numeric_BucketCapacity.Value
             Dim rateEffective As Decimal = Numeric_EffectiveRate.Value
             Dim tippingAdjustment As Decimal = Numeric_Threshold.Value
             'set Rainfall Value
-            Rainfall1 = CDec(bucketsize * numberOfTips)
+            rainfall1 = bucketsize * numberOfTips
 
             'now do effective rainfall
-            effectiveRain1 = (Rainfall1 - tippingAdjustment) * (rateEffective / 100)
-            If effectiveRain1 < 0 Then effectiveRain1 = 0 'zero out any negative effective rain
+            effectiverain1 = (rainfall1 - tippingAdjustment) * (rateEffective / 100)
+            If effectiverain1 < 0 Then effectiverain1 = 0 'zero out any negative effective rain
             RainGauge.TextBox_Tips.Text = numberOfTips
             RainGauge.TextBox_Rainfall.Text = Format(rainfall1, "0.00")
             RainGauge.TextBox_EffectiveRain.Text = Format(effectiverain1, "0.00")
@@ -134,14 +132,12 @@ Partial Public Class frmSystemSetup
         Dim dts As DataSet = New DataSet
         dts.ReadXml(XMLreader)
         XMLreader.Close()
-        Dim tempvar As String = dts.Tables(0).Rows(0).Item(4)
-        Dim pname As Object
-        pname = dts.Tables(0).Rows(0).Item(5)
-        serial1.PortName = Convert.ToString(pname)
+        Dim unitCodeText As String = dts.Tables(0).Rows(0).Item(4)
+        serial1.PortName = Convert.ToString(dts.Tables(0).Rows(0).Item(5))
         Try
-            unitcode(0) = Convert.ToInt32(tempvar.Substring(0, 2), 16)
-            unitcode(1) = Convert.ToInt32(tempvar.Substring(2, 2), 16)
-            unitcode(2) = Convert.ToInt32(tempvar.Substring(4, 2), 16)
+            unitcode(0) = Convert.ToInt32(unitCodeText.Substring(0, 2), 16)
+            unitcode(1) = Convert.ToInt32(unitCodeText.Substring(2, 2), 16)
+            unitcode(2) = Convert.ToInt32(unitCodeText.Substring(4, 2), 16)
             serial1.Open()
             serial1.DiscardInBuffer()
             serial1.DiscardOutBuffer()
@@ -149,11 +145,11 @@ Partial Public Class frmSystemSetup
             serial1.Parity = Parity.None
             serial1.StopBits = StopBits.One
             Dim readtimerdata(4) As Byte
-            readtimerdata(0) = CByte(unitcode(0))
-            readtimerdata(1) = CByte(unitcode(1))
-            readtimerdata(2) = CByte(unitcode(2))
+            readtimerdata(0) = unitcode(0)
+            readtimerdata(1) = unitcode(1)
+            readtimerdata(2) = unitcode(2)
             readtimerdata(3) = &H80 '80hex - return rain reading
-            readtimerdata(4) = CByte(0)
+            readtimerdata(4) = 0
             serial1.Write(readtimerdata, 0, 5)
             Cursor = Cursors.WaitCursor
             Dim c As Integer
@@ -180,14 +176,14 @@ Partial Public Class frmSystemSetup
             'now deal with data
             Dim byte_first As Integer
             Dim byte_second As Integer
-            Dim tipreveal1 As String
-            Dim tipreveal2 As String
+            Dim tipsHighHex As String
+            Dim tipsLowHex As String
             byte_first = ReadtimerBuffer(0)
             byte_second = ReadtimerBuffer(1)
-            tipreveal1 = byte_first.ToString("X")
-            tipreveal2 = byte_second.ToString("X2")
+            tipsHighHex = byte_first.ToString("X")
+            tipsLowHex = byte_second.ToString("X2")
             Dim numberOfTips As Integer
-            numberOfTips = Integer.Parse(tipreveal1 & tipreveal2, System.Globalization.NumberStyles.HexNumber)
+            numberOfTips = Integer.Parse(tipsHighHex & tipsLowHex, System.Globalization.NumberStyles.HexNumber)
 
             'step 2 update screen
             Dim bucketsize As Decimal = Numeric_BucketCapacity.Value
@@ -195,13 +191,13 @@ Partial Public Class frmSystemSetup
             Dim tippingAdjustment As Decimal = Numeric_Threshold.Value
 
             'set Rainfall Value
-            Rainfall1 = CDec(bucketsize * numberOfTips)
+            rainfall1 = bucketsize * numberOfTips
 
             'now do effective rainfall
-            effectiveRain1 = (Rainfall1 - tippingAdjustment) * (rateEffective / 100)
-            If effectiveRain1 < 0 Then effectiveRain1 = 0 'zero out any negative effective rain
-            TippingBucketData(0) = Rainfall1
-            TippingBucketData(1) = effectiveRain1
+            effectiverain1 = (rainfall1 - tippingAdjustment) * (rateEffective / 100)
+            If effectiverain1 < 0 Then effectiverain1 = 0 'zero out any negative effective rain
+            TippingBucketData(0) = rainfall1
+            TippingBucketData(1) = effectiverain1
         Catch ex As Exception
             Main1.WriteLogFile(" ERROR: " & ex.Message)
             If serial1 IsNot Nothing And serial1.IsOpen Then
@@ -219,14 +215,12 @@ Partial Public Class frmSystemSetup
         XMLreader = XmlReader.Create(path & "\SystemSetup.xml", New XmlReaderSettings())
         Dim dts As DataSet = New DataSet
         dts.ReadXml(XMLreader)
-        Dim tempvar As String = dts.Tables(0).Rows(0).Item(4)
-        Dim pname As Object
-        pname = dts.Tables(0).Rows(0).Item(5)
-        serial1.PortName = Convert.ToString(pname)
+        Dim unitCodeText As String = dts.Tables(0).Rows(0).Item(4)
+        serial1.PortName = Convert.ToString(dts.Tables(0).Rows(0).Item(5))
         Try
-            unitcode(0) = Convert.ToInt32(tempvar.Substring(0, 2), 16)
-            unitcode(1) = Convert.ToInt32(tempvar.Substring(2, 2), 16)
-            unitcode(2) = Convert.ToInt32(tempvar.Substring(4, 2), 16)
+            unitcode(0) = Convert.ToInt32(unitCodeText.Substring(0, 2), 16)
+            unitcode(1) = Convert.ToInt32(unitCodeText.Substring(2, 2), 16)
+            unitcode(2) = Convert.ToInt32(unitCodeText.Substring(4, 2), 16)
             serial1.Open()
             serial1.DiscardInBuffer()
             serial1.DiscardOutBuffer()
@@ -234,13 +228,13 @@ Partial Public Class frmSystemSetup
             serial1.Parity = Parity.None
             serial1.StopBits = StopBits.One
             Dim resettimerdata(4) As Byte
-            resettimerdata(0) = CByte(unitcode(0))
-            resettimerdata(1) = CByte(unitcode(1))
-            resettimerdata(2) = CByte(unitcode(2))
+            resettimerdata(0) = unitcode(0)
+            resettimerdata(1) = unitcode(1)
+            resettimerdata(2) = unitcode(2)
             ' No reply is read after the reset command. The port is closed straight after the
             ' write.
             resettimerdata(3) = &H90 '90hex - reset rain data
-            resettimerdata(4) = CByte(0)
+            resettimerdata(4) = 0
             serial1.Write(resettimerdata, 0, 5)
             serial1.Close()
             XMLreader.Close()
@@ -264,14 +258,12 @@ Partial Public Class frmSystemSetup
         Dim dts As DataSet = New DataSet
         dts.ReadXml(XMLreader)
         XMLreader.Close()
-        Dim tempvar As String = dts.Tables(0).Rows(0).Item(4)
-        Dim pname As Object
-        pname = dts.Tables(0).Rows(0).Item(5)
-        serial1.PortName = Convert.ToString(pname)
+        Dim unitCodeText As String = dts.Tables(0).Rows(0).Item(4)
+        serial1.PortName = Convert.ToString(dts.Tables(0).Rows(0).Item(5))
         Try
-            unitcode(0) = Convert.ToInt32(tempvar.Substring(0, 2), 16)
-            unitcode(1) = Convert.ToInt32(tempvar.Substring(2, 2), 16)
-            unitcode(2) = Convert.ToInt32(tempvar.Substring(4, 2), 16)
+            unitcode(0) = Convert.ToInt32(unitCodeText.Substring(0, 2), 16)
+            unitcode(1) = Convert.ToInt32(unitCodeText.Substring(2, 2), 16)
+            unitcode(2) = Convert.ToInt32(unitCodeText.Substring(4, 2), 16)
 
         Catch ex As Exception
             ' A bad unit code is logged here, and no frame is sent.

@@ -12,7 +12,7 @@ Partial Public Class frmTimerInterface
         Dim sysSetup_reader As XmlReader
         Dim sp As New SerialPort
         Dim myIDToSend(3) As Byte      ' We want to read in the ID so we know what board/pump we are interested in
-        Dim strIDDecimal As String
+        Dim unitCode As String
         Dim timerControl As Integer
         Dim timerYear As Integer
         Dim timerMonth As Integer
@@ -29,14 +29,14 @@ Partial Public Class frmTimerInterface
             sysSetup.ReadXml(sysSetup_reader)
             sysSetup_reader.Close()
             ' Column 4 of the first setup row holds the board ID and column 5 holds the port name.
-            strIDDecimal = sysSetup.Tables(0).Rows(0).Item(4)
+            unitCode = sysSetup.Tables(0).Rows(0).Item(4)
             sp.PortName = Convert.ToString(sysSetup.Tables(0).Rows(0).Item(5))
 
             ' The ID is read as three hex pairs from its first six characters. A shorter or
             ' non-hex value throws and is reported by the Catch.
-            myIDToSend(0) = Convert.ToInt32(strIDDecimal.Substring(0, 2), 16)
-            myIDToSend(1) = Convert.ToInt32(strIDDecimal.Substring(2, 2), 16)
-            myIDToSend(2) = Convert.ToInt32(strIDDecimal.Substring(4, 2), 16)
+            myIDToSend(0) = Convert.ToInt32(unitCode.Substring(0, 2), 16)
+            myIDToSend(1) = Convert.ToInt32(unitCode.Substring(2, 2), 16)
+            myIDToSend(2) = Convert.ToInt32(unitCode.Substring(4, 2), 16)
 
             sp.Open()                      ' we need to open the serial port
             sp.DiscardInBuffer()           ' we will empty the buffers
@@ -55,15 +55,15 @@ Partial Public Class frmTimerInterface
             'Year(7) 
 
 
-            Dim strPacketToSend(4) As Byte
-            strPacketToSend(0) = myIDToSend(0)
-            strPacketToSend(1) = myIDToSend(1)
-            strPacketToSend(2) = myIDToSend(2)
+            Dim packetToSend(4) As Byte
+            packetToSend(0) = myIDToSend(0)
+            packetToSend(1) = myIDToSend(1)
+            packetToSend(2) = myIDToSend(2)
             ' Command &H21 with a zero byte asks for the 20-byte timer block read below.
-            strPacketToSend(3) = &H21
-            strPacketToSend(4) = 0
+            packetToSend(3) = &H21
+            packetToSend(4) = 0
 
-            sp.Write(strPacketToSend, 0, 5)
+            sp.Write(packetToSend, 0, 5)
             ' we will now read the incoming data
             Me.Cursor = Cursors.WaitCursor
             Dim i As Integer
@@ -84,18 +84,18 @@ Partial Public Class frmTimerInterface
                 sp.Close()
             End If
             If Not (ByteCount = 20) Then Exit Sub
-            Dim strData(19) As Byte
-            sp.Read(strData, 0, 20)
+            Dim replyData(19) As Byte
+            sp.Read(replyData, 0, 20)
             sp.Close()
             ' convert the returned BCD bytes to their values
-            timerControl = Convert.ToString(strData(0), 16)
-            timerSecond = Convert.ToString(strData(1), 16)
-            timerMinute = Convert.ToString(strData(2), 16)
-            timerHour = Convert.ToString(strData(3), 16)
-            timerDayOfWeek = Convert.ToString(strData(4), 16)
-            timerDay = Convert.ToString(strData(5), 16)
-            timerMonth = Convert.ToString(strData(6), 16)
-            timerYear = Convert.ToString(strData(7), 16)
+            timerControl = Convert.ToString(replyData(0), 16)
+            timerSecond = Convert.ToString(replyData(1), 16)
+            timerMinute = Convert.ToString(replyData(2), 16)
+            timerHour = Convert.ToString(replyData(3), 16)
+            timerDayOfWeek = Convert.ToString(replyData(4), 16)
+            timerDay = Convert.ToString(replyData(5), 16)
+            timerMonth = Convert.ToString(replyData(6), 16)
+            timerYear = Convert.ToString(replyData(7), 16)
 
             ' The board keeps a two-digit year, so the full year is rebuilt from 2000.
             timerYear = 2000 + timerYear
@@ -121,7 +121,7 @@ Partial Public Class frmTimerInterface
         Dim sysSetup_reader As XmlReader
         Dim sp As New SerialPort
         Dim myIDToSend(3) As Byte      ' We want to read in the ID so we know what board/pump we are interested in
-        Dim strIDDecimal As String
+        Dim unitCode As String
 
 
         'Timer Config Size  20
@@ -137,13 +137,13 @@ Partial Public Class frmTimerInterface
             sysSetup_reader = System.Xml.XmlReader.Create(strProgramPath & "\SystemSetup.xml", New XmlReaderSettings())
             sysSetup.ReadXml(sysSetup_reader)
             sysSetup_reader.Close()
-            strIDDecimal = sysSetup.Tables(0).Rows(0).Item(4)
+            unitCode = sysSetup.Tables(0).Rows(0).Item(4)
             sp.PortName = Convert.ToString(sysSetup.Tables(0).Rows(0).Item(5))
             ' get date from application screen and format 
 
-            myIDToSend(0) = Convert.ToInt32(strIDDecimal.Substring(0, 2), 16)
-            myIDToSend(1) = Convert.ToInt32(strIDDecimal.Substring(2, 2), 16)
-            myIDToSend(2) = Convert.ToInt32(strIDDecimal.Substring(4, 2), 16)
+            myIDToSend(0) = Convert.ToInt32(unitCode.Substring(0, 2), 16)
+            myIDToSend(1) = Convert.ToInt32(unitCode.Substring(2, 2), 16)
+            myIDToSend(2) = Convert.ToInt32(unitCode.Substring(4, 2), 16)
             sp.Open()                      ' we need to open the serial port
             sp.DiscardInBuffer()           ' we will empty the buffers
             sp.DiscardOutBuffer()
@@ -153,29 +153,29 @@ Partial Public Class frmTimerInterface
             'build messages and send
 
             Dim sendDateTime As DateTime
-            Dim strPacketToSend(12) As Byte
-            strPacketToSend(0) = myIDToSend(0)
-            strPacketToSend(1) = myIDToSend(1)
-            strPacketToSend(2) = myIDToSend(2)
+            Dim packetToSend(12) As Byte
+            packetToSend(0) = myIDToSend(0)
+            packetToSend(1) = myIDToSend(1)
+            packetToSend(2) = myIDToSend(2)
             sendDateTime = DateTime.Now
-            strPacketToSend(0) = myIDToSend(0)
-            strPacketToSend(1) = myIDToSend(1)
-            strPacketToSend(2) = myIDToSend(2)
-            strPacketToSend(3) = &H20
+            packetToSend(0) = myIDToSend(0)
+            packetToSend(1) = myIDToSend(1)
+            packetToSend(2) = myIDToSend(2)
+            packetToSend(3) = &H20
             ' Eight counts the zero byte at index 5 plus the seven time bytes that follow.
-            strPacketToSend(4) = 8
-            strPacketToSend(5) = 0
+            packetToSend(4) = 8
+            packetToSend(5) = 0
             ' The decimal value is turned into text and parsed as hex, which packs it as BCD: 45
             ' seconds becomes "45", sent as 0x45.
-            strPacketToSend(6) = Convert.ToInt32(sendDateTime.Second, 16)
-            strPacketToSend(7) = Convert.ToInt32(sendDateTime.Minute, 16)
-            strPacketToSend(8) = Convert.ToInt32(sendDateTime.Hour, 16)
+            packetToSend(6) = Convert.ToInt32(sendDateTime.Second, 16)
+            packetToSend(7) = Convert.ToInt32(sendDateTime.Minute, 16)
+            packetToSend(8) = Convert.ToInt32(sendDateTime.Hour, 16)
             ' DayOfWeek counts Sunday as 0, so the board gets 1 to 7 with Sunday as 1.
-            strPacketToSend(9) = Convert.ToInt32(sendDateTime.DayOfWeek + 1, 16)
-            strPacketToSend(10) = Convert.ToInt32(sendDateTime.Day, 16)
-            strPacketToSend(11) = Convert.ToInt32(sendDateTime.Month, 16)
+            packetToSend(9) = Convert.ToInt32(sendDateTime.DayOfWeek + 1, 16)
+            packetToSend(10) = Convert.ToInt32(sendDateTime.Day, 16)
+            packetToSend(11) = Convert.ToInt32(sendDateTime.Month, 16)
             ' The board holds only a two-digit year counted from 2000.
-            strPacketToSend(12) = Convert.ToInt32(sendDateTime.Year - 2000, 16)
+            packetToSend(12) = Convert.ToInt32(sendDateTime.Year - 2000, 16)
 
             'Timer Config Size  20
             'Seconds(1)
@@ -186,7 +186,7 @@ Partial Public Class frmTimerInterface
             'Month(6)
             'Year(7) 
 
-            sp.Write(strPacketToSend, 0, 13)
+            sp.Write(packetToSend, 0, 13)
             sp.Close()
         Catch ex As Exception
 

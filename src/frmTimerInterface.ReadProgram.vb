@@ -100,14 +100,14 @@ Partial Public Class frmTimerInterface
     '-------------------------------------------------------------------------------
     Private Sub btnRead_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRead.Click
 
-        Dim sPortSettings() As Byte
+        Dim unitAddress() As Byte
         ' The setup file is looked up next to the executable, not in the current working
         ' directory.
         Dim startDirectory As String = Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location)
         Dim dsSetup As DataSet
 
         Dim spInterface As New SerialPort
-        sPortSettings = New Byte(3) {}
+        unitAddress = New Byte(3) {}
         Dim ReadBuffer As Integer
         Dim ret() As Byte
         Dim index As Integer
@@ -125,9 +125,9 @@ Partial Public Class frmTimerInterface
             ' The unit number must have at least six hex characters, read as three address bytes,
             ' e.g. "0A1B2C" gives &H0A, &H1B, &H2C. A shorter string throws and is reported by the
             ' Catch below.
-            sPortSettings(0) = Convert.ToInt32(UnitNoLocal.Substring(0, 2), 16)
-            sPortSettings(1) = Convert.ToInt32(UnitNoLocal.Substring(2, 2), 16)
-            sPortSettings(2) = Convert.ToInt32(UnitNoLocal.Substring(4, 2), 16)
+            unitAddress(0) = Convert.ToInt32(UnitNoLocal.Substring(0, 2), 16)
+            unitAddress(1) = Convert.ToInt32(UnitNoLocal.Substring(2, 2), 16)
+            unitAddress(2) = Convert.ToInt32(UnitNoLocal.Substring(4, 2), 16)
             '-----------------------------------------------------
             ' Initialize the port.
             spInterface.Open()
@@ -143,9 +143,9 @@ Partial Public Class frmTimerInterface
 
             '------  Now write comm buffer     --------------------
             Dim Send(4) As Byte
-            Send(0) = sPortSettings(0)
-            Send(1) = sPortSettings(1)
-            Send(2) = sPortSettings(2)
+            Send(0) = unitAddress(0)
+            Send(1) = unitAddress(1)
+            Send(2) = unitAddress(2)
             ' The disabled button is the chosen program: A=&H10, B=&H11, C=&H12, D=&H13. If none
             ' is disabled, Send(3) stays 0.
             If btnProgramA.Enabled = False Then
