@@ -14,7 +14,7 @@ Public Class Form2
     Dim rainfallBar As BarItem
     Dim effRainfallBar As BarItem
 
-    Private Sub frmGraph1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         PrepareDateTimePickers()
         PrepareDataTable()

@@ -30,7 +30,7 @@ Partial Class Form3
         Me.lbEndDate = New System.Windows.Forms.Label()
         Me.lbStartDate = New System.Windows.Forms.Label()
         Me.SplitContainer1 = New System.Windows.Forms.SplitContainer()
-        Me.weatherGraph = New ZedGraph.ZedGraphControl()
+        Me.moistureGraph = New ZedGraph.ZedGraphControl()
         Me.tbWaterUsed = New System.Windows.Forms.TextBox()
         Me.lbUsGals = New System.Windows.Forms.Label()
         Me.tbIRR = New System.Windows.Forms.TextBox()
@@ -133,7 +133,7 @@ Partial Class Form3
         '
         'SplitContainer1.Panel1
         '
-        Me.SplitContainer1.Panel1.Controls.Add(Me.weatherGraph)
+        Me.SplitContainer1.Panel1.Controls.Add(Me.moistureGraph)
         '
         'SplitContainer1.Panel2
         '
@@ -152,22 +152,22 @@ Partial Class Form3
         Me.SplitContainer1.SplitterDistance = 197
         Me.SplitContainer1.TabIndex = 21
         '
-        'weatherGraph
+        'moistureGraph
         '
-        Me.weatherGraph.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.moistureGraph.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.weatherGraph.Location = New System.Drawing.Point(3, 3)
-        Me.weatherGraph.Name = "weatherGraph"
-        Me.weatherGraph.ScrollGrace = 0R
-        Me.weatherGraph.ScrollMaxX = 0R
-        Me.weatherGraph.ScrollMaxY = 0R
-        Me.weatherGraph.ScrollMaxY2 = 0R
-        Me.weatherGraph.ScrollMinX = 0R
-        Me.weatherGraph.ScrollMinY = 0R
-        Me.weatherGraph.ScrollMinY2 = 0R
-        Me.weatherGraph.Size = New System.Drawing.Size(910, 187)
-        Me.weatherGraph.TabIndex = 1
+        Me.moistureGraph.Location = New System.Drawing.Point(3, 3)
+        Me.moistureGraph.Name = "moistureGraph"
+        Me.moistureGraph.ScrollGrace = 0R
+        Me.moistureGraph.ScrollMaxX = 0R
+        Me.moistureGraph.ScrollMaxY = 0R
+        Me.moistureGraph.ScrollMaxY2 = 0R
+        Me.moistureGraph.ScrollMinX = 0R
+        Me.moistureGraph.ScrollMinY = 0R
+        Me.moistureGraph.ScrollMinY2 = 0R
+        Me.moistureGraph.Size = New System.Drawing.Size(910, 187)
+        Me.moistureGraph.TabIndex = 1
         '
         'tbWaterUsed
         '
@@ -358,7 +358,7 @@ Partial Class Form3
     Friend WithEvents lbPWR As System.Windows.Forms.Label
     Friend WithEvents lbTotalDays As System.Windows.Forms.Label
     Friend WithEvents grdData As System.Windows.Forms.DataGridView
-    Friend WithEvents weatherGraph As ZedGraph.ZedGraphControl
+    Friend WithEvents moistureGraph As ZedGraph.ZedGraphControl
     Friend WithEvents DateCol As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents PWRCol As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents EffectiveRainfallCol As System.Windows.Forms.DataGridViewTextBoxColumn

@@ -20,13 +20,13 @@ Partial Public Class Form3
 
     Public Sub New()
         InitializeComponent()
-        AddHandler weatherGraph.PointValueEvent, AddressOf weatherGraph_PointValueEvent
+        AddHandler moistureGraph.PointValueEvent, AddressOf moistureGraph_PointValueEvent
     End Sub
 
-    Private Sub frmGraph1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim directory = Path.GetDirectoryName(Assembly.GetExecutingAssembly.Location)
         If File.Exists(directory + "\" & "SystemSetup.xml") Then
-            Dim firstStr As String
+            Dim unitCode As String
             Dim ds As DataSet
             Dim reader2 As XmlReader
             reader2 = XmlReader.Create(directory + "\" & "SystemSetup.xml", New XmlReaderSettings())
@@ -34,8 +34,8 @@ Partial Public Class Form3
             ds.ReadXml(reader2)
             ' The CSV name is the fifth field of the first setup row followed by "MB.csv":
             ' "123456" gives "123456MB.csv".
-            firstStr = CStr(ds.Tables(0).Rows(0).Item(4))
-            directory = directory + "\" & firstStr & "MB.csv"
+            unitCode = CStr(ds.Tables(0).Rows(0).Item(4))
+            directory = directory + "\" & unitCode & "MB.csv"
             reader2.Close()
             filePath = directory
         Else
@@ -79,29 +79,29 @@ Partial Public Class Form3
         ' Clearing first keeps repeated calls, as on an empty result, from adding a second set of
         ' legend entries.
         RemoveCurves()
-        weatherGraph.GraphPane.Chart.Fill = New Fill(Color.White, Color.LightGray, 45.0F)
-        weatherGraph.IsShowPointValues = True
-        weatherGraph.GraphPane.Title.Text = "Plant Water Requirement, Effective Rainfall, Irrigation, Current Soil Water Storage vs Time"
-        weatherGraph.GraphPane.YAxis.Title.Text = "Plant Water Requirement, Effective Rainfall," & vbCrLf & _
+        moistureGraph.GraphPane.Chart.Fill = New Fill(Color.White, Color.LightGray, 45.0F)
+        moistureGraph.IsShowPointValues = True
+        moistureGraph.GraphPane.Title.Text = "Plant Water Requirement, Effective Rainfall, Irrigation, Current Soil Water Storage vs Time"
+        moistureGraph.GraphPane.YAxis.Title.Text = "Plant Water Requirement, Effective Rainfall," & vbCrLf & _
                                                   "Irrigation, Current Soil Water Storage (inch)"
 
-        weatherGraph.GraphPane.XAxis.Type = AxisType.Date
-        weatherGraph.GraphPane.XAxis.Title.Text = "Time (date)"
-        weatherGraph.GraphPane.BarSettings.Type = BarType.Stack
+        moistureGraph.GraphPane.XAxis.Type = AxisType.Date
+        moistureGraph.GraphPane.XAxis.Title.Text = "Time (date)"
+        moistureGraph.GraphPane.BarSettings.Type = BarType.Stack
 
         ' These bars have no points and only fill the legend until data is processed.
-        pwrBar = weatherGraph.GraphPane.AddBar("Plant Water Requirement", Nothing, Color.Red)
-        effRainfallBar = weatherGraph.GraphPane.AddBar("Effective Rainfall", Nothing, Color.Green)
-        irrBar = weatherGraph.GraphPane.AddBar("Irrigation", Nothing, Color.Yellow)
-        cswsCurve = weatherGraph.GraphPane.AddCurve("Current Soil Water Storage", Nothing, Color.OrangeRed)
-        weatherGraph.AxisChange()
-        weatherGraph.Refresh()
+        pwrBar = moistureGraph.GraphPane.AddBar("Plant Water Requirement", Nothing, Color.Red)
+        effRainfallBar = moistureGraph.GraphPane.AddBar("Effective Rainfall", Nothing, Color.Green)
+        irrBar = moistureGraph.GraphPane.AddBar("Irrigation", Nothing, Color.Yellow)
+        cswsCurve = moistureGraph.GraphPane.AddCurve("Current Soil Water Storage", Nothing, Color.OrangeRed)
+        moistureGraph.AxisChange()
+        moistureGraph.Refresh()
 
     End Sub
 
     Private Sub RemoveCurves()
-        While weatherGraph.GraphPane.CurveList.Count > 0
-            weatherGraph.GraphPane.CurveList.RemoveAt(0)
+        While moistureGraph.GraphPane.CurveList.Count > 0
+            moistureGraph.GraphPane.CurveList.RemoveAt(0)
         End While
     End Sub
 
@@ -119,7 +119,7 @@ Partial Public Class Form3
         ' dataTbl is cleared rather than replaced, so the grid binding and the point lists keep
         ' pointing at the same table.
         dataTbl.Clear()
-        weatherGraph.ZoomStepFraction = 0
+        moistureGraph.ZoomStepFraction = 0
 
         Dim pwr As Decimal
         Dim dateTimeInstance As Date = Nothing
@@ -264,14 +264,14 @@ Partial Public Class Form3
         RemoveCurves()
         ' A one-day margin on each side keeps the bars for the first and last dates inside the
         ' axis.
-        weatherGraph.GraphPane.XAxis.Scale.Min = New XDate(dpStartDate.Value.AddDays(-1)).XLDate
-        weatherGraph.GraphPane.XAxis.Scale.Max = New XDate(dpEndDate.Value.AddDays(1)).XLDate
+        moistureGraph.GraphPane.XAxis.Scale.Min = New XDate(dpStartDate.Value.AddDays(-1)).XLDate
+        moistureGraph.GraphPane.XAxis.Scale.Max = New XDate(dpEndDate.Value.AddDays(1)).XLDate
 
 
         If littlePWR = 0 Or litleWaterUsed = 0 Then
-            weatherGraph.GraphPane.BarSettings.Type = BarType.Cluster
+            moistureGraph.GraphPane.BarSettings.Type = BarType.Cluster
         Else
-            weatherGraph.GraphPane.BarSettings.Type = BarType.Stack
+            moistureGraph.GraphPane.BarSettings.Type = BarType.Stack
         End If
 
         cswsPointList = New PointPairList()
@@ -281,26 +281,26 @@ Partial Public Class Form3
         Next
 
         ' A minimum at or below 0 keeps the negative storage values on the chart.
-        weatherGraph.GraphPane.YAxis.Scale.Min = cswsMin
-        barItem = weatherGraph.GraphPane.AddBar("Plant Water Requirement", cswsPointList, Color.Black)
+        moistureGraph.GraphPane.YAxis.Scale.Min = cswsMin
+        barItem = moistureGraph.GraphPane.AddBar("Plant Water Requirement", cswsPointList, Color.Black)
         barItem.Bar.Fill = New Fill(Color.Red, Color.White, Color.Red)
 
-        Dim bi = weatherGraph.GraphPane.AddBar("Effective Rainfall", dspRainfallEff, Color.Green)
+        Dim bi = moistureGraph.GraphPane.AddBar("Effective Rainfall", dspRainfallEff, Color.Green)
         bi.Bar.Fill = New Fill(Color.Green, Color.White, Color.Green)
-        Dim bi2 = weatherGraph.GraphPane.AddBar("Irrigation", dspIRR, Color.Yellow)
+        Dim bi2 = moistureGraph.GraphPane.AddBar("Irrigation", dspIRR, Color.Yellow)
         bi2.Bar.Fill = New Fill(Color.Yellow, Color.White, Color.Yellow)
-        Dim ci = weatherGraph.GraphPane.AddCurve("Current Soil Water Storage", dspCSWS, Color.OrangeRed)
+        Dim ci = moistureGraph.GraphPane.AddCurve("Current Soil Water Storage", dspCSWS, Color.OrangeRed)
         ' AxisChange must follow the AddBar and AddCurve calls so the scales take in the new
         ' points.
-        weatherGraph.AxisChange()
-        weatherGraph.Refresh()
+        moistureGraph.AxisChange()
+        moistureGraph.Refresh()
 
     End Sub
 
     ''' <summary>
     ''' The tooltip of a chart point: the curve's label, the point's date and its own value.
     ''' </summary>
-    Private Function weatherGraph_PointValueEvent(ByVal sender As ZedGraphControl, ByVal pane As GraphPane, ByVal curve As CurveItem, ByVal iPt As Integer) As String
+    Private Function moistureGraph_PointValueEvent(ByVal sender As ZedGraphControl, ByVal pane As GraphPane, ByVal curve As CurveItem, ByVal iPt As Integer) As String
         Dim pt As PointPair = curve.Points(iPt)
         Return curve.Label.Text & ": " & XDate.ToString(pt.X, "MM/dd/yyyy") & ", " & pt.Y.ToString("0.00")
     End Function

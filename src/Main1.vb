@@ -118,7 +118,7 @@ Public Class Main1
 
     End Sub
 
-    Private Sub btnTimerPrograms_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTimerInterface.Click
+    Private Sub btnTimerInterface_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTimerInterface.Click
 
         btnTimerSetup.Enabled = True
         btnMoistureBalance.Enabled = True
@@ -226,7 +226,7 @@ Public Class Main1
         Me.ShowInTaskbar = False
     End Sub
 
-    Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Main1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Only a close started by the user asks the question. Windows shutdown and
         ' Application.Exit, which the tray Close item calls, skip the prompt so the program can
         ' really end.
@@ -302,7 +302,7 @@ Public Class Main1
     ''' 86,400,000 ms, which still fits the Integer Interval.
     ''' </summary>
     Private Sub StartTimer()
-        Dim LongToMil As Integer
+        Dim secondsToMidnight As Integer
         Dim TimeNow As Date
         Dim LongTimeDifference As Long
         ' TimeString holds only the time of day, so both values in DateDiff share the same date
@@ -311,11 +311,11 @@ Public Class Main1
         LongTimeDifference = DateDiff("s", TimeNow, "11:59:59 PM")
         ' The extra second carries the count from 23:59:59 past midnight. At 23:59:59 this gives 1
         ' second rather than 0.
-        LongToMil = LongTimeDifference + 1
+        secondsToMidnight = LongTimeDifference + 1
         ' Turning the timer off before changing Interval and turning it on again restarts the
         ' countdown from now.
         MidNightTimer.Enabled = False
-        MidNightTimer.Interval = 1000 * LongToMil
+        MidNightTimer.Interval = 1000 * secondsToMidnight
         MidNightTimer.Enabled = True
     End Sub
 

@@ -95,7 +95,7 @@ Public Class frmMoistureBalance
         xrSoilType.Close()
 
         Dim pSoilType(8) As String
-        Dim VA As Integer = 0
+        Dim soilIndex As Integer = 0
         Dim pWhatSoil(8) As String
         Dim pVolClassLookupTable(8) As Decimal
         Dim pRootDZ(8) As Decimal
@@ -120,16 +120,16 @@ Public Class frmMoistureBalance
                 pWhatSoil(I) = pWhatSoil(I).Split(",").GetValue(0)
 
                 If pSoilType(I) = pWhatSoil(I) Then
-                    VA = Counter
+                    soilIndex = Counter
                 End If
                 If pSoilType(I) = pWhatSoil(I) Then
                     Exit For
                 End If
             Next Counter
 
-            ' VA is not reset per station. If nothing matches, it keeps the previous station's
+            ' soilIndex is not reset per station. If nothing matches, it keeps the previous station's
             ' index, or 0 for station 1.
-            pWhatSoil(I) = dsSoilType.Tables(0).Rows(0)(VA)
+            pWhatSoil(I) = dsSoilType.Tables(0).Rows(0)(soilIndex)
             ' Root depth per station comes from TimerSetup columns 16 to 23.
             pRootDZ(I) = dsTimers.Tables(0).Rows(0)(15 + I)
 
@@ -204,13 +204,13 @@ Public Class frmMoistureBalance
         Dim dsSystemSetup As New DataSet()
         dsSystemSetup.ReadXml(xrSystemSetup)
         xrSystemSetup.Close()
-        Dim StnName As String = dsSystemSetup.Tables(0).Rows(0)(4)
-        If System.IO.File.Exists(fPath & "\" & StnName & "MB.csv") Then
+        Dim unitCode As String = dsSystemSetup.Tables(0).Rows(0)(4)
+        If System.IO.File.Exists(fPath & "\" & unitCode & "MB.csv") Then
             MsgBox("There is a weather file")
             Dim aLine As String = ""
             Dim lineCount As Integer = 0
             Dim MyArrayList As New ArrayList()
-            Dim fileReader As StreamReader = File.OpenText(fPath & "\" & StnName & "MB.csv")
+            Dim fileReader As StreamReader = File.OpenText(fPath & "\" & unitCode & "MB.csv")
 
             '////////////////////////////////////////////////////////////////////////////////////////
             '/////////Load the Moisture balance Track Bars with the correct values from the file///////
@@ -423,7 +423,7 @@ Public Class frmMoistureBalance
         Dim dsSystemSetupNew As New DataSet()
         dsSystemSetupNew.ReadXml(xrSystemSetup)
         ' The CSV name for saving comes from SystemSetup column 4.
-        Dim StationName As String = dsSystemSetupNew.Tables(0).Rows(0)(4)
+        Dim unitCode As String = dsSystemSetupNew.Tables(0).Rows(0)(4)
         '//////////Write Moisture Balance//////////
         Try
 
@@ -431,11 +431,11 @@ Public Class frmMoistureBalance
             Dim aMoistureLine As String = ""
             Dim lineCount As Integer = 0
             Dim MyArrayList As ArrayList
-            If System.IO.File.Exists(fPath & "\" & StationName & "MB.csv") Then
+            If System.IO.File.Exists(fPath & "\" & unitCode & "MB.csv") Then
                 aMoistureLine = ""
                 lineCount = 0
                 MyArrayList = New ArrayList()
-                Dim fileReader As StreamReader = File.OpenText(fPath & "\" & StationName & "MB.csv")
+                Dim fileReader As StreamReader = File.OpenText(fPath & "\" & unitCode & "MB.csv")
                 While Not fileReader.EndOfStream
                     aMoistureLine = fileReader.ReadLine()
                     lineCount = lineCount + 1
@@ -463,7 +463,7 @@ Public Class frmMoistureBalance
 
                 ' This opens without append, so the file is replaced by the lines held in
                 ' MyArrayList.
-                Dim objwriter As New System.IO.StreamWriter(fPath & "\" & StationName & "MB.csv")
+                Dim objwriter As New System.IO.StreamWriter(fPath & "\" & unitCode & "MB.csv")
 
                 Dim objLine As Integer
                 For objLine = 0 To lineCount - 1
@@ -476,7 +476,7 @@ Public Class frmMoistureBalance
 
                 ' Append mode creates the file when missing, which is the only case this branch
                 ' runs in.
-                Dim oWrite As New System.IO.StreamWriter(fPath & "\" & StationName & "MB.csv", True)
+                Dim oWrite As New System.IO.StreamWriter(fPath & "\" & unitCode & "MB.csv", True)
 
                 Dim VM1 As Decimal = TrackBar1.Value / 100
                 Dim VM2 As Decimal = TrackBar2.Value / 100
@@ -665,7 +665,7 @@ Public Class frmMoistureBalance
         dsSoilType.ReadXml(xrSoilType)
 
         Dim pSoilType(8) As String
-        Dim VA As Integer = 0
+        Dim soilIndex As Integer = 0
         Dim pWhatSoil(8) As String
         Dim pVolClassLookupTable(8) As Decimal
         Dim pRootDZ(8) As Decimal
@@ -686,16 +686,16 @@ Public Class frmMoistureBalance
                 pWhatSoil(I) = pWhatSoil(I).Split(",").GetValue(0)
 
                 If pSoilType(I) = pWhatSoil(I) Then
-                    ' VA carries over between stations. When no soil name matches, the previous
+                    ' soilIndex carries over between stations. When no soil name matches, the previous
                     ' station's index is used, or 0 for station 1.
-                    VA = Counter
+                    soilIndex = Counter
                 End If
                 If pSoilType(I) = pWhatSoil(I) Then
                     Exit For
                 End If
             Next Counter
 
-            pWhatSoil(I) = dsSoilType.Tables(0).Rows(0)(VA)
+            pWhatSoil(I) = dsSoilType.Tables(0).Rows(0)(soilIndex)
             pRootDZ(I) = dsTimers.Tables(0).Rows(0)(15 + I)
 
             ' This method takes the per-depth factor from element 7 of the soil entry. PAW =
@@ -772,13 +772,13 @@ Public Class frmMoistureBalance
 
         ' This must name the same CSV that Button1_Click writes, since both read SystemSetup
         ' column 4.
-        Dim StnName As String = dsSystemSetup.Tables(0).Rows(0)(4)
+        Dim unitCode As String = dsSystemSetup.Tables(0).Rows(0)(4)
 
-        If System.IO.File.Exists(fPath & "\" & StnName & "MB.csv") Then
+        If System.IO.File.Exists(fPath & "\" & unitCode & "MB.csv") Then
             Dim aLine As String = ""
             Dim lineCount As Integer = 0
             Dim MyArrayList As New ArrayList()
-            Dim fileReader As StreamReader = File.OpenText(fPath & "\" & StnName & "MB.csv")
+            Dim fileReader As StreamReader = File.OpenText(fPath & "\" & unitCode & "MB.csv")
 
             '////////////////////////////////////////////////////////////////////////////////////////
             '/////////Load the Moisture balance Track Bars with the correct values from the file///////

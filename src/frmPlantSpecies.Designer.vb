@@ -26,7 +26,7 @@ Partial Class frmPlantSpecies
         Me.GroupBox2 = New System.Windows.Forms.GroupBox
         Me.Label1 = New System.Windows.Forms.Label
         Me.btnAddNew = New System.Windows.Forms.Button
-        Me.tbPlantSpieces = New System.Windows.Forms.TextBox
+        Me.tbPlantSpecies = New System.Windows.Forms.TextBox
         Me.btnSave = New System.Windows.Forms.Button
         Me.DataGridView1 = New System.Windows.Forms.DataGridView
         Me.GroupBox1.SuspendLayout()
@@ -50,7 +50,7 @@ Partial Class frmPlantSpecies
         '
         Me.GroupBox2.Controls.Add(Me.Label1)
         Me.GroupBox2.Controls.Add(Me.btnAddNew)
-        Me.GroupBox2.Controls.Add(Me.tbPlantSpieces)
+        Me.GroupBox2.Controls.Add(Me.tbPlantSpecies)
         Me.GroupBox2.Location = New System.Drawing.Point(22, 220)
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(546, 100)
@@ -77,12 +77,12 @@ Partial Class frmPlantSpecies
         Me.btnAddNew.Text = "Add New Plant Species"
         Me.btnAddNew.UseVisualStyleBackColor = False
         '
-        'tbPlantSpieces
+        'tbPlantSpecies
         '
-        Me.tbPlantSpieces.Location = New System.Drawing.Point(135, 40)
-        Me.tbPlantSpieces.Name = "tbPlantSpieces"
-        Me.tbPlantSpieces.Size = New System.Drawing.Size(236, 20)
-        Me.tbPlantSpieces.TabIndex = 5
+        Me.tbPlantSpecies.Location = New System.Drawing.Point(135, 40)
+        Me.tbPlantSpecies.Name = "tbPlantSpecies"
+        Me.tbPlantSpecies.Size = New System.Drawing.Size(236, 20)
+        Me.tbPlantSpecies.TabIndex = 5
         '
         'btnSave
         '
@@ -124,7 +124,7 @@ Partial Class frmPlantSpecies
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Private WithEvents btnAddNew As System.Windows.Forms.Button
-    Friend WithEvents tbPlantSpieces As System.Windows.Forms.TextBox
+    Friend WithEvents tbPlantSpecies As System.Windows.Forms.TextBox
     Friend WithEvents btnSave As System.Windows.Forms.Button
     Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
 End Class

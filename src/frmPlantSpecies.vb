@@ -4,7 +4,7 @@
 ''' </summary>
 Public Class frmPlantSpecies
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmPlantSpecies_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim strFile As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location) 'Get the current runtime directory/folder of the program, information only on start up. 
         If System.IO.File.Exists(strFile + "\ks.xml") Then 'look for .xml file
             Dim reader As System.Xml.XmlReader = System.Xml.XmlReader.Create(strFile + "\ks.xml", New System.Xml.XmlReaderSettings())
@@ -93,7 +93,7 @@ Public Class frmPlantSpecies
             ' stay.
             Dim shown As DataTable = If(DataGridView1.DataSource, dt)
 
-            Dim searchStr As String = tbPlantSpieces.Text
+            Dim searchStr As String = tbPlantSpecies.Text
             Dim i As Integer = shown.Rows.Count
             For index As Integer = 0 To i - 1
                 If searchStr = shown.Rows(index)(0) Then
@@ -106,7 +106,7 @@ Public Class frmPlantSpecies
 
 
             ' All twelve months start at 0.5, and the row stays in memory until Save.
-            shown.Rows.Add(tbPlantSpieces.Text, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5)
+            shown.Rows.Add(tbPlantSpecies.Text, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5, 0.5)
             DataGridView1.DataSource = shown
             DataGridView1.Refresh()
             MsgBox("You have to edit the monthly data for this new plant species." & vbCrLf & vbCrLf & "Then click save when finished.")

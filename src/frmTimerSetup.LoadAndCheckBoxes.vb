@@ -20,13 +20,13 @@ Partial Public Class frmTimerSetup
 
         ' No existence check is made here, so a missing TimerSetup.xml makes XmlReader.Create
         ' throw and nothing on the form is filled. Only ks.csv is optional.
-        Dim streaMdR As XmlReader = XmlReader.Create(path & "\TimerSetup.xml", New XmlReaderSettings())
-        Dim streaMsOIlR As XmlReader = XmlReader.Create(path & "\SoilTypes.xml", New XmlReaderSettings())
+        Dim timerSetupReader As XmlReader = XmlReader.Create(path & "\TimerSetup.xml", New XmlReaderSettings())
+        Dim soilTypesReader As XmlReader = XmlReader.Create(path & "\SoilTypes.xml", New XmlReaderSettings())
         Dim formDataSet As New DataSet()
         Dim soilDataSet As New DataSet()
-        formDataSet.ReadXml(streaMdR)
-        soilDataSet.ReadXml(streaMsOIlR)
-        streaMsOIlR.Close()
+        formDataSet.ReadXml(timerSetupReader)
+        soilDataSet.ReadXml(soilTypesReader)
+        soilTypesReader.Close()
 
         ' A table with no rows throws here before any control is set.
         txtStationName1.Text = formDataSet.Tables(0).Rows(0).Item(0)
@@ -245,7 +245,7 @@ Partial Public Class frmTimerSetup
         frmManualTime.Hour8.Value = formDataSet.Tables(0).Rows(0).Item(118)
         frmManualTime.Min8.Value = formDataSet.Tables(0).Rows(0).Item(119)
 
-        streaMdR.Close()
+        timerSetupReader.Close()
     End Sub
 
     ''' <summary>

@@ -172,12 +172,12 @@ Public Class GraphAndBalanceTests
                 Assert.Equal({"-1.07", "1.08", "1.09", "1.10", "1.42"}, {1, 2, 3, 4, 5}.Select(Function(c) CStr(graph.grdData.Rows(0).Cells(c).FormattedValue)))
 
                 ' The mouse over 06/04's irrigation bar, stacked on 3.08 of effective rain, shows its own 3.09.
-                Dim pane = graph.weatherGraph.GraphPane
+                Dim pane = graph.moistureGraph.GraphPane
                 Dim at = pane.GeneralTransform(New ZedGraph.XDate(#6/4/2024#).XLDate, 3.08 + 3.09 * 0.75, ZedGraph.CoordType.AxisXYScale)
                 GetType(Control).GetMethod("OnMouseMove", BindingFlags.Instance Or BindingFlags.NonPublic).
-                    Invoke(graph.weatherGraph, {New MouseEventArgs(MouseButtons.None, 0, CInt(at.X), CInt(at.Y), 0)})
-                Dim tip = CType(GetType(ZedGraph.ZedGraphControl).GetField("pointToolTip", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(graph.weatherGraph), ToolTip)
-                Assert.Equal("Irrigation: 06/04/2024, 3.09", tip.GetToolTip(graph.weatherGraph))
+                    Invoke(graph.moistureGraph, {New MouseEventArgs(MouseButtons.None, 0, CInt(at.X), CInt(at.Y), 0)})
+                Dim tip = CType(GetType(ZedGraph.ZedGraphControl).GetField("pointToolTip", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(graph.moistureGraph), ToolTip)
+                Assert.Equal("Irrigation: 06/04/2024, 3.09", tip.GetToolTip(graph.moistureGraph))
             End Sub)
     End Sub
 End Class

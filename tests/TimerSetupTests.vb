@@ -20,7 +20,7 @@ Public Class TimerSetupTests
                            Dim editor = AppForms.frmPlantSpecies
                            Assert.True(editor.Visible)
                            Assert.Equal(5, editor.DataGridView1.Rows.Count)
-                           editor.tbPlantSpieces.Text = "Roses"
+                           editor.tbPlantSpecies.Text = "Roses"
                            Using answers As New Dialogs()
                                ' An edit not yet saved stays when a species is added.
                                editor.DataGridView1.CurrentCell = editor.DataGridView1(3, 1)
