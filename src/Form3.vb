@@ -34,7 +34,7 @@ Partial Public Class Form3
             ds.ReadXml(reader2)
             ' The CSV name is the fifth field of the first setup row followed by "MB.csv":
             ' "123456" gives "123456MB.csv".
-            unitCode = CStr(ds.Tables(0).Rows(0).Item(4))
+            unitCode = ds.Tables(0).Rows(0).Item(4)
             directory = directory + "\" & unitCode & "MB.csv"
             reader2.Close()
             filePath = directory

@@ -977,9 +977,9 @@ Partial Public Class frmSystemSetup
             i33 = 0
             i333 = 0
 
-            i3 = CShort(programA(x + 1).Substring(0, 2))
-            i33 = CShort(programA(x + 1).Substring(3, 2))
-            i333 = CShort(programA(x + 1).Substring(6, 2))
+            i3 = programA(x + 1).Substring(0, 2)
+            i33 = programA(x + 1).Substring(3, 2)
+            i333 = programA(x + 1).Substring(6, 2)
 
             ' Stations with a zero-length cycle get no delay between stations.
             If i3 <> 0 Or i33 <> 0 Then

@@ -30,7 +30,7 @@ Partial Public Class frmSystemSetup
 
         Dim TimerComm As New SerialPort
 
-        Dim ExtractData(3) As Byte
+        Dim unitAddress(3) As Byte
 
         Dim reader As XmlReader = XmlReader.Create(basepath + "\SystemSetup.xml" _
                                    , New XmlReaderSettings())
@@ -50,15 +50,15 @@ Partial Public Class frmSystemSetup
 
         TimerComm.PortName = TimerPort
 
-        Dim DefaultDate As DateTime
+        Dim sendDateTime As DateTime
 
         'INPUT date and time
         Try
             ' Each pair of hex digits becomes one address byte, so "0A1B2C" gives &H0A, &H1B and
             ' &H2C.
-            ExtractData(0) = Convert.ToInt32(TimerID.Substring(0, 2), 16)
-            ExtractData(1) = Convert.ToInt32(TimerID.Substring(2, 2), 16)
-            ExtractData(2) = Convert.ToInt32(TimerID.Substring(4, 2), 16)
+            unitAddress(0) = Convert.ToInt32(TimerID.Substring(0, 2), 16)
+            unitAddress(1) = Convert.ToInt32(TimerID.Substring(2, 2), 16)
+            unitAddress(2) = Convert.ToInt32(TimerID.Substring(4, 2), 16)
 
             TimerComm.Open()
             TimerComm.DiscardInBuffer()
@@ -69,31 +69,31 @@ Partial Public Class frmSystemSetup
 
             Dim DateTimeData(12) As Byte
 
-            DateTimeData(0) = ExtractData(0)
-            DateTimeData(1) = ExtractData(1)
-            DateTimeData(2) = ExtractData(2)
+            DateTimeData(0) = unitAddress(0)
+            DateTimeData(1) = unitAddress(1)
+            DateTimeData(2) = unitAddress(2)
 
-            DefaultDate = DateTime.Now
+            sendDateTime = DateTime.Now
 
-            DateTimeData(0) = ExtractData(0)
-            DateTimeData(1) = ExtractData(1)
-            DateTimeData(2) = ExtractData(2)
+            DateTimeData(0) = unitAddress(0)
+            DateTimeData(1) = unitAddress(1)
+            DateTimeData(2) = unitAddress(2)
             DateTimeData(3) = &H20  'message type definition input DATA
             DateTimeData(4) = &H8   'message field definition
             DateTimeData(5) = &H0   'Flags
             ' The number is turned into its decimal text and read back as hex, which gives packed
             ' BCD: 45 seconds is sent as &H45 (69). Every time and date field in this message uses
             ' that encoding.
-            DateTimeData(6) = Convert.ToInt32(DefaultDate.Second, 16)       'Sec
-            DateTimeData(7) = Convert.ToInt32(DefaultDate.Minute, 16)       'Min
-            DateTimeData(8) = Convert.ToInt32(DefaultDate.Hour, 16)         'Hour
+            DateTimeData(6) = Convert.ToInt32(sendDateTime.Second, 16)       'Sec
+            DateTimeData(7) = Convert.ToInt32(sendDateTime.Minute, 16)       'Min
+            DateTimeData(8) = Convert.ToInt32(sendDateTime.Hour, 16)         'Hour
             ' DayOfWeek runs from Sunday = 0 to Saturday = 6, so the timer receives 1 to 7.
-            DateTimeData(9) = Convert.ToInt32(DefaultDate.DayOfWeek + 1, 16)    'Day of week
+            DateTimeData(9) = Convert.ToInt32(sendDateTime.DayOfWeek + 1, 16)    'Day of week
 
-            DateTimeData(10) = Convert.ToInt32(DefaultDate.Day, 16)         'Day
-            DateTimeData(11) = Convert.ToInt32(DefaultDate.Month, 16)        'Month
+            DateTimeData(10) = Convert.ToInt32(sendDateTime.Day, 16)         'Day
+            DateTimeData(11) = Convert.ToInt32(sendDateTime.Month, 16)        'Month
             ' Only the last two digits of the year are sent, so 2024 becomes &H24.
-            DateTimeData(12) = Convert.ToInt32(DefaultDate.Year - 2000, 16)          'Year
+            DateTimeData(12) = Convert.ToInt32(sendDateTime.Year - 2000, 16)          'Year
 
             ' The date message is 13 bytes, indexes 0 through 12.
             TimerComm.Write(DateTimeData, 0, 13)
@@ -109,9 +109,9 @@ Partial Public Class frmSystemSetup
 
         'Program A
         Try
-            ExtractData(0) = Convert.ToInt32(TimerID.Substring(0, 2), 16)
-            ExtractData(1) = Convert.ToInt32(TimerID.Substring(2, 2), 16)
-            ExtractData(2) = Convert.ToInt32(TimerID.Substring(4, 2), 16)
+            unitAddress(0) = Convert.ToInt32(TimerID.Substring(0, 2), 16)
+            unitAddress(1) = Convert.ToInt32(TimerID.Substring(2, 2), 16)
+            unitAddress(2) = Convert.ToInt32(TimerID.Substring(4, 2), 16)
 
             TimerComm.Open()
             TimerComm.DiscardInBuffer()
@@ -122,9 +122,9 @@ Partial Public Class frmSystemSetup
 
             Dim ProgramAData(44) As Byte
 
-            ProgramAData(0) = ExtractData(0)
-            ProgramAData(1) = ExtractData(1)
-            ProgramAData(2) = ExtractData(2)
+            ProgramAData(0) = unitAddress(0)
+            ProgramAData(1) = unitAddress(1)
+            ProgramAData(2) = unitAddress(2)
             ProgramAData(3) = &H14  'message type definition input DATA
             ProgramAData(4) = &H28  'message field definition
             ProgramAData(5) = &H0   'Flags - req ack
@@ -197,9 +197,9 @@ Partial Public Class frmSystemSetup
 
         'Program B
         Try
-            ExtractData(0) = Convert.ToInt32(TimerID.Substring(0, 2), 16)
-            ExtractData(1) = Convert.ToInt32(TimerID.Substring(2, 2), 16)
-            ExtractData(2) = Convert.ToInt32(TimerID.Substring(4, 2), 16)
+            unitAddress(0) = Convert.ToInt32(TimerID.Substring(0, 2), 16)
+            unitAddress(1) = Convert.ToInt32(TimerID.Substring(2, 2), 16)
+            unitAddress(2) = Convert.ToInt32(TimerID.Substring(4, 2), 16)
 
             TimerComm.Open()
             TimerComm.DiscardInBuffer()
@@ -210,9 +210,9 @@ Partial Public Class frmSystemSetup
 
             Dim ProgramBData(44) As Byte
 
-            ProgramBData(0) = ExtractData(0)
-            ProgramBData(1) = ExtractData(1)
-            ProgramBData(2) = ExtractData(2)
+            ProgramBData(0) = unitAddress(0)
+            ProgramBData(1) = unitAddress(1)
+            ProgramBData(2) = unitAddress(2)
             ' Program B differs from A only in this message type and in the bytes read from
             ' ProgramB.
             ProgramBData(3) = &H15  'message type definition input DATA
@@ -275,9 +275,9 @@ Partial Public Class frmSystemSetup
 
         'Program C
         Try
-            ExtractData(0) = Convert.ToInt32(TimerID.Substring(0, 2), 16)
-            ExtractData(1) = Convert.ToInt32(TimerID.Substring(2, 2), 16)
-            ExtractData(2) = Convert.ToInt32(TimerID.Substring(4, 2), 16)
+            unitAddress(0) = Convert.ToInt32(TimerID.Substring(0, 2), 16)
+            unitAddress(1) = Convert.ToInt32(TimerID.Substring(2, 2), 16)
+            unitAddress(2) = Convert.ToInt32(TimerID.Substring(4, 2), 16)
 
             TimerComm.Open()
             TimerComm.DiscardInBuffer()
@@ -288,9 +288,9 @@ Partial Public Class frmSystemSetup
 
             Dim ProgramCData(44) As Byte
 
-            ProgramCData(0) = ExtractData(0)
-            ProgramCData(1) = ExtractData(1)
-            ProgramCData(2) = ExtractData(2)
+            ProgramCData(0) = unitAddress(0)
+            ProgramCData(1) = unitAddress(1)
+            ProgramCData(2) = unitAddress(2)
             ' Program C differs from A only in this message type and in the bytes read from
             ' ProgramC.
             ProgramCData(3) = &H16  'message type definition input DATA

@@ -666,9 +666,9 @@ Partial Public Class frmSystemSetup
 
             ' These are indexed 0 to 7 for zones 1 to 8, one lower than the 1-based per-zone
             ' arrays above.
-            Dim intBaseMin() As Decimal = New Decimal(7) {0, 0, 0, 0, 0, 0, 0, 0}
-            Dim intMinTotal() As Decimal = New Decimal(7) {0, 0, 0, 0, 0, 0, 0, 0}
-            Dim intMinRM() As Decimal = New Decimal(7) {0, 0, 0, 0, 0, 0, 0, 0}
+            Dim cycle1Minutes() As Decimal = New Decimal(7) {0, 0, 0, 0, 0, 0, 0, 0}
+            Dim cycle2Minutes() As Decimal = New Decimal(7) {0, 0, 0, 0, 0, 0, 0, 0}
+            Dim cycle3Minutes() As Decimal = New Decimal(7) {0, 0, 0, 0, 0, 0, 0, 0}
 
             'This section splits the run time into one, two or three cycles
             Dim decFraction As Decimal
@@ -688,40 +688,40 @@ Partial Public Class frmSystemSetup
 
                 Select Case intSplit
                     Case 1
-                        ' One cycle takes every minute. intMinTotal and intMinRM stay 0, which the
+                        ' One cycle takes every minute. cycle2Minutes and cycle3Minutes stay 0, which the
                         ' later passes treat as no cycle for this zone.
-                        intBaseMin(inc) = runMinutes(inc) / 1
+                        cycle1Minutes(inc) = runMinutes(inc) / 1
                     Case 2
                         ' runMinutes is whole after Int, so the fraction is 0 or 0.5, and the
                         ' first cycle takes the extra minute. Example: 7 minutes splits into 4 and
                         ' 3.
                         decFraction = runMinutes(inc) / 2 - Int(runMinutes(inc) / 2)
-                        intBaseMin(inc) = runMinutes(inc) / 2 + decFraction
-                        intMinTotal(inc) = runMinutes(inc) / 2 - decFraction
+                        cycle1Minutes(inc) = runMinutes(inc) / 2 + decFraction
+                        cycle2Minutes(inc) = runMinutes(inc) / 2 - decFraction
                     Case 3
                         ' The fraction is 0, about 0.333 or about 0.667, which the range tests
                         ' below pick out. The cycles always sum to runMinutes: 10 gives 4, 3, 3
                         ' and 11 gives 4, 4, 3.
                         decFraction = runMinutes(inc) / 3 - Int(runMinutes(inc) / 3)
                         If decFraction = 0 Then
-                            intBaseMin(inc) = runMinutes(inc) / 3
+                            cycle1Minutes(inc) = runMinutes(inc) / 3
                         End If
                         If decFraction > 0.3 And decFraction < 0.4 Then
-                            intBaseMin(inc) = Int(runMinutes(inc) / 3) + 1
+                            cycle1Minutes(inc) = Int(runMinutes(inc) / 3) + 1
                         End If
                         If decFraction > 0.6 And decFraction < 0.7 Then
-                            intBaseMin(inc) = Int(runMinutes(inc) / 3) + 1
+                            cycle1Minutes(inc) = Int(runMinutes(inc) / 3) + 1
                         End If
                         If decFraction = 0 Then
-                            intMinTotal(inc) = runMinutes(inc) / 3
+                            cycle2Minutes(inc) = runMinutes(inc) / 3
                         End If
                         If decFraction > 0.3 And decFraction < 0.4 Then
-                            intMinTotal(inc) = Int(runMinutes(inc) / 3)
+                            cycle2Minutes(inc) = Int(runMinutes(inc) / 3)
                         End If
                         If decFraction > 0.6 And decFraction < 0.7 Then
-                            intMinTotal(inc) = Int(runMinutes(inc) / 3) + 1
+                            cycle2Minutes(inc) = Int(runMinutes(inc) / 3) + 1
                         End If
-                        intMinRM(inc) = Int(runMinutes(inc) / 3)
+                        cycle3Minutes(inc) = Int(runMinutes(inc) / 3)
                 End Select
             Next
 
@@ -731,47 +731,47 @@ Partial Public Class frmSystemSetup
                 intMin = 0
                 ' Turns minutes into HH:MM:00 in slot inc + 1. Example: 75 minutes gives 01:15:00
                 ' and 7 gives 00:07:00.
-                If intBaseMin(inc) >= 60 Then
-                    intHour = Int(intBaseMin(inc) / 60)
+                If cycle1Minutes(inc) >= 60 Then
+                    intHour = Int(cycle1Minutes(inc) / 60)
                 End If
 
-                If intBaseMin(inc) >= 60 Then
-                    intMin = intBaseMin(inc) - intHour * 60
+                If cycle1Minutes(inc) >= 60 Then
+                    intMin = cycle1Minutes(inc) - intHour * 60
                 End If
-                If intBaseMin(inc) >= 60 And intMin <= 9 Then programA(inc + 1) = "0" + CStr(intHour) + ":0" + CStr(intMin) + ":00"
-                If intBaseMin(inc) >= 60 And intMin > 9 Then programA(inc + 1) = "0" + CStr(intHour) + ":" + CStr(intMin) + ":00"
+                If cycle1Minutes(inc) >= 60 And intMin <= 9 Then programA(inc + 1) = "0" + CStr(intHour) + ":0" + CStr(intMin) + ":00"
+                If cycle1Minutes(inc) >= 60 And intMin > 9 Then programA(inc + 1) = "0" + CStr(intHour) + ":" + CStr(intMin) + ":00"
 
-                If intBaseMin(inc) < 60 And intBaseMin(inc) <= 9 Then programA(inc + 1) = "00:0" + CStr(Int(intBaseMin(inc))) + ":00"
-                If intBaseMin(inc) < 60 And intBaseMin(inc) > 9 Then programA(inc + 1) = "00:" + CStr(Int(intBaseMin(inc))) + ":00"
-                If intBaseMin(inc) = 0 Then programA(inc + 1) = "00:00:00"
+                If cycle1Minutes(inc) < 60 And cycle1Minutes(inc) <= 9 Then programA(inc + 1) = "00:0" + CStr(Int(cycle1Minutes(inc))) + ":00"
+                If cycle1Minutes(inc) < 60 And cycle1Minutes(inc) > 9 Then programA(inc + 1) = "00:" + CStr(Int(cycle1Minutes(inc))) + ":00"
+                If cycle1Minutes(inc) = 0 Then programA(inc + 1) = "00:00:00"
 
-                If intMinTotal(inc) >= 60 Then
-                    intHour = Int(intMinTotal(inc) / 60)
-                End If
-
-                If intMinTotal(inc) >= 60 Then
-                    intMin = intMinTotal(inc) - intHour * 60
-                End If
-                If intMinTotal(inc) >= 60 And intMin <= 9 Then programB(inc + 1) = "0" + CStr(intHour) + ":0" + CStr(intMin) + ":00"
-                If intMinTotal(inc) >= 60 And intMin > 9 Then programB(inc + 1) = "0" + CStr(intHour) + ":" + CStr(intMin) + ":00"
-
-                If intMinTotal(inc) < 60 And intMinTotal(inc) <= 9 Then programB(inc + 1) = "00:0" + CStr(Int(intMinTotal(inc))) + ":00"
-                If intMinTotal(inc) < 60 And intMinTotal(inc) > 9 Then programB(inc + 1) = "00:" + CStr(Int(intMinTotal(inc))) + ":00"
-                If intMinTotal(inc) = 0 Then programB(inc + 1) = "00:00:00"
-
-                If intMinRM(inc) >= 60 Then
-                    intHour = Int(intMinRM(inc) / 60)
+                If cycle2Minutes(inc) >= 60 Then
+                    intHour = Int(cycle2Minutes(inc) / 60)
                 End If
 
-                If intMinRM(inc) >= 60 Then
-                    intMin = intMinRM(inc) - intHour * 60
+                If cycle2Minutes(inc) >= 60 Then
+                    intMin = cycle2Minutes(inc) - intHour * 60
                 End If
-                If intMinRM(inc) >= 60 And intMin <= 9 Then programC(inc + 1) = "0" + CStr(intHour) + ":0" + CStr(intMin) + ":00"
-                If intMinRM(inc) >= 60 And intMin > 9 Then programC(inc + 1) = "0" + CStr(intHour) + ":" + CStr(intMin) + ":00"
+                If cycle2Minutes(inc) >= 60 And intMin <= 9 Then programB(inc + 1) = "0" + CStr(intHour) + ":0" + CStr(intMin) + ":00"
+                If cycle2Minutes(inc) >= 60 And intMin > 9 Then programB(inc + 1) = "0" + CStr(intHour) + ":" + CStr(intMin) + ":00"
 
-                If intMinRM(inc) < 60 And intMinRM(inc) <= 9 Then programC(inc + 1) = "00:0" + CStr(Int(intMinRM(inc))) + ":00"
-                If intMinRM(inc) < 60 And intMinRM(inc) > 9 Then programC(inc + 1) = "00:" + CStr(Int(intMinRM(inc))) + ":00"
-                If intMinRM(inc) = 0 Then programC(inc + 1) = "00:00:00"
+                If cycle2Minutes(inc) < 60 And cycle2Minutes(inc) <= 9 Then programB(inc + 1) = "00:0" + CStr(Int(cycle2Minutes(inc))) + ":00"
+                If cycle2Minutes(inc) < 60 And cycle2Minutes(inc) > 9 Then programB(inc + 1) = "00:" + CStr(Int(cycle2Minutes(inc))) + ":00"
+                If cycle2Minutes(inc) = 0 Then programB(inc + 1) = "00:00:00"
+
+                If cycle3Minutes(inc) >= 60 Then
+                    intHour = Int(cycle3Minutes(inc) / 60)
+                End If
+
+                If cycle3Minutes(inc) >= 60 Then
+                    intMin = cycle3Minutes(inc) - intHour * 60
+                End If
+                If cycle3Minutes(inc) >= 60 And intMin <= 9 Then programC(inc + 1) = "0" + CStr(intHour) + ":0" + CStr(intMin) + ":00"
+                If cycle3Minutes(inc) >= 60 And intMin > 9 Then programC(inc + 1) = "0" + CStr(intHour) + ":" + CStr(intMin) + ":00"
+
+                If cycle3Minutes(inc) < 60 And cycle3Minutes(inc) <= 9 Then programC(inc + 1) = "00:0" + CStr(Int(cycle3Minutes(inc))) + ":00"
+                If cycle3Minutes(inc) < 60 And cycle3Minutes(inc) > 9 Then programC(inc + 1) = "00:" + CStr(Int(cycle3Minutes(inc))) + ":00"
+                If cycle3Minutes(inc) = 0 Then programC(inc + 1) = "00:00:00"
 
             Next
 
@@ -892,14 +892,14 @@ Partial Public Class frmSystemSetup
             Dim rodStartRatio As New Date(0)
             Dim rodStopPURM As New Date(0)
 
-            Dim stringBaseStart() As String = New String(8) {"00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00"}
-            Dim stringRatioStop() As String = New String(8) {"00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00"}
-            Dim stringRatioStart() As String = New String(8) {"00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00"}
-            Dim stringPURMStop() As String = New String(8) {"00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00"}
+            Dim startA() As String = New String(8) {"00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00"}
+            Dim startB() As String = New String(8) {"00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00"}
+            Dim startB2() As String = New String(8) {"00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00"}
+            Dim startC() As String = New String(8) {"00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00", "00:00:00"}
 
-            stringBaseStart(0) = programA(0)
+            startA(0) = programA(0)
 
-            ' After this loop stringBaseStart(k) holds the time zone k's first cycle ends, counted
+            ' After this loop startA(k) holds the time zone k's first cycle ends, counted
             ' from 00:00. The slot inc + 1 written ahead is overwritten on the next pass. Example
             ' with a 1:00 gap: zone 1 at 4 minutes gives slot 1 = 00:04:00 and slot 2 = 00:05:00.
             ' Zone 2 at 3 minutes then sets slot 2 to 00:08:00. Seconds in programA are not read
@@ -917,24 +917,24 @@ Partial Public Class frmSystemSetup
 
                 If strSplitBaseHour1 + strSplitBaseMin1 <> 0 Then rodStartBase = rodStartBase.AddHours(strSplitBaseHour1)
                 If strSplitBaseHour1 + strSplitBaseMin1 <> 0 Then rodStartBase = rodStartBase.AddMinutes(strSplitBaseMin1)
-                stringBaseStart(inc) = rodStartBase.ToString("HH:mm:ss")
+                startA(inc) = rodStartBase.ToString("HH:mm:ss")
 
                 If strSplitBaseHour1 + strSplitBaseMin1 <> 0 Then rodStartBase = rodStartBase.AddMinutes(intGapMin)
                 If strSplitBaseHour1 + strSplitBaseMin1 <> 0 Then rodStartBase = rodStartBase.AddSeconds(intGapSec)
                 If inc <> 8 Then
-                    stringBaseStart(inc + 1) = rodStartBase.ToString("HH:mm:ss")
+                    startA(inc + 1) = rodStartBase.ToString("HH:mm:ss")
                 End If
                 If inc = 7 Then
-                    stringBaseStart(inc + 1) = stringBaseStart(inc)
+                    startA(inc + 1) = startA(inc)
                 End If
 
 
             Next
-            ' stringRatioStop(k) is recorded before zone k is added. It is therefore where zone
+            ' startB(k) is recorded before zone k is added. It is therefore where zone
             ' k's second cycle begins: programB(0) plus every earlier non-empty cycle and its gap.
             rodStopRatio = programB(0)
             For inc = 1 To 8
-                stringRatioStop(inc) = rodStopRatio.ToString("HH:mm:ss")
+                startB(inc) = rodStopRatio.ToString("HH:mm:ss")
                 Dim strSplitBaseHour3 As Short = 0
                 Dim strSplitBaseMin3 As Short = 0
                 Dim intSecUp3 As Short = 0
@@ -964,8 +964,8 @@ Partial Public Class frmSystemSetup
                 Dim rodStartTime As New Date
                 Dim intAbsShort As Short = 0
                 Dim intShortfall As Short = 0
-                rodStopTime = stringRatioStop(inc + 1)
-                rodStartTime = stringBaseStart(inc + 1)
+                rodStopTime = startB(inc + 1)
+                rodStartTime = startA(inc + 1)
                 tsGap = rodStartTime.Subtract(rodStopTime)
                 Dim intDiffMin As Short
                 ' The absolute TotalMinutes is rounded to the nearest whole Short, so small
@@ -998,8 +998,8 @@ Partial Public Class frmSystemSetup
             programC(9) = rodPURMEnd.ToString("HH:mm:ss")
 
             'This section sets the start stop times for the rationing
-            stringRatioStart(0) = programB(0)
-            ' Rebuilt from the shifted programB(0). As in the base loop, stringRatioStart(k) ends
+            startB2(0) = programB(0)
+            ' Rebuilt from the shifted programB(0). As in the base loop, startB2(k) ends
             ' up as the time zone k's second cycle ends.
             rodStartRatio = programB(0)
             For inc = 1 To 8
@@ -1013,15 +1013,15 @@ Partial Public Class frmSystemSetup
 
                 If strSplitBaseHour2 + strSplitBaseMin2 <> 0 Then rodStartRatio = rodStartRatio.AddHours(strSplitBaseHour2)
                 If strSplitBaseHour2 + strSplitBaseMin2 <> 0 Then rodStartRatio = rodStartRatio.AddMinutes(strSplitBaseMin2)
-                stringRatioStart(inc) = rodStartRatio.ToString("HH:mm:ss")
+                startB2(inc) = rodStartRatio.ToString("HH:mm:ss")
 
                 If strSplitBaseHour2 + strSplitBaseMin2 <> 0 Then rodStartRatio = rodStartRatio.AddMinutes(intGapMin)
                 If strSplitBaseHour2 + strSplitBaseMin2 <> 0 Then rodStartRatio = rodStartRatio.AddSeconds(intGapSec)
                 If inc <> 8 Then
-                    stringRatioStart(inc + 1) = rodStartRatio.ToString("HH:mm:ss")
+                    startB2(inc + 1) = rodStartRatio.ToString("HH:mm:ss")
                 End If
                 If inc = 7 Then
-                    stringRatioStart(inc + 1) = stringRatioStart(inc)
+                    startB2(inc + 1) = startB2(inc)
                 End If
 
 
@@ -1029,10 +1029,10 @@ Partial Public Class frmSystemSetup
 
             'This section sets the stop times for the pulsed rationing
             rodStopPURM = programC(0)
-            ' stringPURMStop(k) is where zone k's third cycle begins, measured from the
+            ' startC(k) is where zone k's third cycle begins, measured from the
             ' once-shifted programC(0).
             For inc = 1 To 8
-                stringPURMStop(inc) = rodStopPURM.ToString("HH:mm:ss")
+                startC(inc) = rodStopPURM.ToString("HH:mm:ss")
                 Dim strSplitBaseHour5 As Short = 0
                 Dim strSplitBaseMin5 As Short = 0
                 Dim intSecUp5 As Short = 0
@@ -1058,8 +1058,8 @@ Partial Public Class frmSystemSetup
                 Dim rodStartTime As New Date
                 Dim intAbsShort As Short = 0
                 Dim intShortfall As Short = 0
-                rodStopTime = stringPURMStop(inc + 1)
-                rodStartTime = stringRatioStart(inc + 1)
+                rodStopTime = startC(inc + 1)
+                rodStartTime = startB2(inc + 1)
                 tsGap = rodStartTime.Subtract(rodStopTime)
                 Dim intDiffMin As Short
                 intDiffMin = Math.Abs(tsGap.TotalMinutes)
