@@ -133,10 +133,10 @@ Public Class frmManualTime
         xrXmlFileReader.Close()
 
         ' Passing Nothing for the encoding writes UTF-8 with no declared encoding attribute.
-        Dim xmlTextWriter As New xml.XmlTextWriter(path & "\TimerSetup.xml", Nothing)
+        Dim writer As New XmlTextWriter(path & "\TimerSetup.xml", Nothing)
 
-        With xmlTextWriter
-            .Formatting = xml.Formatting.Indented
+        With writer
+            .Formatting = Formatting.Indented
             .Indentation = 2
             .WriteStartDocument()
             .WriteStartElement("TimerSetup")

@@ -22,12 +22,12 @@ Partial Public Class frmSystemSetup
         Dim path As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location)
         Dim serial1 As New System.IO.Ports.SerialPort
         Dim unitcode(3) As Byte
-        Dim XMLreader As XmlReader
+        Dim setupReader As XmlReader
         Try
-            XMLreader = XmlReader.Create(path & "\SystemSetup.xml", New XmlReaderSettings())
+            setupReader = XmlReader.Create(path & "\SystemSetup.xml", New XmlReaderSettings())
             Dim dts As DataSet = New DataSet
-            dts.ReadXml(XMLreader)
-            XMLreader.Close()
+            dts.ReadXml(setupReader)
+            setupReader.Close()
             ' Item 4 of the first row of SystemSetup.xml holds the unit code as hex text, and
             ' item 5 holds the serial port name.
             Dim unitCodeText As String = dts.Tables(0).Rows(0).Item(4)
@@ -127,11 +127,11 @@ Partial Public Class frmSystemSetup
         Dim path As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location)
         Dim serial1 As New System.IO.Ports.SerialPort
         Dim unitcode(3) As Byte
-        Dim XMLreader As XmlReader
-        XMLreader = XmlReader.Create(path & "\SystemSetup.xml", New XmlReaderSettings())
+        Dim setupReader As XmlReader
+        setupReader = XmlReader.Create(path & "\SystemSetup.xml", New XmlReaderSettings())
         Dim dts As DataSet = New DataSet
-        dts.ReadXml(XMLreader)
-        XMLreader.Close()
+        dts.ReadXml(setupReader)
+        setupReader.Close()
         Dim unitCodeText As String = dts.Tables(0).Rows(0).Item(4)
         serial1.PortName = Convert.ToString(dts.Tables(0).Rows(0).Item(5))
         Try
@@ -211,10 +211,10 @@ Partial Public Class frmSystemSetup
         Dim path As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location)
         Dim serial1 As New System.IO.Ports.SerialPort
         Dim unitcode(3) As Byte
-        Dim XMLreader As XmlReader
-        XMLreader = XmlReader.Create(path & "\SystemSetup.xml", New XmlReaderSettings())
+        Dim setupReader As XmlReader
+        setupReader = XmlReader.Create(path & "\SystemSetup.xml", New XmlReaderSettings())
         Dim dts As DataSet = New DataSet
-        dts.ReadXml(XMLreader)
+        dts.ReadXml(setupReader)
         Dim unitCodeText As String = dts.Tables(0).Rows(0).Item(4)
         serial1.PortName = Convert.ToString(dts.Tables(0).Rows(0).Item(5))
         Try
@@ -237,9 +237,9 @@ Partial Public Class frmSystemSetup
             resettimerdata(4) = 0
             serial1.Write(resettimerdata, 0, 5)
             serial1.Close()
-            XMLreader.Close()
+            setupReader.Close()
         Catch ex As Exception
-            XMLreader.Close()
+            setupReader.Close()
             MessageBox.Show(ex.Message, "Serial Port write Error")
             If serial1.IsOpen Then
                 serial1.Close()
@@ -253,11 +253,11 @@ Partial Public Class frmSystemSetup
         Dim path As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location)
         Dim serial1 As New System.IO.Ports.SerialPort
         Dim unitcode(3) As Byte
-        Dim XMLreader As XmlReader
-        XMLreader = XmlReader.Create(path & "\SystemSetup.xml", New XmlReaderSettings())
+        Dim setupReader As XmlReader
+        setupReader = XmlReader.Create(path & "\SystemSetup.xml", New XmlReaderSettings())
         Dim dts As DataSet = New DataSet
-        dts.ReadXml(XMLreader)
-        XMLreader.Close()
+        dts.ReadXml(setupReader)
+        setupReader.Close()
         Dim unitCodeText As String = dts.Tables(0).Rows(0).Item(4)
         serial1.PortName = Convert.ToString(dts.Tables(0).Rows(0).Item(5))
         Try
