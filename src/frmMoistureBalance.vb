@@ -127,8 +127,8 @@ Public Class frmMoistureBalance
                 End If
             Next Counter
 
-            ' soilIndex is not reset per station. If nothing matches, it keeps the previous station's
-            ' index, or 0 for station 1.
+            ' soilIndex is not reset per station. If nothing matches, it keeps the previous
+            ' station's index, or 0 for station 1.
             pWhatSoil(I) = dsSoilType.Tables(0).Rows(0)(soilIndex)
             ' Root depth per station comes from TimerSetup columns 16 to 23.
             pRootDZ(I) = dsTimers.Tables(0).Rows(0)(15 + I)
@@ -686,8 +686,8 @@ Public Class frmMoistureBalance
                 pWhatSoil(I) = pWhatSoil(I).Split(",").GetValue(0)
 
                 If pSoilType(I) = pWhatSoil(I) Then
-                    ' soilIndex carries over between stations. When no soil name matches, the previous
-                    ' station's index is used, or 0 for station 1.
+                    ' soilIndex carries over between stations. When no soil name matches, the
+                    ' previous station's index is used, or 0 for station 1.
                     soilIndex = Counter
                 End If
                 If pSoilType(I) = pWhatSoil(I) Then

@@ -256,8 +256,8 @@ Partial Public Class frmSystemSetup
         kdName(7) = TimerSetup.Tables(0).Rows(0).Item(86)
         kdName(8) = TimerSetup.Tables(0).Rows(0).Item(87)
 
-        ' Without KmcKd.xml, kdFactor and kmcFactor stay 0 for all stations, so no demand is subtracted
-        ' today.
+        ' Without KmcKd.xml, kdFactor and kmcFactor stay 0 for all stations, so no demand is
+        ' subtracted today.
         If (IO.File.Exists(executerDIR & "\KmcKd.xml")) Then
             Dim DataReader6 As XmlReader
             DataReader6 = XmlReader.Create(executerDIR & "\KmcKd.xml", New XmlReaderSettings)
@@ -563,9 +563,9 @@ Partial Public Class frmSystemSetup
         x = 1
         Do While x <= 8
 
-            ' Equal to 96.25 × flow × efficiency × 0.01 ÷ area. Example: flow 0.04, area 2.0 and efficiency
-            ' 80 give 96.25 × 0.04 ÷ 2.5 = 1.54. The × 60 conversions below treat the result
-            ' as a per-hour rate.
+            ' Equal to 96.25 × flow × efficiency × 0.01 ÷ area. Example: flow 0.04, area 2.0
+            ' and efficiency 80 give 96.25 × 0.04 ÷ 2.5 = 1.54. The × 60 conversions below
+            ' treat the result as a per-hour rate.
             precipRate(x) = (96.25 * flow(x)) / ((area(x)) / ((efficiency(x)) * 0.01))
             x = x + 1
 
@@ -1727,8 +1727,8 @@ Partial Public Class frmSystemSetup
 
         Main1.WriteLogFile("Program start times for A / B / C -> " & programA(0) & " / " & programB(0) & " / " & programC(0))
 
-        ' programA, programB and programC keep the layout described where they are declared, with their start and end times
-        ' already offset to the configured time of day.
+        ' programA, programB and programC keep the layout described where they are declared,
+        ' with their start and end times already offset to the configured time of day.
         UpDateTimer(unitCode, timerPort, programA, programB, programC, ProgramType, delaymin, delaysec, WeeklyBits, PumpStartBits, MasterValveBits, WaterEvery, StartIn)
 
         Main1.WriteLogFile("Irrigation algorithm updated Timer with programs")

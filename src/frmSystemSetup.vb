@@ -688,8 +688,8 @@ Partial Public Class frmSystemSetup
 
                 Select Case intSplit
                     Case 1
-                        ' One cycle takes every minute. cycle2Minutes and cycle3Minutes stay 0, which the
-                        ' later passes treat as no cycle for this zone.
+                        ' One cycle takes every minute. cycle2Minutes and cycle3Minutes stay 0,
+                        ' which the later passes treat as no cycle for this zone.
                         cycle1Minutes(inc) = runMinutes(inc) / 1
                     Case 2
                         ' runMinutes is whole after Int, so the fraction is 0 or 0.5, and the
